@@ -1,0 +1,4 @@
+Partial Class FrmUserInf
+    Inherits System.Windows.Forms.Form
+
+End Class

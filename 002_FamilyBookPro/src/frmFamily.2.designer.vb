@@ -1,0 +1,54 @@
+Partial Class frmFamily
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TlpTop As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TlpTopUp As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnHome As System.Windows.Forms.Button
+    Friend WithEvents BtnSaveOrEdit As System.Windows.Forms.Button
+    Friend WithEvents PnlTop As System.Windows.Forms.Panel
+    Friend WithEvents BtnBack As System.Windows.Forms.Button
+    Friend WithEvents PnlDown As System.Windows.Forms.Panel
+    Friend WithEvents LblDown As System.Windows.Forms.Label
+    Friend WithEvents PicAstrixHeb As System.Windows.Forms.PictureBox
+    Friend WithEvents PnlLine As System.Windows.Forms.Panel
+    Friend WithEvents PnlNewOrExistFamily As System.Windows.Forms.Panel
+    Friend WithEvents BtnExistFam As System.Windows.Forms.Button
+    Friend WithEvents BtnNewFam As System.Windows.Forms.Button
+    Friend WithEvents TmrMessage As System.Windows.Forms.Timer
+    Friend WithEvents PnlEditOptions As System.Windows.Forms.Panel
+    Friend WithEvents BtnEditFam As System.Windows.Forms.Button
+    Friend WithEvents BtnSpecialOptions As System.Windows.Forms.Button
+    Friend WithEvents BtnChangeChildOrder As System.Windows.Forms.Button
+    Friend WithEvents BtnEditChildInf As System.Windows.Forms.Button
+    Friend WithEvents BtnChangeChildNum As System.Windows.Forms.Button
+    Friend WithEvents lblChooseEditOption As System.Windows.Forms.Label
+    Friend WithEvents lblError As System.Windows.Forms.Label
+    Friend WithEvents PicBiger As System.Windows.Forms.PictureBox
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents PicAstrixEng As System.Windows.Forms.PictureBox
+    Friend WithEvents lblNewOrExistFamilyUnder As System.Windows.Forms.Label
+    Friend WithEvents lblNewOrExistFamilyTop As System.Windows.Forms.Label
+    Friend WithEvents tlpOptionsEdit As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TlpChild As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TlPnlParents As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TlpParentsInfo As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents PnlError As System.Windows.Forms.Panel
+    Friend WithEvents lblHebDateExample1 As System.Windows.Forms.Label
+    Friend WithEvents lblHebDateExample2 As System.Windows.Forms.Label
+    Friend WithEvents lblHebDateExample3 As System.Windows.Forms.Label
+    Friend WithEvents BtnConvertGtoH As System.Windows.Forms.Button
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents PicAba As System.Windows.Forms.PictureBox
+    Friend WithEvents txtFatherName As System.Windows.Forms.TextBox
+    Friend WithEvents lblFatherName As System.Windows.Forms.Label
+    Friend WithEvents PictureBox2 As System.Windows.Forms.PictureBox
+    Friend WithEvents lblMotherName As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents ChkShowBothFam As System.Windows.Forms.CheckBox
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents lblOldFamilyName As System.Windows.Forms.Label
+    Friend WithEvents lblFamilyName As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents lblShowBothFam As System.Windows.Forms.Label
+    Friend WithEvents TlpFamilyName As System.Windows.Forms.TableLayoutPanel
+End Class

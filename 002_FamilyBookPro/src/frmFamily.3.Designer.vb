@@ -1,0 +1,57 @@
+Partial Class frmFamily
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtOldFamilyName As System.Windows.Forms.TextBox
+    Friend WithEvents txtFamilyName As System.Windows.Forms.TextBox
+    Friend WithEvents lblWedDate As System.Windows.Forms.Label
+    Friend WithEvents lblHebWedDate As System.Windows.Forms.Label
+    Friend WithEvents txtHebWedDate As System.Windows.Forms.TextBox
+    Friend WithEvents PnlFatherDate As System.Windows.Forms.Panel
+    Friend WithEvents lblFatherDate As System.Windows.Forms.Label
+    Friend WithEvents txtFatherDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents PnlMotherDate As System.Windows.Forms.Panel
+    Friend WithEvents lblMotherDate As System.Windows.Forms.Label
+    Friend WithEvents txtMotherDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents PnlMotherPlus As System.Windows.Forms.Panel
+    Friend WithEvents txtMotherName As System.Windows.Forms.TextBox
+    Friend WithEvents PnlHebEng As System.Windows.Forms.Panel
+    Friend WithEvents RBtnAnd As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtnVe As System.Windows.Forms.RadioButton
+    Friend WithEvents PicIma As System.Windows.Forms.PictureBox
+    Friend WithEvents txtWedDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents BtnConvertHtoG As System.Windows.Forms.Button
+    Friend WithEvents PnlOnParents As System.Windows.Forms.Panel
+    Friend WithEvents TlpDownSettings As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnShowChild As System.Windows.Forms.Button
+    Friend WithEvents PnlMoreSettings As System.Windows.Forms.Panel
+    Friend WithEvents PnlMoreSettingShow As System.Windows.Forms.Panel
+    Friend WithEvents PnlSetAll As System.Windows.Forms.Panel
+    Friend WithEvents BtnMoreSettings As System.Windows.Forms.Button
+    Friend WithEvents TlpSetAll As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpParentDivorse As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents chkFather As System.Windows.Forms.CheckBox
+    Friend WithEvents chkMother As System.Windows.Forms.CheckBox
+    Friend WithEvents tlpSecoundFamatherOrMother As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents chkOneFather As System.Windows.Forms.CheckBox
+    Friend WithEvents chkOneMother As System.Windows.Forms.CheckBox
+    Friend WithEvents TlpParentsDivorse As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtDivorseDate As System.Windows.Forms.MaskedTextBox
+    Friend WithEvents lblDivorceFromYearTxt As System.Windows.Forms.Label
+    Friend WithEvents rbtDivorse As System.Windows.Forms.CheckBox
+    Friend WithEvents rbtWidow As System.Windows.Forms.CheckBox
+    Friend WithEvents lblParentsTitle As System.Windows.Forms.Label
+    Friend WithEvents PnlRemoveLink As System.Windows.Forms.Panel
+    Friend WithEvents tlpAddOrRemoveLinkSolveConflictTop As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents tlpAddOrRemoveLinkSolveConflict As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnConflictPrevies As System.Windows.Forms.Button
+    Friend WithEvents RBtn2user As System.Windows.Forms.RadioButton
+    Friend WithEvents RBtn1user As System.Windows.Forms.RadioButton
+    Friend WithEvents BtnConflictNext As System.Windows.Forms.Button
+    Friend WithEvents lblSolveConflict As System.Windows.Forms.Label
+    Friend WithEvents lblSolveConflicts As System.Windows.Forms.Label
+    Friend WithEvents lblSolveConflictPress As System.Windows.Forms.Label
+    Friend WithEvents tlpAddOrRemoveLink As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lbl1Fam As System.Windows.Forms.Label
+End Class

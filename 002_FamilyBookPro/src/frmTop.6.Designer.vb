@@ -1,0 +1,52 @@
+Partial Class frmTop
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents lblFamilyCache As System.Windows.Forms.Label
+    Friend WithEvents lblFamilyCacheDel As System.Windows.Forms.Label
+    Friend WithEvents lblUsersCache As System.Windows.Forms.Label
+    Friend WithEvents lblUsersCacheDel As System.Windows.Forms.Label
+    Friend WithEvents LblHidePnlCache As System.Windows.Forms.Label
+    Friend WithEvents BtnEditHomePage As System.Windows.Forms.Button
+    Friend WithEvents PnlUsePic As System.Windows.Forms.Panel
+    Friend WithEvents TlpUserPic As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents PnlBigPic As System.Windows.Forms.Panel
+    Friend WithEvents TlpPicBig As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents PicBigR As System.Windows.Forms.PictureBox
+    Friend WithEvents PicBig As System.Windows.Forms.PictureBox
+    Friend WithEvents PicBigL As System.Windows.Forms.PictureBox
+    Friend WithEvents LblUserName As System.Windows.Forms.Label
+    Friend WithEvents PnlEvents As System.Windows.Forms.Panel
+    Friend WithEvents TlpEvents As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents dtg As System.Windows.Forms.DataGridView
+    Friend WithEvents TlpViewCurrentDate As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LblCurrentEngDate As System.Windows.Forms.Label
+    Friend WithEvents LblCurrentHebDate As System.Windows.Forms.Label
+    Friend WithEvents lblTodayEng As System.Windows.Forms.Label
+    Friend WithEvents lblTodayHeb As System.Windows.Forms.Label
+    Friend WithEvents LblEventChoose As System.Windows.Forms.Label
+    Friend WithEvents tmrMusic As System.Windows.Forms.Timer
+    Friend WithEvents PnlUserPicIn As System.Windows.Forms.Panel
+    Friend WithEvents PicUserPic As System.Windows.Forms.PictureBox
+    Friend WithEvents TlpVideo As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TlpVideoControl As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnVidBig As System.Windows.Forms.Button
+    Friend WithEvents lblVid As System.Windows.Forms.Label
+    Friend WithEvents BtnVideoClose As System.Windows.Forms.Button
+    Friend WithEvents PnlBigVid As System.Windows.Forms.Panel
+    Friend WithEvents TlpEventControl As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents btnMemoryEngEvents As System.Windows.Forms.RadioButton
+    Friend WithEvents btnMemoryHebEvents As System.Windows.Forms.RadioButton
+    Friend WithEvents btnHebEvents As System.Windows.Forms.RadioButton
+    Friend WithEvents BtnExcel As System.Windows.Forms.Button
+    Friend WithEvents BtnEventPrevios As System.Windows.Forms.Button
+    Friend WithEvents BtnEventNext As System.Windows.Forms.Button
+    Friend WithEvents ChkOnClickGotoFamily As System.Windows.Forms.CheckBox
+    Friend WithEvents btnEngEvents As System.Windows.Forms.RadioButton
+    Friend WithEvents tlpEventTitle As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblEventTitleEvents As System.Windows.Forms.Label
+    Friend WithEvents lblEventTitleMemory As System.Windows.Forms.Label
+    Friend WithEvents lblEventTitleMonth As System.Windows.Forms.Label
+    Friend WithEvents BtnThisMonth As System.Windows.Forms.Button
+    Friend WithEvents PnlNomi As System.Windows.Forms.Panel
+    Friend WithEvents ImgNomi As System.Windows.Forms.PictureBox
+End Class

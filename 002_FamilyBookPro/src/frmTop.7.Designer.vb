@@ -1,0 +1,54 @@
+Partial Class frmTop
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents BtnNomi As System.Windows.Forms.Button
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents BtnAbout2 As System.Windows.Forms.Button
+    Friend WithEvents BtnHelp As System.Windows.Forms.Button
+    Friend WithEvents PnlMyFamilyApps As System.Windows.Forms.Panel
+    Friend WithEvents TlpMyFamilyApps As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnPrivateStory As System.Windows.Forms.Button
+    Friend WithEvents BtnMyMap As System.Windows.Forms.Button
+    Friend WithEvents BtnPicStory As System.Windows.Forms.Button
+    Friend WithEvents BtmKeser As System.Windows.Forms.Button
+    Friend WithEvents BtnMyFamilyAppsOldMusic As System.Windows.Forms.Button
+    Friend WithEvents BtnMyFamilyAppsTopForm As System.Windows.Forms.Button
+    Friend WithEvents lblMyFamilyMsg As System.Windows.Forms.Label
+    Friend WithEvents TlpAbout2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents lblVerNumberTop As System.Windows.Forms.Label
+    Friend WithEvents lblDeployDateShowTop As System.Windows.Forms.Label
+    Friend WithEvents lblVerNumberShowTop As System.Windows.Forms.Label
+    Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+    Friend WithEvents LinkLabel2 As System.Windows.Forms.LinkLabel
+    Friend WithEvents lblDeployDateTop As System.Windows.Forms.Label
+    Friend WithEvents lblAbout3Top As System.Windows.Forms.Label
+    Friend WithEvents PnlVolume As System.Windows.Forms.Panel
+    Friend WithEvents BtnMute As System.Windows.Forms.Button
+    Friend WithEvents TrackBar1 As System.Windows.Forms.TrackBar
+    Friend WithEvents lblLicStr As System.Windows.Forms.Label
+    Friend WithEvents TlpPassword As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnUserPasswordShow As System.Windows.Forms.Button
+    Friend WithEvents ChkHol As System.Windows.Forms.CheckBox
+    Friend WithEvents txtPassword As System.Windows.Forms.TextBox
+    Friend WithEvents TlpEventToday As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents LblCurrentHebDateReal As System.Windows.Forms.Label
+    Friend WithEvents lblTodayHebReal As System.Windows.Forms.Label
+    Friend WithEvents lblTodayEngReal As System.Windows.Forms.Label
+    Friend WithEvents LblCurrentEngDateReal As System.Windows.Forms.Label
+    Friend WithEvents TmrCheckWork As System.Windows.Forms.Timer
+    Friend WithEvents TlpScroolBar As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TrackBar2 As System.Windows.Forms.TrackBar
+    Friend WithEvents BtnValueMinus As System.Windows.Forms.Button
+    Friend WithEvents BtnValueUp As System.Windows.Forms.Button
+    Friend WithEvents ColorDialog1 As System.Windows.Forms.ColorDialog
+    Friend WithEvents BtnChangeColor As System.Windows.Forms.Button
+    Friend WithEvents OpenFileMap As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents BtnShow As System.Windows.Forms.Button
+    Friend WithEvents PnlMapAction As System.Windows.Forms.Panel
+    Friend WithEvents BtnColorMapRestore As System.Windows.Forms.Button
+    Friend WithEvents tlpMapAction As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnChangeColorMap As System.Windows.Forms.Button
+    Friend WithEvents BtnMultiSelectCancel As System.Windows.Forms.Button
+    Friend WithEvents BtnSeqPrintScreen As System.Windows.Forms.Button
+    Friend WithEvents BtnRestoreSize As System.Windows.Forms.Button
+End Class
