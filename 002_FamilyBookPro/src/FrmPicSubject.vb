@@ -109,7 +109,7 @@ Public Class frmPicSubject
 
         varaiables.sql = "SELECT * FROM tbl_sys  where sysname  = 'PicCategory' "
 
-        varaiables.da = New System.Data.OleDb.OleDbDataAdapter(varaiables.sql, varaiables.con)
+        varaiables.da = New OleDb.OleDbDataAdapter(varaiables.sql, varaiables.con)
 
         ' fill data control
         varaiables.da.Fill(varaiables.ds, "sys")

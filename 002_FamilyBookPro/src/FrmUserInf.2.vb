@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Partial Public Class FrmUserInf
     Inherits Form
 
@@ -169,8 +169,8 @@ Partial Public Class FrmUserInf
         updateUserInfo()
         'Child Want to Die
         'checking if the user is a parent.
+        GetFamIdofUserAsParent()
         If u_StrUserDied = 1 And u_StrFamId <> 0 Then
-            GetFamIdofUserAsParent()
             getFamilyWedDate()
             ' Only this exact text gets a fixed marriage length of 1. Any other end date is
             ' compared with the wedding date by year alone.
@@ -361,7 +361,7 @@ Partial Public Class FrmUserInf
 
     End Sub
 
-    Private Sub BtnConvertGtoH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnConvertGtoH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConvertGtoH.Click
         DateTextGandH = lblDate.Text
         Call DateGtoHFunction()
         lblDateHeb.Text = DateTextGandH
@@ -370,7 +370,7 @@ Partial Public Class FrmUserInf
         Call RefreshView()
     End Sub
 
-    Private Sub BtnConvertHtoG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnConvertHtoG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConvertHtoG.Click
         DateTextGandH = lblDateHeb.Text
         Call DateHtoGFunction()
         ' The error flag is reset at once so the next conversion starts clean. The date field is
@@ -390,20 +390,20 @@ Partial Public Class FrmUserInf
         End If
 
         lblDate.Text = DateTextGandHstr
-        ' After a successful conversion the whole precision string is taken from the conversion
-        ' result.
-        u_StrDSize = u_StrDSizeS
+        ' The conversion gives the number of date parts (1 year, 2 month and year, 3 full), which
+        ' becomes the birth digit "4", "6" or "8"; the other three digits are kept.
+        u_StrDSize = Choose(u_StrDSizeS, "4", "6", "8") & Mid(u_StrDSize, 2, 3)
 
     End Sub
 
-    Private Sub BtnConvertEndGtoH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnConvertEndGtoH_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConvertEndGtoH.Click
         DateTextGandH = lblEndDate.Text
         Call DateGtoHFunction()
         lblEndDateHeb.Text = DateTextGandH
         Call RefreshView()
     End Sub
 
-    Private Sub BtnConvertEndHtoG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnConvertEndHtoG_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnConvertEndHtoG.Click
         DateTextGandH = lblEndDateHeb.Text
         Call DateHtoGFunction()
         If dateHebMsgError = True Then
@@ -415,7 +415,7 @@ Partial Public Class FrmUserInf
             Exit Sub
 
         End If
-        lblEndDate.Text = DateTextGandH
+        lblEndDate.Text = DateTextGandHstr
         lblEndDateSyntaxOk = True
 
         Call RefreshView()
@@ -522,18 +522,18 @@ Partial Public Class FrmUserInf
         End If
         Call tmrMessageShow()
     End Sub
-    Private Sub lblEndDate_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub lblEndDate_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblEndDate.KeyUp
 
 
     End Sub
-    Private Sub lblEndDate_MaskInputRejected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs)
+    Private Sub lblEndDate_MaskInputRejected(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MaskInputRejectedEventArgs) Handles lblEndDate.MaskInputRejected
 
 
     End Sub
-    Private Sub lblEndDate_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lblEndDate_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lblEndDate.MouseClick
         showEngDateOptions()
     End Sub
-    Private Sub lblEndDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblEndDate_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEndDate.TextChanged
         ' The save button appears here only when a complete, parseable end date is typed.
         ' Otherwise the colours and the conversion button are reset.
         If checkIfChange = True And IsDate(lblEndDate.Text) = True And lblEndDate.MaskFull = True Then
@@ -548,11 +548,11 @@ Partial Public Class FrmUserInf
         showSave()
 
     End Sub
-    Private Sub lblEndDate_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblEndDate_Validated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEndDate.Validated
 
     End Sub
 
-    Private Sub lblEndDate_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub lblEndDate_Validating(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles lblEndDate.Validating
 
         If FormFocusUserInfShow = "ShowUserInfo" Then
             Exit Sub
@@ -595,10 +595,10 @@ Partial Public Class FrmUserInf
 
     End Sub
 
-    Private Sub lblEndDateHeb_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub lblEndDateHeb_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblEndDateHeb.KeyUp
         Call RefreshView()
     End Sub
-    Private Sub lblEndDateHeb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblEndDateHeb_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblEndDateHeb.TextChanged
         showSave()
     End Sub
     Private Sub lblDateHeb_KeyUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lblDateHeb.KeyUp
@@ -657,7 +657,7 @@ Partial Public Class FrmUserInf
     ''' stops and hides the panels on tick 10. At the 1000 ms interval set by the callers, that is
     ''' about ten seconds.
     ''' </summary>
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrHebDateMessage.Tick
         snia = snia + 1
         If snia >= 10 Then
             snia = 0
@@ -835,16 +835,16 @@ Partial Public Class FrmUserInf
 
     End Sub
 
-    Private Sub lblInfo1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblInfo1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblInfo1.TextChanged
         showSave()
 
     End Sub
-    Private Sub lblInfo2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblInfo2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblInfo2.TextChanged
         showSave()
 
     End Sub
 
-    Private Sub LblInfo3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LblInfo3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblInfo3.TextChanged
         showSave()
 
     End Sub

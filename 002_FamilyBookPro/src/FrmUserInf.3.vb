@@ -8,7 +8,7 @@ Partial Public Class FrmUserInf
     ''' Each tick advances snia; odd counts paint the message red and even counts black, so it
     ''' blinks five times over ten ticks and stops on black.
     ''' </summary>
-    Private Sub TmrMessage_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub TmrMessage_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TmrMessage.Tick
 
         'Displaying  user details form messages .
         snia = snia + 1
@@ -150,6 +150,21 @@ Partial Public Class FrmUserInf
     Private Sub FrmUserInf_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Any nonzero ColorSelectInt counts as True.
         If ColorSelectInt Then setColor()
+    End Sub
+    ''' <summary>
+    ''' High for the panels, Int for the buttons, Low for the top bar. The convert buttons keep the
+    ''' Cyan/AliceBlue state colours that RefreshView gives them.
+    ''' </summary>
+    Private Sub setColor()
+        TlpTop.BackColor = Color.FromArgb(ColorSelectIntHigh)
+        PnlError.BackColor = Color.FromArgb(ColorSelectIntHigh)
+        TlpUp.BackColor = Color.FromArgb(ColorSelectIntLow)
+        BtnHome.BackColor = Color.FromArgb(ColorSelectInt)
+        BtnSaveOrEdit.BackColor = Color.FromArgb(ColorSelectInt)
+        BtnEndInfo.BackColor = Color.FromArgb(ColorSelectInt)
+        BunInfo1.BackColor = Color.FromArgb(ColorSelectInt)
+        BunInfo2.BackColor = Color.FromArgb(ColorSelectInt)
+        BunInfo3.BackColor = Color.FromArgb(ColorSelectInt)
     End Sub
 
     Private Sub TlpTop_PaddingChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TlpTop.PaddingChanged

@@ -1,6 +1,20 @@
 Partial Public Class FrmUserInf
     Inherits System.Windows.Forms.Form
 
+    ''' <summary>
+    ''' Loads the person chosen by the caller (FamUserIdEdit) and shows it in the mode set in
+    ''' FormFocusUserInfShow. Edits count only after the loaded values are in place.
+    ''' </summary>
+    Private Sub FrmUserInf_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        u_StrUserId = FamUserIdEdit
+        loadUserInfo()
+        SetFormLang()
+        ShowUserInfo()
+        tPnlInfo.Visible = FormFocusUserInfShow = "EditUserInfo"
+        If ColorSelectInt Then setColor()
+        checkIfChange = True
+    End Sub
+
 #Region "Change Lang"
     ''' <summary>
     ''' Sets all captions for aLang "Heb" or "Eng". Any other value leaves the texts unchanged.
@@ -114,7 +128,6 @@ Partial Public Class FrmUserInf
         CheckDfs = u_StrEend
         CheckUdates()
         lblEndDate.Text = CheckDStr
-        lblBritDateSyntaxOk = lblXDateSyntaxOk
         lblEndDateSyntaxOk = lblXDateSyntaxOk
 
         Dim u_strLifeNum As String
@@ -269,7 +282,7 @@ Partial Public Class FrmUserInf
                 End If
             End If
             End If
-        If lblEndDate.MaskFull = True And Mid(u_StrDSize, 4, 1) <> "4" Or Mid(u_StrDSize, 4, 1) <> "6" Then
+        If lblEndDate.MaskFull = True And Mid(u_StrDSize, 4, 1) <> "4" And Mid(u_StrDSize, 4, 1) <> "6" Then
                 lblEndDateSyntaxOk = True
             Else
                 lblEndDateSyntaxOk = False
@@ -440,6 +453,15 @@ Partial Public Class FrmUserInf
         snia = 0 '*** Temp messages'
         TmrMessage.Interval = 100 '*** Temp messages'
         TmrMessage.Enabled = False '*** Temp messages'
+    End Sub
+    ''' <summary>
+    ''' Starts the blink cycle of about ten one-second ticks. msgStrUserInf must be set first.
+    ''' </summary>
+    Private Sub tmrMessageShow()
+        TmrMessage.Interval = 1000
+        TmrMessage.Enabled = True
+        snia = 0
+        lblMessage.Text = msgStrUserInf
     End Sub
 #End Region
 

@@ -1,5 +1,5 @@
 Imports System.ComponentModel
-Imports System.Data.OleDb
+Imports OleDb
 
 Public Class Frmlist
     Private snia As Integer

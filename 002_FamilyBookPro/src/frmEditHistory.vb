@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Public Class frmEditHistory
     Dim userString As String
     Dim TxtFindSetDef As Boolean

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 
 Partial Public Class frmEditPic
     Inherits System.Windows.Forms.Form

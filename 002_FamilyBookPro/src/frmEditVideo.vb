@@ -410,7 +410,7 @@ myExit:
         If loadedFamId <> 0 Then
 
             sql = "SELECT * FROM tbl_vid where famid = ?"
-            da = New System.Data.OleDb.OleDbDataAdapter(sql, con)
+            da = New OleDb.OleDbDataAdapter(sql, con)
             da.SelectCommand.Parameters.AddWithValue("@famid", loadedFamId)
             da.Fill(ds, "video")
             EditVidMax = ds.Tables("video").Rows.Count
@@ -541,7 +541,7 @@ myExit:
         ds.Clear()
 
         sql = "SELECT * FROM tbl_vid where vidid = ?"
-        da = New System.Data.OleDb.OleDbDataAdapter(sql, con)
+        da = New OleDb.OleDbDataAdapter(sql, con)
         da.SelectCommand.Parameters.AddWithValue("@vidid", VidEditId)
         da.Fill(ds, "video")
         ' Items are addressed by position in SELECT * from tbl_vid: 1 title, 2 description, 4

@@ -6,7 +6,7 @@ Imports Scripting
 Imports System.Drawing.Imaging
 Imports System.Drawing.Printing
 Imports System
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Management
 Imports System.Runtime.InteropServices.Marshal
 #Disable Warning BC42016 ' ההמרה מ- 'Double' ל- 'Single' יכולה לגרום לאובדן נתונים

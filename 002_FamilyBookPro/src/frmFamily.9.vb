@@ -3,7 +3,7 @@ Imports System.Security
 Imports System.Security.Cryptography
 Imports System.Management
 Imports System.Data.SqlClient
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Drawing.Imaging
 Imports System.Convert
 Partial Public Class frmFamily

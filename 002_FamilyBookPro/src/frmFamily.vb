@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports WMPLib
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _

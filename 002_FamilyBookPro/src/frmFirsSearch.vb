@@ -348,10 +348,10 @@ Public Class frmFirsSearch
                 ''Dealing with mdb file
 
                 With opnfiles
+                    .Filter = "DataBase Files(*.mdb)|*.mdb;"
+                    .Title = "Select DataBase Files"
                     If .ShowDialog() = Windows.Forms.DialogResult.OK Then
-                        .Filter = "DataBase Files(*.mdb)|*.mdb;"
-                        .Title = "Select DataBase Files"
-                        .ShowDialog()
+                        CheckPath = IO.Path.GetDirectoryName(.FileName)
                     End If
                 End With
             End If

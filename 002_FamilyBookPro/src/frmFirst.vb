@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.Office.Interop
 Imports System.Globalization
 Imports Microsoft.Win32
@@ -2538,7 +2538,8 @@ EndGetLicnese:
     ''' its length is passed as the size.
     ''' </summary>
     Public Function GetSerialNumber(ByRef strDrive As String) As Integer
-
+        ' Where kernel32 can't be called the call fails too, and 0 is returned.
+        On Error Resume Next
         Dim intSerial As Integer
         Dim intResult As Integer
         Dim intMaxLen As Integer

@@ -264,7 +264,7 @@ Partial Public Class frmTop
 
                 AddHandler arrBtn(FCnt).Click, AddressOf HandleDynamicButtonClick
                 AddHandler arrBtn(FCnt).MouseMove, AddressOf HandleDynamicButtonMouseMove
-                AddHandler arrBtn(FCnt).MouseLeave, AddressOf HandleDynamicMouseLeave
+                AddHandler arrBtn(FCnt).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
             End If
 
             'aba
@@ -397,11 +397,11 @@ Partial Public Class frmTop
 
                 AddHandler arrBtn(FCnt).Click, AddressOf HandleDynamicButtonClick
                 AddHandler arrBtn(FCnt).MouseMove, AddressOf HandleDynamicButtonMouseMove
-                AddHandler arrBtn(FCnt).MouseLeave, AddressOf HandleDynamicMouseLeaveClick
+                AddHandler arrBtn(FCnt).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
 
                 AddHandler arrBtnAddFam(FCnt).Click, AddressOf HandleDynamicButtonAddFamClick
                 AddHandler arrBtnAddFam(FCnt).MouseMove, AddressOf HandleDynamicButtonAddFamMouseMove
-                AddHandler arrBtnAddFam(FCnt).MouseLeave, AddressOf HandleDynamicMouseLeaveAddFam
+                AddHandler arrBtnAddFam(FCnt).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
             End If
 
             If myPlace = 4 Then
@@ -518,14 +518,14 @@ Partial Public Class frmTop
         ' As wired here, the _MouseUp handlers run on MouseMove and the _DragDrop handlers on
         ' DragEnter, next to the plain MouseMove handlers.
         AddHandler lblParentName.MouseClick, AddressOf LblParentNameClick
-        AddHandler lblParentName.MouseMove, AddressOf LblParentNameMouseMove
-        AddHandler lblParentName.MouseLeave, AddressOf LblParentNameMouseLeave
+        AddHandler lblParentName.MouseMove, AddressOf LblParentNameEnter
+        AddHandler lblParentName.MouseLeave, AddressOf LblParentNameLeave
         AddHandler lblParentName.MouseMove, AddressOf LblParentName_MouseUp
         AddHandler lblParentName.DragEnter, AddressOf LblParentName_DragDrop
 
         AddHandler lblParentDate.MouseClick, AddressOf LblParentDateClick
-        AddHandler lblParentDate.MouseMove, AddressOf LblParentDateMouseMove
-        AddHandler lblParentDate.MouseLeave, AddressOf LblParentDateMouseLeave
+        AddHandler lblParentDate.MouseMove, AddressOf LblParentDateEnter
+        AddHandler lblParentDate.MouseLeave, AddressOf LblParentDateLeave
         AddHandler lblParentDate.MouseMove, AddressOf LblParentDate_MouseUp
         AddHandler lblParentDate.DragEnter, AddressOf LblParentDate_DragDrop
 

@@ -141,7 +141,7 @@ Partial Public Class frmTop
                 ' All four slots share the same three handlers.
                 AddHandler arrBtnX(Xii, tlpFamNum).Click, AddressOf HandleDynamicButtonClickMap
                 AddHandler arrBtnX(Xii, tlpFamNum).MouseMove, AddressOf HandleDynamicButtonMouseMoveMap
-                AddHandler arrBtnX(Xii, tlpFamNum).MouseLeave, AddressOf HandleDynamicButtonMouseLeaveSeq
+                AddHandler arrBtnX(Xii, tlpFamNum).MouseLeave, AddressOf HandleDynamicButtonMouseLeaveMap
             End If
 
             If ii = 2 Or ii = 6 Then
@@ -260,7 +260,7 @@ Partial Public Class frmTop
 
                 AddHandler arrBtnX(Xii, tlpFamNum).Click, AddressOf HandleDynamicButtonClickMap
                 AddHandler arrBtnX(Xii, tlpFamNum).MouseMove, AddressOf HandleDynamicButtonMouseMoveMap
-                AddHandler arrBtnX(Xii, tlpFamNum).MouseLeave, AddressOf HandleDynamicButtonMouseLeaveSeq
+                AddHandler arrBtnX(Xii, tlpFamNum).MouseLeave, AddressOf HandleDynamicButtonMouseLeaveMap
 
             End If
 

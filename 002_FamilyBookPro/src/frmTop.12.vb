@@ -295,10 +295,10 @@ Partial Public Class frmTop
                     AddHandler arrBtnAddPic(iP).MouseMove, AddressOf Me.HandleDynamicButtonAddPicMouseMove
                     AddHandler arrBtnAddInf(iP).MouseMove, AddressOf Me.HandleDynamicButtonAddInfMouseMove
 
-                    AddHandler arrBtnInf(iP).MouseLeave, AddressOf Me.btnMEnter
-                    AddHandler arrBtnAddFam(iP).MouseLeave, AddressOf Me.btnMEnterAddFam
-                    AddHandler arrBtnAddPic(iP).MouseLeave, AddressOf Me.btnMEnterAddPic
-                    AddHandler arrBtnAddInf(iP).MouseLeave, AddressOf Me.btnMEnterAddInf
+                    AddHandler arrBtnInf(iP).MouseLeave, AddressOf Me.HandleDynamicButtonMouseLeave
+                    AddHandler arrBtnAddFam(iP).MouseLeave, AddressOf Me.HandleDynamicButtonMouseLeave
+                    AddHandler arrBtnAddPic(iP).MouseLeave, AddressOf Me.HandleDynamicButtonMouseLeave
+                    AddHandler arrBtnAddInf(iP).MouseLeave, AddressOf Me.HandleDynamicButtonMouseLeave
 
                 End With
 
@@ -358,14 +358,14 @@ Partial Public Class frmTop
 
                     End With
                     'ADD HANDELS TO ZOZ
-                    AddHandler Me.LblDateHeb.MouseClick, AddressOf Me.HandeLlblParentDate_MouseClick
-                    AddHandler Me.LblDateHeb.MouseEnter, AddressOf Me.HandeLlblParentDate_MouseEnter
-                    AddHandler Me.LblDateHeb.MouseLeave, AddressOf Me.HandeLlblParentDate_MouseLeave
+                    AddHandler Me.LblDateHeb.MouseClick, AddressOf Me.LblParentDateClick
+                    AddHandler Me.LblDateHeb.MouseEnter, AddressOf Me.LblParentDateEnter
+                    AddHandler Me.LblDateHeb.MouseLeave, AddressOf Me.LblParentDateLeave
                     AddHandler Me.LblDateHeb.MouseMove, AddressOf Me.LblParentDate_MouseUp
                     AddHandler Me.LblDateHeb.DragEnter, AddressOf Me.LblParentDate_DragDrop
 
-                    AddHandler BtnZogAddPic.MouseMove, AddressOf Me.btnMEnterZogAdd
-                    AddHandler BtnZogAddPic.MouseClick, AddressOf Me.btnMClickZogAdd
+                    AddHandler BtnZogAddPic.MouseMove, AddressOf Me.BtnZogAddPic_MouseMove
+                    AddHandler BtnZogAddPic.MouseClick, AddressOf Me.BtnZogAddPic_MouseClick
 
                 End If
 

@@ -1,5 +1,5 @@
 Imports System.Timers
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.IO
 Imports System.Security.Cryptography
 Imports System.Net.NetworkInformation
@@ -348,7 +348,7 @@ Partial Public Class frmTop
                 ' once per build.
                 AddHandler arrBtn(cntl).Click, AddressOf HandleDynamicButtonClick      'Add Handler to arrBtn
                 AddHandler arrBtn(cntl).MouseMove, AddressOf HandleDynamicButtonMouseMove    'Add Handler to MouseMove
-                AddHandler arrBtn(cntl).MouseLeave, AddressOf CursorBackToNormal
+                AddHandler arrBtn(cntl).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
 
                 AddHandler arrBtnInf(cntl).Click, AddressOf HandleDynamicButtonInfClick
                 AddHandler arrBtnInf(cntl).MouseMove, AddressOf HandleDynamicButtonInfMouseMove
@@ -361,10 +361,10 @@ Partial Public Class frmTop
                 AddHandler arrBtnAddPic(cntl).MouseMove, AddressOf HandleDynamicButtonAddPicMouseMove
                 AddHandler arrBtnAddInf(cntl).MouseMove, AddressOf HandleDynamicButtonAddInfMouseMove
 
-                AddHandler arrBtnInf(cntl).MouseLeave, AddressOf CursorBackToNormalInf
-                AddHandler arrBtnAddFam(cntl).MouseLeave, AddressOf CursorBackToNormalAddFam
-                AddHandler arrBtnAddPic(cntl).MouseLeave, AddressOf CursorBackToNormalAddPic
-                AddHandler arrBtnAddInf(cntl).MouseLeave, AddressOf CursorBackToNormalAddInf
+                AddHandler arrBtnInf(cntl).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
+                AddHandler arrBtnAddFam(cntl).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
+                AddHandler arrBtnAddPic(cntl).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
+                AddHandler arrBtnAddInf(cntl).MouseLeave, AddressOf HandleDynamicButtonMouseLeave
 
                 ' MouseMove gets two handlers. Both run, in the order added.
                 AddHandler arrPic(cntl).MouseMove, AddressOf newPictureBox_Mouseup

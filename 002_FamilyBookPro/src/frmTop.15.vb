@@ -1,6 +1,6 @@
 Imports System.Security.Permissions
 Imports System.Threading
-Imports System.Data.OleDb
+Imports OleDb
 
 Partial Public Class frmTop
     Inherits System.Windows.Forms.Form

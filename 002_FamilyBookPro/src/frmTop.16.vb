@@ -1,7 +1,7 @@
 Imports System.Management
 Imports Microsoft.Office.Interop
 
-Imports System.Data.OleDb
+Imports OleDb
 
 Partial Public Class frmTop
     Inherits System.Windows.Forms.Form

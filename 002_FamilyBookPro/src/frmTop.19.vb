@@ -1,5 +1,5 @@
 Imports System.AppDomain
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.IO
 Imports System.Threading
 Imports System.Timers
@@ -549,7 +549,7 @@ err1:
     End If
   End Sub
 
-  Private Sub txtPassword_KeyDown3(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+  Private Sub txtPassword_KeyDown3(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtPassword.KeyDown
 
     If e.KeyData = Keys.Enter Then
 

@@ -1,5 +1,5 @@
 Imports System.IO
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Security.Permissions
 Imports System.Security.Principal
 Imports System.Security

@@ -406,6 +406,14 @@ Partial Public Class frmTop
         My.Forms.loader.Close() : My.Forms.loader.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' Builds the loaded family's card again in the view just chosen.
+    ''' </summary>
+    Private Sub tmrtst_Tick()
+        LoadOrRefresh = "Load"
+        loadFamily()
+    End Sub
+
     Private Sub EditInDifferentSize()
         If SetSizeLimit = "Yes" Then
 

@@ -507,7 +507,7 @@ Partial Public Class frmTop
                         End If
                     End With
                 Next
-                For row = 0 To (TlpP(j).RowCount - 1)
+                For row As Integer = 0 To (TlpP(j).RowCount - 1)
                     With TlpP(j).RowStyles.Item(row)
                         If row = 0 Then
                             .SizeType = SizeType.Percent
@@ -582,7 +582,7 @@ Partial Public Class frmTop
                         End If
                     End With
                 Next
-                For row = 0 To (TlpP(j).RowCount - 1)
+                For row As Integer = 0 To (TlpP(j).RowCount - 1)
                     With TlpP(j).RowStyles.Item(row)
                         If row = 0 Then
                             .SizeType = SizeType.Percent

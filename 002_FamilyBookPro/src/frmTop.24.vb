@@ -2,7 +2,7 @@ Imports System
 Imports System.Drawing
 Imports System.Drawing.Bitmap
 Imports System.Drawing.Point
-Imports System.Data.OleDb
+Imports OleDb
 Imports Excel = Microsoft.Office.Interop.Excel
 Imports Microsoft.VisualBasic
 Imports Microsoft.VisualBasic.DateAndTime
@@ -716,7 +716,7 @@ Partial Public Class frmTop
     End Sub
     Private Sub SplitToMap()
         MapSplitMax = 0
-        Dim objStrToSplit As String = varaiables.StrSplitBySpace
+        Dim objStrToSplit As String = HebrewMonth.StrSplitBySpace
         Dim objSplitString As String
         Dim arrSplitString As String()
         Dim objChar As Char

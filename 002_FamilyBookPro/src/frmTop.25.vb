@@ -193,7 +193,7 @@ Partial Public Class frmTop
                 ' SplitToMap fills MapSplictStr from one line. Index 1 is the slot, 2 the family
                 ' id, 6 to 9 left, top, width and height, 10 the scale, 11 and 12 the slot range,
                 ' 13 the colour, 14 the front order, 15 the hide flag and 16 to 20 reserved.
-                varaiables.StrSplitBySpace = Str
+                HebrewMonth.StrSplitBySpace = Str
                 SplitToMap()
 
                 ' A non-numeric slot field makes CInt throw out of this handler, because the map
@@ -311,7 +311,7 @@ L0:
                     If Str Is Nothing Then Exit Do
                     If Str = "" Then GoTo L1
 
-                    varaiables.StrSplitBySpace = Str
+                    HebrewMonth.StrSplitBySpace = Str
                     SplitToMap()
 
                     n = CInt(MapSplictStr(1))

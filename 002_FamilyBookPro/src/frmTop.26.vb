@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Data.SqlClient
 Imports WMPLib
 Imports Microsoft.Win32

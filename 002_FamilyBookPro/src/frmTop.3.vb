@@ -1,5 +1,5 @@
 Imports Microsoft.Office.Interop
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Data.SqlClient
 Imports WMPLib
 Imports AxWMPLib

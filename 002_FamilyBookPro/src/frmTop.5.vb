@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Drawing.Printing
 Partial Public Class frmTop
     Inherits System.Windows.Forms.Form

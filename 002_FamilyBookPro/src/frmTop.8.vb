@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports OleDb
 
 Partial Public Class frmTop
     Inherits System.Windows.Forms.Form

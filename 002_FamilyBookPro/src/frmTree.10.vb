@@ -1,6 +1,6 @@
 Imports System.Windows.Forms.ComboBox
 Imports FamilyBookPro.varaiables
-Imports System.Data.OleDb
+Imports OleDb
 
 
 Partial Public Class frmTree

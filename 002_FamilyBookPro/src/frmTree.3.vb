@@ -1,5 +1,5 @@
 Imports FamilyBookPro.varaiables
-Imports System.Data.OleDb
+Imports OleDb
 
 
 Partial Public Class frmTree

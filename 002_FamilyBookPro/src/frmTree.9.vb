@@ -1,5 +1,5 @@
 Imports Microsoft.Win32
-Imports System.Data.OleDb
+Imports OleDb
 Imports WMPLib
 Imports System.text
 Imports Microsoft.Office.Interop

@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Imaging
 
-Imports System.Data.OleDb
+Imports OleDb
 
 Partial Module varaiables
 

@@ -1,5 +1,5 @@
 Imports System.Data
-Imports System.Data.OleDb
+Imports OleDb
 Imports Microsoft.Office.Interop
 
 Partial Module varaiables 'Stores Varibles.

@@ -1,4 +1,4 @@
-Imports System.Data.OleDb ' import ole db methods
+Imports OleDb ' import ole db methods
 Imports FamilyBookPro.varaiables
 Partial Module varaiables
     Sub CheckEventsByMonth()

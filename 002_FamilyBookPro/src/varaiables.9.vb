@@ -162,7 +162,7 @@ Partial Module varaiables
 
                 ' This builds an unpadded d/M/yyyy text such as "5/3/2020" and parses it again
                 ' before formatting.
-                Dim x_strDate = CStr(Day(DateCultureStrDate)) & "/" & CStr(Month(DateCultureStrDate)) & "/" & CStr(Year(DateCultureStrDate))
+                Dim x_strDate = CStr(DateAndTime.Day(DateCultureStrDate)) & "/" & CStr(Month(DateCultureStrDate)) & "/" & CStr(Year(DateCultureStrDate))
                 DateCultureStrDate = CDate(x_strDate)
                 DateCultureStrDateStr = DateCultureStrDate.ToString("dd/MM/yyyy", il)
             End If
@@ -174,11 +174,11 @@ Partial Module varaiables
 
             If DateStrFormatM = "sy" Then
                 Dim x_strMonth As String = CStr(Month(CDate(DateCultureStr)))
-                Dim x_strDay As String = CStr(Day(CDate(DateCultureStr)))
+                Dim x_strDay As String = CStr(DateAndTime.Day(CDate(DateCultureStr)))
                 Dim x_strYear As String = CStr(Year(CDate(DateCultureStr)))
 
                 ' "sy" rebuilds from the original DateCultureStr, not from the date parsed above.
-                Dim x_strDate = CStr(Month(CDate(DateCultureStr))) & "/" & CStr(Day(CDate(DateCultureStr))) & "/" & CStr(Year(CDate(DateCultureStr)))
+                Dim x_strDate = CStr(Month(CDate(DateCultureStr))) & "/" & CStr(DateAndTime.Day(CDate(DateCultureStr))) & "/" & CStr(Year(CDate(DateCultureStr)))
                 DateCultureStrDate = CDate(x_strDate)
                 DateCultureStrDateStr = DateCultureStrDate.ToString("MM/dd/yyyy", il)
             End If

@@ -16,15 +16,16 @@ Module varaiables
     Public cmdUpdate As New OleDb.OleDbCommand
     Public cmdDelete As New OleDb.OleDbCommand
 
-    Public con As New System.Data.OleDb.OleDbConnection 'Data base conection
+    Public con As New OleDb.OleDbConnection 'Data base conection
     Public ds As New DataSet 'memory database
-    Public da As New System.Data.OleDb.OleDbDataAdapter
+    Public da As New OleDb.OleDbDataAdapter
 
     Public IniPathNew As String 'path ini file
 
     Public sql As String 'sql command for query
     Public incDec As Integer
     Public MaxRows As Integer 'max amount of row to return
+    Public Const MaxFamilyButtonLocation As Integer = 24 'highest family card button slot (children 1-20, parents and linked 21-24)
     Public sqlStr As String
     Public LoadOrRefresh As String
     Public aLangTemp As String
@@ -159,8 +160,8 @@ Module varaiables
 
     Public aLang As String
     Public aLangRtl As Boolean
-    Public HebrewInput As System.Windows.Forms.InputLanguage
-    Public EnglishInput As System.Windows.Forms.InputLanguage
+    Public HebrewInput As System.Windows.Forms.InputLanguage = InputLanguage.DefaultInputLanguage 'the default layout until a Hebrew one is found
+    Public EnglishInput As System.Windows.Forms.InputLanguage = InputLanguage.DefaultInputLanguage
     Public loadedFamId As Integer
     Public ivid As Integer
     Public VidSec As Integer
@@ -544,16 +545,7 @@ Module varaiables
     Public HdCrypkey, DateCrypkey, LicCrypkey As String
     Public HDSerialCryp, DateCryp As String
 
-    Public StrSplictStr(4) As String
     Public StrHebrewDateString As String
-    Public StrRemoveNonWordCharacters As String
-    Public StrSplitBySpace As String
-    Public StrSplitMax As Integer
-    Public ChangeStrToNumber As String
-    Public StrHebrewMonthStr As String
-    Public StrHebrewMonthNum As String
-    Public LetterNumSum As Integer
-    Public FullHeberewDateNumber As String
 
     Public DatePartSearch As String
     Public DateD As String

@@ -1,0 +1,54 @@
+Imports System.Reflection
+Imports FamilyBookPro
+
+''' <summary>
+''' What the tests share: a fresh copy of the built database in a temporary folder, with the
+''' program's paths and connection pointed at it as frmFirst's LoadPaths and Loader set them, and
+''' a way to run a form's private handlers as its events would.
+''' </summary>
+Friend Module TestDb
+
+    ''' <summary>Copies the build's FBFiles into a new temporary folder and returns that FBFiles.</summary>
+    Friend Function FreshDatabase() As String
+        Dim source As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "FBFiles")
+        Dim target As String = Path.Combine(Path.GetTempPath(), "FamilyBookTest", Guid.NewGuid().ToString("N"), "FBFiles")
+        For Each folder As String In Directory.GetDirectories(source, "*", SearchOption.AllDirectories)
+            Directory.CreateDirectory(target & folder.Substring(source.Length))
+        Next
+        Directory.CreateDirectory(target)
+        For Each file As String In Directory.GetFiles(source, "*", SearchOption.AllDirectories)
+            IO.File.Copy(file, target & file.Substring(source.Length))
+        Next
+        If con.State = ConnectionState.Open Then con.Close()
+        AppPath = TestContext.CurrentContext.TestDirectory
+        FBFileLocation = target
+        Invoke(New frmFirst, "setAllPath")
+        DbSource = "Data Source=" & FBFileLocation & "\FamilyBookDataBase.mdb; Jet OLEDB:Database Password=x;"
+        con.ConnectionString = DbProvider & DbSource
+        Return target
+    End Function
+
+    ''' <summary>Runs one SQL statement on the test database and returns the first column of the first row.</summary>
+    Friend Function Scalar(ByVal sqlText As String) As Object
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(FBFileLocation, "FamilyBookDataBase.mdb"))
+            c.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sqlText, c)
+                Return cmd.ExecuteScalar()
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Calls a member of a form or module by name, private ones included.</summary>
+    Friend Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
+        Dim t As Type = If(TypeOf target Is Type, DirectCast(target, Type), target.GetType())
+        Dim flags As BindingFlags = BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance Or BindingFlags.Static
+        Dim m As MethodInfo = t.GetMethod(name, flags, Nothing, Type.GetTypeArray(args), Nothing)
+        If m Is Nothing Then m = t.GetMethod(name, flags)
+        Return m.Invoke(If(TypeOf target Is Type, Nothing, target), args)
+    End Function
+
+    ''' <summary>Reads a field of a form, private ones included.</summary>
+    Friend Function Field(ByVal target As Object, ByVal name As String) As Object
+        Return target.GetType().GetField(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
+    End Function
+End Module
