@@ -293,7 +293,8 @@ Partial Public Class frmTop
         fnt = txtPassword.Font
         ' This Font constructor takes the size in points and the regular style, so only the family
         ' name and size carry over from the old font.
-        txtPassword.Font = New Font(fnt.Name, fnt.SizeInPoints * a)
+        ' An empty box measures 0 high, which would give an endless size: the font then stays.
+        If sz.Height > 0 Then txtPassword.Font = New Font(fnt.Name, fnt.SizeInPoints * a)
     End Sub
     Private Sub BlockToViewOnly()
         Me.BtnLicense.Visible = False
