@@ -8,6 +8,7 @@ Module GetNumberOfLetter
         For intLn = 1 To Len(HebrewMonth.ChangeStrToNumber)
             ' Mid is 1-based, so this takes the single character at position intLn.
             Dim letter As String = Mid(HebrewMonth.ChangeStrToNumber, intLn, 1)
+            intLetterNumOfWord = 0
             ' Units, tens and hundreds follow alphabet order: י is 10, כ is 20, ק is 100.
             If letter = "א" Then
                 intLetterNumOfWord = 1
@@ -29,21 +30,21 @@ Module GetNumberOfLetter
                 intLetterNumOfWord = 9
             ElseIf letter = "י" Then
                 intLetterNumOfWord = 10
-            ElseIf letter = "כ" Then
+            ElseIf letter = "כ" Or letter = "ך" Then
                 intLetterNumOfWord = 20
             ElseIf letter = "ל" Then
                 intLetterNumOfWord = 30
-            ElseIf letter = "מ" Then
+            ElseIf letter = "מ" Or letter = "ם" Then
                 intLetterNumOfWord = 40
-            ElseIf letter = "נ" Then
+            ElseIf letter = "נ" Or letter = "ן" Then
                 intLetterNumOfWord = 50
             ElseIf letter = "ס" Then
                 intLetterNumOfWord = 60
             ElseIf letter = "ע" Then
                 intLetterNumOfWord = 70
-            ElseIf letter = "פ" Then
+            ElseIf letter = "פ" Or letter = "ף" Then
                 intLetterNumOfWord = 80
-            ElseIf letter = "צ" Then
+            ElseIf letter = "צ" Or letter = "ץ" Then
                 intLetterNumOfWord = 90
             ElseIf letter = "ק" Then
                 intLetterNumOfWord = 100

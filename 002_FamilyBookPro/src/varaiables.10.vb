@@ -14,12 +14,12 @@ Partial Module varaiables
         End If
         Dim dayPart, monthPart, yearPart As String
         If DateStrFormatM = "m" Or DateStrFormatM = "my" Then
-            monthPart = Mid(CheckDatesWith00DateOnTxt, 1, 2)
-            dayPart = Mid(CheckDatesWith00DateOnTxt, 4, 2)
-        End If
-        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then
             dayPart = Mid(CheckDatesWith00DateOnTxt, 1, 2)
             monthPart = Mid(CheckDatesWith00DateOnTxt, 4, 2)
+        End If
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then
+            monthPart = Mid(CheckDatesWith00DateOnTxt, 1, 2)
+            dayPart = Mid(CheckDatesWith00DateOnTxt, 4, 2)
         End If
         yearPart = Mid(CheckDatesWith00DateOnTxt, 7, 4)
 
@@ -35,8 +35,8 @@ Partial Module varaiables
                 u_StrDSizeS = "4"
                 CheckDatesWith00DateNeedUpdate = True
             End If
-            If monthPart = "00" And Not dayPart = "00" And Not Mid(CheckDatesWith00DateOnTxt, 4, 7) = CheckDatesWith00DateOnStr Then
-                DateCultureStrDate = "11/" & dayPart & " / " & yearPart
+            If dayPart = "00" And Not monthPart = "00" And Not Mid(CheckDatesWith00DateOnTxt, 4, 7) = CheckDatesWith00DateOnStr Then
+                DateCultureStrDate = New Date(yearPart, monthPart, 11)
                 u_StrDSizeS = "6"
                 CheckDatesWith00DateNeedUpdate = True
             End If

@@ -50,6 +50,7 @@ Partial Module varaiables
                 DateHebDay = Mid(myString, 1, startOf - 1)
                 DateHebMonth = Mid(myString, startOf + 2, endOf - startOf - 2)
                 DateHebYear = Mid(myString, endOf + 1, MyLenStr - endOf)
+                NumOfFunction = 3
 
                 If StrSplitMax = 3 And StrSplictStr(2) = "אדר א" Or StrSplictStr(2) = "אדר ב" Then
 
@@ -107,12 +108,10 @@ Partial Module varaiables
             ' Gematria drops the thousands, so 5000 is added back. Example: תשפד gives 400 + 300 +
             ' 80 + 4 = 784, which becomes 5784.
             year1 = Gematria(DateHebYear) + 5000
-            ' HebrewCalendar numbers months from תשרי as 1, and a leap year has 13 months. Here
-            ' every month is shifted up by one in a leap year. In a common year, months before אדר
-            ' are shifted up by one, while אדר and later months pass through unchanged. For
-            ' example, ניסן (7) becomes month 8 in a leap year and stays 7 in a common year. All
-            ' three אדר spellings map to 6, so none of them is told apart here.
-            If cal.IsLeapYear(year1) Then
+            ' HebrewCalendar numbers months from תשרי as 1, and a leap year has 13 months: there
+            ' אדר א' (and plain אדר) stays 6, while אדר ב' and later months are shifted up by one.
+            ' For example, ניסן (7) becomes month 8 in a leap year and stays 7 in a common year.
+            If cal.IsLeapYear(year1) And (NumMonth > 6 Or DateHebMonth = "אדר ב'") Then
                 MyDateHeb = New Date(year1, NumMonth + 1, date1, New System.Globalization.HebrewCalendar)
             Else
                 If NumMonth = 6 Then
@@ -121,7 +120,7 @@ Partial Module varaiables
                     If NumMonth > 6 Then
                         MyDateHeb = New Date(year1, NumMonth, date1, New System.Globalization.HebrewCalendar)
                     Else
-                        MyDateHeb = New Date(year1, NumMonth + 1, date1, New System.Globalization.HebrewCalendar)
+                        MyDateHeb = New Date(year1, NumMonth, date1, New System.Globalization.HebrewCalendar)
 
                     End If
                 End If

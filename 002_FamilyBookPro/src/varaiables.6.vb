@@ -158,6 +158,7 @@ Partial Module varaiables 'Stores Varibles.
         ' Pads to two digits, so 5 gives "05". A sum above 99 makes the field wider and breaks the
         ' fixed layout.
         HebDaya1 = Format(LetterNumSum, "00") 'Add two digtes day
+        LetterNumSum = 0
 
         ' Four tokens means the month is two words. The letter א or ב in the third token picks
         ' code 106 or 206. Any other letter leaves "000".
@@ -242,7 +243,7 @@ Partial Module varaiables 'Stores Varibles.
             GetNumberOfLetter.main()
             HebYear1 = Format(LetterNumSum, "0000")
         Else
-            StrHebrewMonthStr = StrSplictStr(1)
+            StrHebrewMonthStr = "ב" & StrSplictStr(1)
             HebrewMonth.main()
             HebMonth2 = StrHebrewMonthNum
             ChangeStrToNumber = StrSplictStr(2)

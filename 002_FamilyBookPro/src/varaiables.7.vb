@@ -37,7 +37,7 @@ Partial Module varaiables
         MaxRows = ds.Tables("users").Rows.Count
         Dim m As Integer
         Dim i As Integer
-        For m = 1 To MaxRows - 1
+        For m = 0 To MaxRows - 1
             ' A value of 1 in column 23 skips both birth events, the Gregorian one here and the
             ' Hebrew one at the second check below. The memorial dates are still examined.
             If ds.Tables("users").Rows(m).Item(23) = 1 Then
@@ -358,7 +358,7 @@ Partial Module varaiables
         da = New OleDb.OleDbDataAdapter(sql, con)
         da.Fill(ds, "family")
         MaxRows = ds.Tables("family").Rows.Count
-        For m = 1 To MaxRows - 1
+        For m = 0 To MaxRows - 1
             ' Together with the check at 327, the Gregorian anniversary is recorded only when
             ' column 17 is exactly 0. Both paths still reach the Hebrew anniversary at 88220.
             If ds.Tables("family").Rows(m).Item(17) > 0 Then
@@ -406,14 +406,14 @@ Partial Module varaiables
             If ds.Tables("family").Rows(m).Item(7).ToString = "" Then
                 GoTo 88210
             End If
-            ' Family Hebrew dates are seven characters, unlike the nine-character blocks of column
-            ' 19 in tbl_user; checkD comes from characters 4–7.
-            If ds.Tables("family").Rows(m).Item(7) = "0000000" Then
+            ' Family Hebrew dates are nine characters, like the blocks of column 19 in tbl_user;
+            ' checkD comes from characters 6–9.
+            If ds.Tables("family").Rows(m).Item(7) = "000000000" Then
                 GoTo 88210
             End If
 
 
-            checkD = Mid(ds.Tables("family").Rows(m).Item(7), 4, 2) & Mid(ds.Tables("family").Rows(m).Item(7), 6, 2)
+            checkD = Mid(ds.Tables("family").Rows(m).Item(7), 6, 2) & Mid(ds.Tables("family").Rows(m).Item(7), 8, 2)
             ' Both bounds are exclusive here, so an anniversary falling exactly on StartD or EndD
             ' is left out.
             If checkD <= StartD Or checkD >= EndD Then : GoTo 88210
