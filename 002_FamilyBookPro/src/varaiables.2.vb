@@ -177,10 +177,10 @@ Partial Module varaiables
 
 
         '--------------------------------------------------------------
-        DayTime = MyCalendar.GetDayOfMonth(MyDateHeb)
+        DayTime = Format(MyCalendar.GetDayOfMonth(MyDateHeb), "00")
         ' The Gregorian month goes to a Hebrew name and then back to two digits, so MonthText is
-        ' always "01" to "12". DayTime and YearText are not padded. For example, 5 March 2024
-        ' gives "03/5/2024" in the "s" format.
+        ' always "01" to "12", and DayTime is padded to two digits to fit the date boxes' mask
+        ' 00/00/0000. For example, 5 March 2024 gives "03/05/2024" in the "s" format.
         MonthText = (MonthOfYear(MyCalendar.GetMonth(MyDateHeb) - 1))
         YearText = MyCalendar.GetYear(MyDateHeb)
 

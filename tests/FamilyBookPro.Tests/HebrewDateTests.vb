@@ -42,7 +42,7 @@ Public Class HebrewDateTests
     <Test>
     Public Sub PersonFormConvertsBirthBothWays()
         Dim f As New FrmUserInf
-        For Each d As Date In {#9/16/2023#, #1/25/2023#, #2/23/2024#, #3/24/2024#, #4/23/2024#, #10/16/2022#}
+        For Each d As Date In {#9/16/2023#, #1/25/2023#, #2/23/2024#, #3/24/2024#, #4/23/2024#, #10/6/2022#}
             f.lblDate.Text = d.ToString("dd\/MM\/yyyy")
             TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
             Assert.AreEqual(Expected(d), Number(f.lblDateHeb.Text), f.lblDateHeb.Text)
@@ -67,11 +67,27 @@ Public Class HebrewDateTests
     <Test>
     Public Sub HebrewTextAsTypedConvertsAndNumbers()
         ' Final letters and the Hebrew gershayim sign, as a user types them.
-        Assert.AreEqual("2/05/1960", HtoG("ה' באייר תש״ך"))
+        Assert.AreEqual("02/05/1960", HtoG("ה' באייר תש״ך"))
         Assert.AreEqual(Expected(#5/2/1960#), Number("ה' באייר תש״ך"))
         Assert.AreEqual("074100101", Number("א בתשרי תשמ״א"))
         ' Month and year alone.
         Assert.AreEqual("00/04/2024", HtoG("ניסן תשפ""ד"))
+    End Sub
+
+    <Test>
+    Public Sub CardShowsHebrewDateInEachFormat()
+        Dim top As New frmTop
+        DateTextGandH = "23/04/1960" : DateGtoHFunction() : m_StrUsersHebDate(1) = DateTextGandH
+        DateTextGandH = "24/03/2024" : DateGtoHFunction() : m_StrUsersHebEDate(1) = DateTextGandH
+        Dim shown As New List(Of String)
+        For format As Integer = 3 To 5
+            GetType(frmTop).GetField("iUser", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(top, 1)
+            GetType(frmTop).GetField("DateFormatIndex", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(top, format)
+            TestDb.Invoke(top, "DateFormatIndexSet")
+            shown.Add(CStr(TestDb.Field(top, "m_StrUsersDateFormat")))
+        Next
+        Assert.AreEqual({"כ""ו בניסן תש""כ", "תש""כ", "תשפ""ד - תש""כ"}, shown.ToArray())
+        Assert.AreEqual("י""ד באדר ב' תשפ""ד", m_StrUsersHebEDate(1))
     End Sub
 
     <Test>
