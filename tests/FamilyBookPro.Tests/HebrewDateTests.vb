@@ -42,13 +42,18 @@ Public Class HebrewDateTests
     <Test>
     Public Sub PersonFormConvertsBirthBothWays()
         Dim f As New FrmUserInf
-        For Each d As Date In {#9/16/2023#, #1/25/2023#, #2/23/2024#, #3/24/2024#, #4/23/2024#, #10/6/2022#}
-            f.lblDate.Text = d.ToString("dd\/MM\/yyyy")
-            TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
-            Assert.AreEqual(Expected(d), Number(f.lblDateHeb.Text), f.lblDateHeb.Text)
-            f.lblDate.Text = ""
-            TestDb.Invoke(f, "BtnConvertHtoG_Click", f, EventArgs.Empty)
-            Assert.AreEqual(d.ToString("dd\/MM\/yyyy"), f.lblDate.Text, f.lblDateHeb.Text)
+        For Each culture As String In {"he-IL", "en-US"}
+            Thread.CurrentThread.CurrentCulture = New CultureInfo(culture)
+            GetSystemDateFormat()
+            Dim shape As String = If(DateStrFormatM = "s", "MM\/dd\/yyyy", "dd\/MM\/yyyy")
+            For Each d As Date In {#9/16/2023#, #1/25/2023#, #2/23/2024#, #3/24/2024#, #4/23/2024#, #10/6/2022#}
+                f.lblDate.Text = d.ToString(shape)
+                TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
+                Assert.AreEqual(Expected(d), Number(f.lblDateHeb.Text), f.lblDateHeb.Text)
+                f.lblDate.Text = ""
+                TestDb.Invoke(f, "BtnConvertHtoG_Click", f, EventArgs.Empty)
+                Assert.AreEqual(d.ToString(shape), f.lblDate.Text, culture)
+            Next
         Next
     End Sub
 
