@@ -53,9 +53,11 @@ Public Class StartupTests
         Return shown
     End Function
 
-    <Test>
-    Public Sub FirstStartAsksTheLanguageAndOpensTheLogin()
+    <TestCase("he-IL"), TestCase("en-US")>
+    Public Sub FirstStartAsksTheLanguageAndOpensTheLogin(ByVal culture As String)
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo(culture)
         Dim top As frmTop = StartProgram()
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("he-IL")
         Assert.IsNotNull(top, "the main window did not open")
         Assert.AreEqual("Eng", aLang)
         Assert.AreEqual("Eng", TestDb.Scalar("SELECT var1 FROM tbl_sys WHERE sysName = 'Lang'"))
