@@ -83,9 +83,9 @@ Partial Public Class frm20Pics
         Me.LoadUserDefPic()
         Me.PictureBox1Show()
 
-        ' pic20SetCount starts at 1, so Forward is enabled only when pic20SetMaxCount is 1 or
+        ' pic20SetCount starts at 1, so Forward is enabled only when pic20SetMaxCount is 2 or
         ' more.
-        If pic20SetCount >= pic20SetMaxCount + 1 Then
+        If pic20SetCount >= pic20SetMaxCount Then
             BtnForward.Enabled = False
         Else
             BtnForward.Enabled = True
@@ -153,13 +153,13 @@ Partial Public Class frm20Pics
         getAllSubjects()
     End Sub
     ''' <summary>
-    ''' Looks up the subject text for SubNumCheck in entries 1 to maxSubject and leaves it in
+    ''' Looks up the subject text for SubNumCheck in entries 0 to maxSubject - 1 and leaves it in
     ''' SubTextCheck. When nothing matches, SubTextCheck keeps whatever the previous lookup left
     ''' there. When several entries match, the last one wins.
     ''' </summary>
     Private Sub findSubjectNumToText()
         Dim sCount As Integer
-        For sCount = 1 To maxSubject
+        For sCount = 0 To maxSubject - 1
             If subjectNum(sCount) = SubNumCheck Then
                 SubTextCheck = subjectText(sCount)
             End If
@@ -171,7 +171,7 @@ Partial Public Class frm20Pics
     ''' </summary>
     Private Sub findSubjectTextToNum()
         Dim sCount As Integer
-        For sCount = 1 To maxSubject
+        For sCount = 0 To maxSubject - 1
             If subjectText(sCount) = SubTextCheck Then
                 SubNumCheck = subjectNum(sCount)
             End If
@@ -186,10 +186,6 @@ Partial Public Class frm20Pics
         da = New OleDb.OleDbDataAdapter(sql, con)
         da.Fill(ds, "pictures")
         Fam20MaxPic = ds.Tables("pictures").Rows.Count
-        ' Fam20MaxPic / 20 is a Double that is rounded to Integer on assignment, with banker's
-        ' rounding: 25 rows give 1, 30 give 2, and 50 give 2. The count includes rows whose files
-        ' are missing.
-        If Fam20MaxPic <= 20 Then pic20SetMaxCount = 0 Else pic20SetMaxCount = Fam20MaxPic / 20
         'end of pic set count can increase and decrease
 
         Dim fCount As Integer
@@ -262,6 +258,7 @@ Partial Public Class frm20Pics
         Next
         ' After missing files are subtracted, Fam20MaxPic equals the number of filled slots.
         Fam20MaxPic = Fam20MaxPic - Fam20MaxPicTemp
+        pic20SetMaxCount = Math.Ceiling(Fam20MaxPic / 20)
         If con.State = ConnectionState.Open Then con.Close()
 
     End Sub
@@ -357,9 +354,9 @@ Partial Public Class frm20Pics
 
             For fIncheckNumber = 1 To 22
 
-                ' Slots above m_StrChildNum + 1 and below 21 are skipped, and slots 21 and 22 are
-                ' always read. With m_StrChildNum = 3, slots 1 to 4, 21 and 22 are queried.
-                If fIncheckNumber > m_StrChildNum + 1 And fIncheckNumber < 21 Then
+                ' Slots above m_StrChildNum and below 21 are skipped, and slots 21 and 22 are
+                ' always read. With m_StrChildNum = 3, slots 1 to 3, 21 and 22 are queried.
+                If fIncheckNumber > m_StrChildNum And fIncheckNumber < 21 Then
                 Else
 
                     tempFam20MaxPic = m_StrUsersId(fIncheckNumber)
@@ -424,7 +421,7 @@ Partial Public Class frm20Pics
                                 fIncheckExist += 1
                             End If
                         Next
-                        Fam20MaxPic += fIncheckExist 'MaxPicTemp מספר התמונות הכולל שקיימות ולא קיימות 
+                        Fam20MaxPic += fInCount 'MaxPicTemp מספר התמונות הכולל שקיימות ולא קיימות 
                     End If
                 End If
             Next fIncheckNumber
@@ -489,7 +486,7 @@ Partial Public Class frm20Pics
 
             'end of load the pictures for the users as well as 
 
-            Fam20MaxPic += fIncheckExist 'MaxPicTemp מספר התמונות הכולל שקיימות ולא קיימות 
+            Fam20MaxPic += fInCount 'MaxPicTemp מספר התמונות הכולל שקיימות ולא קיימות 
         End If
 
         ' Rounds up to whole sets of twenty: 40 pictures give 2, 41 give 3, and 0 gives 0.

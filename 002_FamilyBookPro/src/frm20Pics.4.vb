@@ -33,14 +33,17 @@ Partial Public Class frm20Pics
             picperiod(c + 1) = ds.Tables("pictures").Rows(c).Item(11).ToString
             userage(c + 1) = ds.Tables("pictures").Rows(c).Item(12).ToString
             SubNumCheck = ds.Tables("pictures").Rows(c).Item(19).ToString
+            userSubject1Num(c + 1) = SubNumCheck
             ' The subject number goes in through SubNumCheck and the text comes back in
             ' SubTextCheck, so each field must be set right before the call and read right after.
             findSubjectNumToText()
             userSubject1(c + 1) = SubTextCheck
             SubNumCheck = ds.Tables("pictures").Rows(c).Item(20).ToString
+            userSubject2Num(c + 1) = SubNumCheck
             findSubjectNumToText()
             userSubject2(c + 1) = SubTextCheck
             SubNumCheck = ds.Tables("pictures").Rows(c).Item(21).ToString
+            userSubject3Num(c + 1) = SubNumCheck
             findSubjectNumToText()
             userSubject3(c + 1) = SubTextCheck
             ' LoadUserDefPic runs once for each row flagged "1"; with several flagged rows the
@@ -418,7 +421,8 @@ Partial Public Class frm20Pics
         Dim Rows, Columns As Integer
         Dim pic As PictureBox
         pic = PictureBox1
-        pic.ImageLocation = findIfPicExistStr
+        ' Mono's PictureBox cannot start a second load of the same file while the first runs.
+        If pic.ImageLocation <> findIfPicExistStr Then pic.ImageLocation = findIfPicExistStr
         ' The size is read after docking so it reflects the whole area the box fills.
         pic.Dock = DockStyle.Fill
         Rows = pic.Height

@@ -198,12 +198,13 @@ Partial Public Class frm20Pics
     Private Sub updateFrm20PicInfo()
         Dim ix As Integer
 
-        ' Index 0 is never touched. After the loop only iPicNum holds 1, whatever the state of
-        ' ChkPicDef.
-        For ix = 1 To Fam20MaxPic
-            defpic(ix) = "0"
-        Next
-        defpic(iPicNum) = "1"
+        ' Index 0 is never touched. A checked ChkPicDef leaves only iPicNum holding 1.
+        If ChkPicDef.Checked Then
+            For ix = 1 To Fam20MaxPic
+                defpic(ix) = "0"
+            Next
+        End If
+        defpic(iPicNum) = IIf(ChkPicDef.Checked, "1", "0")
         pictitle(iPicNum) = TxtPicTitle.Text
         picdescribe(iPicNum) = TxtPicDescribe.Text
         ' The text "11/11/1111" is stored as an empty date in the cache.

@@ -34,6 +34,11 @@ Public Class frmAddPics
             ' instead of the partial text.
             p_StrPicDate = "11/11/1111"
         End If
+        CheckDatesWith00DateOnStr = p_StrPicDate
+        CheckDatesWith00DateOnTxt = txtPicDate.Text
+        CheckDatesWith00()
+        p_StrDSize = u_StrDSizeS
+        If CheckDatesWith00DateNeedUpdate = True Then p_StrPicDate = DateCultureStrDate
 
         'if Age = 0 or Empty
         If txtPicAge.Text = "" Then
@@ -206,7 +211,7 @@ Public Class frmAddPics
         TxtFileName.Text = a_StrPicNameSetAll
         txtTitle.Text = a_StrPicTitle
         txtDescribe.Text = a_StrPicDescribe
-        txtPicDate.Text = a_StrPicDate
+        txtPicDate.Text = If(a_StrPicDate, "")
         txtPicAge.Text = a_StrPicAge
         txtPicHebDate.Text = a_StrPicPeriod
         CmbCategory1.Text = a_StrPicCategory1

@@ -111,8 +111,8 @@ Partial Public Class frmEditPic
 
     ''' <summary>
     ''' Rewrites the shown date (cell 11) to the precision code in cell 19. The day/month/year
-    ''' string comes from cell 12 through DateCulture. With "25/12/1990", code 1 shows "00/00/1990",
-    ''' code 2 shows "00/12/1990" and code 9 shows the full date.
+    ''' string comes from cell 12 through DateCulture. With "25/12/1990", code 4 shows "00/00/1990",
+    ''' code 6 shows "00/12/1990" and code 8 shows the full date.
     ''' </summary>
     Private Sub shortPicDtg()
         Dim DateCulShort, NumUserID As String
@@ -132,15 +132,15 @@ Partial Public Class frmEditPic
                 If DateCulShort = "11/11/1111" Then
                     .Rows(I).Cells(11).Value = ""
                 Else
-                    If NumUserID = "1" Then
+                    If NumUserID = "4" Then
                         ' Mid assumes a fixed 10-character dd/MM/yyyy layout; characters 7 to 10
                         ' are the year.
                         .Rows(I).Cells(11).Value = "00/00/" & Mid(DateCulShort, 7, 4)
                     End If
-                    If NumUserID = "2" Then
+                    If NumUserID = "6" Then
                         .Rows(I).Cells(11).Value = "00/" & Mid(DateCulShort, 4, 7)
                     End If
-                    If NumUserID = "9" Then
+                    If NumUserID = "8" Then
                         .Rows(I).Cells(11).Value = DateCulShort
                     End If
                 End If
@@ -206,7 +206,7 @@ Partial Public Class frmEditPic
                 txtFind.Text = "Start Writing Picture Name Here"
                 lblFind.Text = "Serach By Picture Name"
             End If
-            dtg.Columns(1).DefaultCellStyle.BackColor = Color.LightGray
+            dtg.Columns(2).DefaultCellStyle.BackColor = Color.LightGray
         End If
         If userString = "pictitle" Then
             If aLang = "Heb" Then
@@ -217,7 +217,7 @@ Partial Public Class frmEditPic
                 txtFind.Text = "Start Writing Picture Title Here"
                 lblFind.Text = "Serach by Picture Title"
             End If
-            dtg.Columns(8).DefaultCellStyle.BackColor = Color.LightGray
+            dtg.Columns(9).DefaultCellStyle.BackColor = Color.LightGray
         End If
         If userString = "picdescribe" Then
             If aLang = "Heb" Then
@@ -228,7 +228,7 @@ Partial Public Class frmEditPic
                 txtFind.Text = "Start Writing Picture Description Here"
                 lblFind.Text = "Serach by Picture Description"
             End If
-            dtg.Columns(9).DefaultCellStyle.BackColor = Color.LightGray
+            dtg.Columns(10).DefaultCellStyle.BackColor = Color.LightGray
         End If
         If userString = "picdate" Then
             If aLang = "Heb" Then
@@ -250,7 +250,7 @@ Partial Public Class frmEditPic
                 txtFind.Text = "Start Writing Picture Period Here"
                 lblFind.Text = "Serach by Picture Period"
             End If
-            dtg.Columns(12).DefaultCellStyle.BackColor = Color.LightGray
+            dtg.Columns(14).DefaultCellStyle.BackColor = Color.LightGray
         End If
         If userString = "userage" Then
             If aLang = "Heb" Then
@@ -261,7 +261,7 @@ Partial Public Class frmEditPic
                 txtFind.Text = "Start Writing Picture Age Here"
                 lblFind.Text = "Serach by Age"
             End If
-            dtg.Columns(13).DefaultCellStyle.BackColor = Color.LightGray
+            dtg.Columns(15).DefaultCellStyle.BackColor = Color.LightGray
         End If
         TxtFindSetDef = True
         txtFind.SelectAll()

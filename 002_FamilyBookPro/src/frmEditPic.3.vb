@@ -28,6 +28,8 @@ Partial Public Class frmEditPic
         ' ColumnCount creates columns 0 to 18. The check box inserted below shifts them to 1 to
         ' 19, so every index from c = 2 on refers to the shifted positions, and c = 19 exists only
         ' after that insert.
+        ' Hidden columns get the minimum width of 5, which Windows also gives a width of 0 and
+        ' below which Mono throws.
         d.ColumnCount = 19
         d.DataSource = ds.Tables("pictures")
 
@@ -68,7 +70,7 @@ Partial Public Class frmEditPic
         If aLang = "Heb" Then d.Columns(c).HeaderText = "שם מקורי"
         If aLang = "Eng" Then d.Columns(c).HeaderText = "RealPicName"
         d.Columns(c).DataPropertyName = "realpicname"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -77,7 +79,7 @@ Partial Public Class frmEditPic
         If aLang = "Heb" Then d.Columns(c).HeaderText = "גודל תמונה"
         If aLang = "Eng" Then d.Columns(c).HeaderText = "Picture Size"
         d.Columns(c).DataPropertyName = "picsize"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -85,7 +87,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "FamId"
         d.Columns(c).HeaderText = "FamId"
         d.Columns(c).DataPropertyName = "famid"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -93,7 +95,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "ZogId"
         d.Columns(c).HeaderText = "ZogId"
         d.Columns(c).DataPropertyName = "zogid"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -101,7 +103,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "UserId"
         d.Columns(c).HeaderText = "UserId"
         d.Columns(c).DataPropertyName = "userid"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -109,7 +111,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "DefPic"
         d.Columns(c).HeaderText = "DefPic"
         d.Columns(c).DataPropertyName = "defpic"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -145,7 +147,7 @@ Partial Public Class frmEditPic
         If aLang = "Heb" Then d.Columns(c).HeaderText = "תאריך"
         If aLang = "Eng" Then d.Columns(c).HeaderText = "Date"
         d.Columns(c).DataPropertyName = "picdate"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -154,7 +156,7 @@ Partial Public Class frmEditPic
         If aLang = "Heb" Then d.Columns(c).HeaderText = "תאריך"
         If aLang = "Eng" Then d.Columns(c).HeaderText = "Date"
         d.Columns(c).DataPropertyName = "PicDateStr"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -181,7 +183,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "Category1"
         d.Columns(c).HeaderText = "Category1"
         d.Columns(c).DataPropertyName = "var1"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -189,7 +191,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "Category2"
         d.Columns(c).HeaderText = "Category2"
         d.Columns(c).DataPropertyName = "var2"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -197,7 +199,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "Category3"
         d.Columns(c).HeaderText = "Category3"
         d.Columns(c).DataPropertyName = "var3"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -206,7 +208,7 @@ Partial Public Class frmEditPic
         d.Columns(c).Name = "str1"
         d.Columns(c).HeaderText = "str1"
         d.Columns(c).DataPropertyName = "str1"
-        d.Columns(c).Width = 0
+        d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
 
@@ -721,6 +723,7 @@ Partial Public Class frmEditPic
         ' EditPicForm value leaves the rows as they were.
         If EditPicForm = "User" Then GetPicsToEditUser() ' Update the pics info
         If EditPicForm = "Family" Then GetPicsToEditFamily() ' Update the pics info
+        If EditPicForm = "Zog" Then GetPicsToEditZog() ' Update the pics info
 
         ' DoEvents lets the refilled grid lay out before it is scrolled back to row iPic below.
         Application.DoEvents()

@@ -74,7 +74,8 @@ Partial Public Class frmEditPic
         Dim i As Integer = 1
         ' Grid column 0 is the check box, so each table column k sits at grid column k+1; the
         ' offset i = 1 applies that shift throughout. Cells(1) is the picture id, the same cell
-        ' BtnDelSure_Click reads.
+        ' BtnDelSure_Click reads. From the period on, the extra date columns PicDateX (11) and
+        ' PicDateStr (13) shift the cells by one more.
         PicEditId = dtg.Rows(iPic).Cells(0 + i).Value
 
         LblPicNameText.Text = dtg.Rows(iPic).Cells(1 + i).Value
@@ -98,16 +99,16 @@ Partial Public Class frmEditPic
 
         End If
         If LockPeriod = False Then
-            TxtPicPeriod.Text = dtg.Rows(iPic).Cells(12 + i).Value
+            TxtPicPeriod.Text = dtg.Rows(iPic).Cells(13 + i).Value
         End If
         If LockAge = False Then
 
             ' An age of "0" means no age and is shown blank.
-            If dtg.Rows(iPic).Cells(13 + i).Value = "0" Then
+            If dtg.Rows(iPic).Cells(14 + i).Value = "0" Then
                 TxtPicAge.Text = ""
 
             Else
-                TxtPicAge.Text = dtg.Rows(iPic).Cells(13 + i).Value
+                TxtPicAge.Text = dtg.Rows(iPic).Cells(14 + i).Value
 
 
             End If
@@ -116,19 +117,19 @@ Partial Public Class frmEditPic
         If LockSubject1 = False Then
             ' SubNumCheck and SubTextCheck are shared in/out fields, so each lookup must be read
             ' into userSubjectN before the next lookup starts.
-            SubNumCheck = dtg.Rows(iPic).Cells(14 + i).Value
+            SubNumCheck = dtg.Rows(iPic).Cells(15 + i).Value
             findSubjectNumToText()
             userSubject1 = SubTextCheck
             CmbCategory1.Text = userSubject1
         End If
         If LockSubject2 = False Then
-            SubNumCheck = dtg.Rows(iPic).Cells(15 + i).Value
+            SubNumCheck = dtg.Rows(iPic).Cells(16 + i).Value
             findSubjectNumToText()
             userSubject2 = SubTextCheck
             CmbCategory2.Text = userSubject2
         End If
         If LockSubject3 = False Then
-            SubNumCheck = dtg.Rows(iPic).Cells(16 + i).Value
+            SubNumCheck = dtg.Rows(iPic).Cells(17 + i).Value
             findSubjectNumToText()
             userSubject3 = SubTextCheck
             CmbCategory3.Text = userSubject3
@@ -353,14 +354,14 @@ Partial Public Class frmEditPic
 
         Dim sortedColumn As DataGridViewColumn = dtg.Columns(e.ColumnIndex)
 
-        ' Grid index is the table column + 1. The names must match tbl_pic columns because
-        ' FindInPicTable puts userString into the SQL. Other columns leave userString unchanged.
+        ' Grid index is the table column + 1, + 2 after PicDateStr. The names must match tbl_pic
+        ' columns because FindInPicTable puts userString into the SQL. Other columns leave userString unchanged.
         If sortedColumn.Index = 2 Then userString = "picname"
         If sortedColumn.Index = 9 Then userString = "pictitle"
         If sortedColumn.Index = 10 Then userString = "picdescribe"
         If sortedColumn.Index = 11 Then userString = "picdate"
-        If sortedColumn.Index = 13 Then userString = "picperiod"
-        If sortedColumn.Index = 14 Then userString = "userage"
+        If sortedColumn.Index = 14 Then userString = "picperiod"
+        If sortedColumn.Index = 15 Then userString = "userage"
 
         TxtFindTextDef()
 
@@ -689,13 +690,13 @@ Partial Public Class frmEditPic
         If lblYDateSyntaxOk = True Then
             lblPicDateSyntaxOk = True
             TxtPicDate.BackColor = Color.White
-            ' y_StrDSize "1" and "2" are partial dates. They are accepted, with a notice, before
+            ' y_StrDSize "4" and "6" are partial dates. They are accepted, with a notice, before
             ' DateLocker runs.
-            If y_StrDSize = "1" Then PartDMDateMessage()
-            If y_StrDSize = "2" Then PartDDateMessage()
+            If y_StrDSize = "4" Then PartDMDateMessage()
+            If y_StrDSize = "6" Then PartDDateMessage()
             DateLocker()
 
-        ElseIf y_StrDSize = "0" Then
+        ElseIf y_StrDSize = "1" Then
             TxtPicDate.BackColor = Color.Yellow
             WrongDateMessage()
             lblPicDateSyntaxOk = False

@@ -572,7 +572,7 @@ Public Class loader
                             My.Computer.FileSystem.CopyFile(fullPath, sPath)
                         End If
 
-                    Else
+                    ElseIf FormFocusLoader <> "CopyFamilyPicOriginal" Then
                         picFileError += 1
                     End If
                     If FormFocusLoader = "CopyFamilyPicOriginal" Then

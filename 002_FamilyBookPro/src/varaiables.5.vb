@@ -432,11 +432,11 @@ L2:
 
 
             ' Rows whose file is missing from the album folder are counted in j and taken off the
-            ' total, but they still use up their index i.
+            ' total; the pictures found are stored without gaps.
             If System.IO.File.Exists(strPicFullPath) = True Then
-                p_strfamilyPicName(i) = ds.Tables("pictures").Rows(i).Item(1).ToString
-                p_strfamilyPicSize(i) = ds.Tables("pictures").Rows(i).Item(3).ToString
-                p_strfamilyPicTitle(i) = ds.Tables("pictures").Rows(i).Item(8).ToString
+                p_strfamilyPicName(i - j) = ds.Tables("pictures").Rows(i).Item(1).ToString
+                p_strfamilyPicSize(i - j) = ds.Tables("pictures").Rows(i).Item(3).ToString
+                p_strfamilyPicTitle(i - j) = ds.Tables("pictures").Rows(i).Item(8).ToString
 
             Else
                 j = j + 1
@@ -480,6 +480,7 @@ L2:
                         da.Fill(ds, "pictures")
 
                         strMaxRows = ds.Tables("pictures").Rows.Count
+                        j = 0
 
                         For i = 0 To strMaxRows - 1
 
@@ -487,7 +488,7 @@ L2:
                             strPicFullPath = FBPicFolderLocation & "\" & ds.Tables("pictures").Rows(i).Item(1).ToString
 
                             If System.IO.File.Exists(strPicFullPath) = True Then
-                                p_StrFamilyPicturesMax_CurrentUser = p_StrFamilyPicturesMax + i
+                                p_StrFamilyPicturesMax_CurrentUser = p_StrFamilyPicturesMax + i - j
                                 p_strfamilyPicName(p_StrFamilyPicturesMax_CurrentUser) = ds.Tables("pictures").Rows(i).Item(1).ToString
                                 p_strfamilyPicSize(p_StrFamilyPicturesMax_CurrentUser) = ds.Tables("pictures").Rows(i).Item(3).ToString
                                 p_strfamilyPicTitle(p_StrFamilyPicturesMax_CurrentUser) = ds.Tables("pictures").Rows(i).Item(8).ToString
@@ -527,13 +528,14 @@ L2:
             da.Fill(ds, "pictures")
 
             p_StrZogPicturesMax = ds.Tables("pictures").Rows.Count
+            j = 0
 
             For i = 0 To p_StrZogPicturesMax - 1
                 Dim strPicFullPath As String
                 strPicFullPath = FBPicFolderLocation & "\" & ds.Tables("pictures").Rows(i).Item(1).ToString
 
                 If System.IO.File.Exists(strPicFullPath) = True Then
-                    p_StrFamilyPicturesMax_CurrentZog = p_StrFamilyPicturesMax + i + 1
+                    p_StrFamilyPicturesMax_CurrentZog = p_StrFamilyPicturesMax + i - j
 
                     p_strfamilyPicName(p_StrFamilyPicturesMax_CurrentZog) = ds.Tables("pictures").Rows(i).Item(1).ToString
                     p_strfamilyPicSize(p_StrFamilyPicturesMax_CurrentZog) = ds.Tables("pictures").Rows(i).Item(3).ToString

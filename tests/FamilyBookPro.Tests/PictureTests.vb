@@ -1,0 +1,276 @@
+Imports FamilyBookPro
+
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class PictureTests
+
+    Private picFolder As String
+    Private subj As Integer
+
+    <SetUp>
+    Public Sub SetUp()
+        TestDb.FreshDatabase()
+        picFolder = FBPicFolderLocation.Replace("\", "/")
+        Directory.CreateDirectory(picFolder)
+        aLang = "Eng"
+        licenseStatus = "yeEdit"
+        DBWrite = True
+        WReso = Screen.PrimaryScreen.Bounds.Right
+        HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100
+        ShowUserPicInFam = "True"
+        For k As Integer = 1 To 24
+            m_StrUsersId(k) = 0
+        Next
+        subj = CInt(TestDb.Scalar("INSERT INTO tbl_sys (sysName, var1) VALUES ('PicCategory', 'Trips'); SELECT last_insert_rowid()"))
+    End Sub
+
+    ''' <summary>Writes a small real JPEG into the picture folder (or the given folder).</summary>
+    Private Function Jpeg(ByVal name As String, Optional ByVal folder As String = Nothing, Optional ByVal w As Integer = 8, Optional ByVal h As Integer = 6) As String
+        Dim p As String = Path.Combine(If(folder, picFolder), name)
+        Using b As New Bitmap(w, h)
+            b.Save(p, Imaging.ImageFormat.Jpeg)
+        End Using
+        Return p
+    End Function
+
+    Private Function AddPic(ByVal name As String, ByVal userid As Integer, ByVal famid As Integer, ByVal zogid As Integer, Optional ByVal def As Integer = 0, Optional ByVal cat As Integer = 0, Optional ByVal dsize As String = "8") As Integer
+        Return CInt(TestDb.Scalar("INSERT INTO tbl_pic (picname, picsize, famid, userid, ZogId, defPic, pictitle, picdescribe, picdate, picperiod, userage, str1, var1, var2, var3) VALUES ('" &
+            name & "', 'L', " & famid & ", " & userid & ", " & zogid & ", " & def & ", 't', 'd', '1990-12-25 00:00:00', 'youth', '7', '" & dsize & "', " & cat & ", 0, 0); SELECT last_insert_rowid()"))
+    End Function
+
+    ''' <summary>Family 3: child in slot 1 (user 11), a stale id left in slot 2, one couple picture; two files missing.</summary>
+    Private Sub SeedFamily()
+        Jpeg("a.jpg") : Jpeg("b.jpg") : Jpeg("c.jpg") : Jpeg("d.jpg")
+        AddPic("gone1.jpg", 0, 3, 0) : AddPic("a.jpg", 0, 3, 0)
+        AddPic("gone2.jpg", 11, 0, 0) : AddPic("b.jpg", 11, 0, 0)
+        AddPic("c.jpg", 12, 0, 0)
+        AddPic("d.jpg", 0, 0, 3)
+        m_StrFamId = 3
+        m_StrChildNum = 1
+        m_StrUsersId(1) = 11
+        m_StrUsersId(2) = 12
+    End Sub
+
+    ' Job 1: a person's gallery of 50 pictures has three pages, and Forward reaches the last one.
+    <Test>
+    Public Sub UserGalleryPagesThroughAllPicturesWithSubjects()
+        Jpeg("a.jpg")
+        For k As Integer = 1 To 50
+            AddPic("a.jpg", 5, 0, 0, If(k = 1, 1, 0), subj)
+        Next
+        FamUserIdEdit = 5
+        FormFocus20PicsShow = "ShowUserPic"
+        Dim f As New frm20Pics
+        Try
+            f.Show()
+            Assert.AreEqual(50, TestDb.Field(f, "Fam20MaxPic"))
+            Assert.AreEqual("Trips", TestDb.Field(f, "userSubject1")(50))
+            Assert.IsTrue(f.BtnForward.Enabled)
+            TestDb.Invoke(f, "BtnPrevious_Click", f, EventArgs.Empty)
+            Assert.IsTrue(f.BtnForward.Enabled)
+            TestDb.Invoke(f, "BtnPrevious_Click", f, EventArgs.Empty)
+            Assert.AreEqual(3, TestDb.Field(f, "pic20SetCount"))
+            Assert.IsFalse(f.BtnForward.Enabled)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Twenty family pictures fill one page: Forward stays off.
+    <Test>
+    Public Sub FamilyGalleryOfOnePageHasNoForward()
+        Jpeg("a.jpg")
+        For k As Integer = 1 To 20
+            AddPic("a.jpg", 0, 3, 0)
+        Next
+        m_StrFamId = 3
+        m_StrChildNum = 0
+        FormFocus20PicsShow = "ShowFamilyPic"
+        Dim f As New frm20Pics
+        Try
+            f.Show()
+            Assert.AreEqual(20, TestDb.Field(f, "Fam20MaxPic"))
+            Assert.IsFalse(f.BtnForward.Enabled)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Family gallery: members' and couple's pictures follow the family's without gaps; missing
+    ' files and the slot past the last child are left out.
+    <Test>
+    Public Sub FamilyGalleryCountsOnlyFoundPictures()
+        SeedFamily()
+        Dim f As New frm20Pics
+        TestDb.Invoke(f, "getSubjects")
+        TestDb.Invoke(f, "loadFamilyPic")
+        Assert.AreEqual(3, TestDb.Field(f, "Fam20MaxPic"))
+        Dim names() As String = TestDb.Field(f, "User20PicName")
+        Assert.AreEqual({"a.jpg", "b.jpg", "d.jpg"}, {names(1), names(2), names(3)})
+        Assert.AreEqual(1, TestDb.Field(f, "pic20SetMaxCount"))
+    End Sub
+
+    ' Job 6: the card's family slideshow list (loadFamilyPictures) is packed and counted right.
+    <Test>
+    Public Sub FamilySlideshowListSkipsMissingFiles()
+        SeedFamily()
+        loadFamilyPictures()
+        Assert.AreEqual(3, p_StrFamilyPicturesMax)
+        Assert.AreEqual({"a.jpg", "b.jpg", "d.jpg"}, {p_strfamilyPicName(0), p_strfamilyPicName(1), p_strfamilyPicName(2)})
+    End Sub
+
+    ' A couple's default picture keeps its subject numbers.
+    <Test>
+    Public Sub CoupleGalleryDefaultKeepsSubject()
+        Jpeg("d.jpg")
+        AddPic("d.jpg", 0, 0, 3, 1, subj)
+        m_StrFamId = 3
+        Dim f As New frm20Pics
+        TestDb.Invoke(f, "getSubjects")
+        TestDb.Invoke(f, "loadZogPic")
+        Assert.AreEqual(CStr(subj), TestDb.Field(f, "userSubjectDef1"))
+        Assert.AreEqual("Trips", f.CmbCategory1.Text)
+    End Sub
+
+    ' Job 2: editing a picture from the gallery saves its title; an unchecked default box does not
+    ' make it the default; without an edit licence nothing is saved.
+    <Test>
+    Public Sub GalleryEditSavesTitleBehindLicence()
+        Jpeg("a.jpg")
+        AddPic("a.jpg", 5, 0, 0, 1)
+        Dim second As Integer = AddPic("a.jpg", 5, 0, 0)
+        FamUserIdEdit = 5
+        Dim f As New frm20Pics
+        TestDb.Invoke(f, "getSubjects")
+        TestDb.Invoke(f, "loadUserPic")
+        f.GetType().GetField("iPicNum", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, 2)
+        f.lblPicId.Text = CStr(second)
+        f.TxtPicTitle.Text = "Beach"
+        f.TxtPicDate.Text = "25/12/1990"
+        f.ChkPicDef.Checked = False
+        licenseStatus = "noEdit"
+        TestDb.Invoke(f, "BtnPicUpdate_Click", f, EventArgs.Empty)
+        Assert.AreEqual("t", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE picid = " & second))
+        licenseStatus = "yeEdit"
+        TestDb.Invoke(f, "BtnPicUpdate_Click", f, EventArgs.Empty)
+        Assert.AreEqual("Beach", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE picid = " & second))
+        Dim defs() As Integer = TestDb.Field(f, "defpic")
+        Assert.AreEqual({1, 0}, {defs(1), defs(2)})
+    End Sub
+
+    ' Job 3: the table editor shows period, age and subject from their own columns, the date by
+    ' its size code, and searches the column double-clicked.
+    <Test>
+    Public Sub EditorShowsPictureFieldsFromTheirColumns()
+        Jpeg("a.jpg")
+        AddPic("a.jpg", 5, 0, 0, 0, subj, "4")
+        FamUserIdEdit = 5
+        EditPicForm = "User"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            Assert.AreEqual("00/00/1990", f.dtg.Rows(0).Cells(11).Value)
+            TestDb.Invoke(f, "ShowPic")
+            Assert.AreEqual("youth", f.TxtPicPeriod.Text)
+            Assert.AreEqual("7", f.TxtPicAge.Text)
+            Assert.AreEqual("Trips", f.CmbCategory1.Text)
+            TestDb.Invoke(f, "dtg_ColumnHeaderMouseDoubleClick", f, New DataGridViewCellMouseEventArgs(14, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Assert.AreEqual("picperiod", TestDb.Field(f, "userString"))
+            Assert.AreEqual(Color.LightGray, f.dtg.Columns(14).DefaultCellStyle.BackColor)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Saving a couple's pictures in the editor reloads the grid with the saved values.
+    <Test>
+    Public Sub EditorSaveReloadsCoupleGrid()
+        Jpeg("d.jpg")
+        AddPic("d.jpg", 0, 0, 3)
+        m_StrFamId = 3
+        EditPicForm = "Zog"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.dtg.Rows(0).Cells("chk").Value = True
+            TestDb.Invoke(f, "ShowPic")
+            f.TxtPicTitle.Text = "Wedding"
+            TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+            Assert.AreEqual("Wedding", TestDb.Scalar("SELECT pictitle FROM tbl_pic"))
+            Assert.AreEqual("Wedding", f.dtg.Rows(0).Cells(9).Value)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Job 5 and the add details: the subject window opened from frmAddPics refreshes frmAddPics
+    ' even after frmEditPic was used; saving the details sets the date-size code.
+    <Test>
+    Public Sub AddPicsSubjectsAndDateSize()
+        EditPicForm = "User"
+        Dim add As frmAddPics = FamilyBookPro.My.MyProject.Forms.frmAddPics
+        add.Show()
+        TestDb.Scalar("INSERT INTO tbl_sys (sysName, var1) VALUES ('PicCategory', 'Zoo')")
+        Dim s As New frmPicSubject
+        TestDb.Invoke(s, "BtnHome_Click", s, EventArgs.Empty)
+        Assert.IsTrue(add.CmbCategory1.Items.Contains("Zoo"))
+        add.txtPicDate.Text = "25/12/1990"
+        p_StrDSize = "x"
+        TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
+        Assert.AreEqual("8", p_StrDSize)
+    End Sub
+
+    ' Job 7: copying originals out of FBPicturesCopy counts no error for a copied picture.
+    <Test>
+    Public Sub CopyOriginalsCountsNoErrorForCopiedPicture()
+        Dim copyFolder As String = Path.Combine(appPath.Replace("\", "/"), "FBPicturesCopy")
+        Directory.CreateDirectory(copyFolder)
+        Jpeg("orig.jpg", copyFolder)
+        UserPicNameCopy(1) = "orig.jpg"
+        DragPicCount = 1
+        picFileError = 0
+        famUserStr20Pics = "Test" & Guid.NewGuid().ToString("N")
+        FormFocus20PicsShow = "ShowUserPic"
+        FormFocusLoader = "CopyFamilyPicOriginal"
+        Dim l As New loader
+        Dim w As ComponentModel.BackgroundWorker = TestDb.Field(l, "_BackgroundWorker1")
+        w.WorkerReportsProgress = True
+        Try
+            TestDb.Invoke(l, "BackgroundWorker1_DoWork", w, New ComponentModel.DoWorkEventArgs(Nothing))
+        Catch ex As Exception
+            ' explorer.exe, started at the end, may be missing here.
+        End Try
+        Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*orig.jpg", SearchOption.AllDirectories)
+        Assert.IsTrue(Array.Exists(made, Function(p) p.Contains(famUserStr20Pics)))
+        Assert.AreEqual(0, picFileError)
+        l.Dispose()
+    End Sub
+
+    ' Job 4: the loader checks dropped files on its worker thread and keeps the valid pictures.
+    <Test>
+    Public Sub LoaderChecksDroppedFilesOnItsWorker()
+        Dim dropFolder As String = Path.GetDirectoryName(picFolder)
+        PicStr(0) = Jpeg("drop.jpg", dropFolder, 6, 8)
+        PicStr(1) = Path.Combine(dropFolder, "note.txt")
+        File.WriteAllText(PicStr(1), "x")
+        PicCountDragPic = 2
+        PicCountDragPicLoaderCheck = 2
+        DragPicCount = 0
+        iCntlLoader = 1
+        DragPicUserCount(1) = 0
+        HsizeFound = False
+        defPicIsSet = False
+        FormFocus20PicsShow = ""
+        FormFocusAddPics = ""
+        FormFocusLoader = "DragPic"
+        Dim l As New loader
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() l.Close()
+        t.Start()
+        l.ShowDialog()
+        t.Stop()
+        Assert.AreEqual(PicStr(0), DragPicUserStr(1, 1))
+        Assert.AreEqual("H", DragPicUserSize(1, 1))
+        Assert.AreEqual(1, PicCountDragPic)
+        l.Dispose()
+    End Sub
+End Class
