@@ -4,8 +4,9 @@ Public Class frmPicSubject
     Private SubjectChanged As Boolean
     Private Sub BtnHome_Click(sender As System.Object, e As System.EventArgs) Handles BtnHome.Click
         ' frmEditPic is refreshed only when a subject was saved, but frmAddPics reloads its
-        ' subjects on every return.
-        If varaiables.EditPicForm = "Family" Or varaiables.EditPicForm = "User" Or varaiables.EditPicForm = "Zog" Then
+        ' subjects on every return. An open frmAddPics is the caller, as EditPicForm stays set
+        ' after frmEditPic closes.
+        If (varaiables.EditPicForm = "Family" Or varaiables.EditPicForm = "User" Or varaiables.EditPicForm = "Zog") And Not frmAddPics.Visible Then
             If SubjectChanged Then
                 frmEditPic.getSubjects()
                 frmEditPic.BtnSubbjects.Enabled = True
@@ -77,14 +78,13 @@ Public Class frmPicSubject
             ' *.
             .AutoGenerateColumns = False
             .ColumnCount = 2
-            .DataSource = varaiables.ds.Tables("sys")
         End With
 
         With dtg.Columns(0)
             .Name = "sysid"
             .HeaderText = "Id"
             .DataPropertyName = "sysid"
-            .Width = 0
+            .Width = 5
             .Visible = False
         End With
 
@@ -97,6 +97,8 @@ Public Class frmPicSubject
             .Width = (dtg.Width - 20)
             .Visible = True
         End With
+        ' Bound after the columns have their property names, which Mono reads only when binding.
+        dtg.DataSource = varaiables.ds.Tables("sys")
 
 
     End Sub

@@ -31,7 +31,6 @@ Partial Public Class frmEditPic
         ' Hidden columns get the minimum width of 5, which Windows also gives a width of 0 and
         ' below which Mono throws.
         d.ColumnCount = 19
-        d.DataSource = ds.Tables("pictures")
 
         c = 0
         ' After the insert this PicId column sits at index 1, which is why the save loop reads the
@@ -211,6 +210,8 @@ Partial Public Class frmEditPic
         d.Columns(c).Width = 5
         d.Columns(c).Visible = False
         d.Columns(c).ReadOnly = True
+        ' Bound after the columns have their property names, which Mono reads only when binding.
+        d.DataSource = ds.Tables("pictures")
 
         d = Nothing
 

@@ -16,6 +16,7 @@ Public Class PictureTests
         DBWrite = True
         WReso = Screen.PrimaryScreen.Bounds.Right
         HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100
+        GetSystemDateFormat()
         ShowUserPicInFam = "True"
         For k As Integer = 1 To 24
             m_StrUsersId(k) = 0
@@ -192,7 +193,8 @@ Public Class PictureTests
         Try
             f.Show()
             f.dtg.Rows(0).Cells("chk").Value = True
-            TestDb.Invoke(f, "ShowPic")
+            TestDb.Invoke(f, "dtg_CellContentClick", f, New DataGridViewCellEventArgs(0, 0))
+            TestDb.Invoke(f, "TxtPicTitle_Click", f, EventArgs.Empty)
             f.TxtPicTitle.Text = "Wedding"
             TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
             Assert.AreEqual("Wedding", TestDb.Scalar("SELECT pictitle FROM tbl_pic"))
