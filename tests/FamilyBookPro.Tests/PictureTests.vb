@@ -14,6 +14,7 @@ Public Class PictureTests
         aLang = "Eng"
         licenseStatus = "yeEdit"
         DBWrite = True
+        picFileError = 0
         WReso = Screen.PrimaryScreen.Bounds.Right
         HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100
         GetSystemDateFormat()
@@ -182,10 +183,11 @@ Public Class PictureTests
         End Try
     End Sub
 
-    ' Saving a couple's pictures in the editor reloads the grid with the saved values.
+    ' Saving a couple's picture in the editor reloads the grid with all the couple's pictures.
     <Test>
     Public Sub EditorSaveReloadsCoupleGrid()
         Jpeg("d.jpg")
+        AddPic("d.jpg", 0, 0, 3)
         AddPic("d.jpg", 0, 0, 3)
         m_StrFamId = 3
         EditPicForm = "Zog"
@@ -197,7 +199,8 @@ Public Class PictureTests
             TestDb.Invoke(f, "TxtPicTitle_Click", f, EventArgs.Empty)
             f.TxtPicTitle.Text = "Wedding"
             TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
-            Assert.AreEqual("Wedding", TestDb.Scalar("SELECT pictitle FROM tbl_pic"))
+            Assert.AreEqual("Wedding", TestDb.Scalar("SELECT pictitle FROM tbl_pic ORDER BY picid"))
+            Assert.AreEqual(2, f.dtg.Rows.Count)
             Assert.AreEqual("Wedding", f.dtg.Rows(0).Cells(9).Value)
         Finally
             f.Dispose()
@@ -210,15 +213,19 @@ Public Class PictureTests
     Public Sub AddPicsSubjectsAndDateSize()
         EditPicForm = "User"
         Dim add As frmAddPics = FamilyBookPro.My.MyProject.Forms.frmAddPics
-        add.Show()
-        TestDb.Scalar("INSERT INTO tbl_sys (sysName, var1) VALUES ('PicCategory', 'Zoo')")
-        Dim s As New frmPicSubject
-        TestDb.Invoke(s, "BtnHome_Click", s, EventArgs.Empty)
-        Assert.IsTrue(add.CmbCategory1.Items.Contains("Zoo"))
-        add.txtPicDate.Text = "25/12/1990"
-        p_StrDSize = "x"
-        TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
-        Assert.AreEqual("8", p_StrDSize)
+        Try
+            add.Show()
+            TestDb.Scalar("INSERT INTO tbl_sys (sysName, var1) VALUES ('PicCategory', 'Zoo')")
+            Dim s As New frmPicSubject
+            TestDb.Invoke(s, "BtnHome_Click", s, EventArgs.Empty)
+            Assert.IsTrue(add.CmbCategory1.Items.Contains("Zoo"))
+            add.txtPicDate.Text = "25/12/1990"
+            p_StrDSize = "x"
+            TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
+            Assert.AreEqual("8", p_StrDSize)
+        Finally
+            add.Dispose()
+        End Try
     End Sub
 
     ' Job 7: copying originals out of FBPicturesCopy counts no error for a copied picture.
