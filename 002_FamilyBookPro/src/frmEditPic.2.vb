@@ -191,7 +191,7 @@ Partial Public Class frmEditPic
 
     ''' <summary>
     ''' Every column is reset to white first, so only the column matching userString stays grey.
-    ''' Columns: 1 name, 8 title, 9 description, 11 date, 12 period, 13 age.
+    ''' Columns: 2 name, 9 title, 10 description, 11 date, 14 period, 15 age.
     ''' </summary>
     Private Sub TxtFindTextDef()
         For I = 0 To dtg.Columns.Count - 1
