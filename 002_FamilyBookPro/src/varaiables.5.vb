@@ -118,9 +118,9 @@ Partial Module varaiables
 
 
         Dim lngth As Integer
-        ' The path must contain a backslash. With none, lngth is 0 and Mid is given a length of
-        ' -1, which throws before any check runs.
-        lngth = InStrRev(p_StrPicFullPath, "\")
+        ' The path must contain a folder separator ("\" on Windows). With none, lngth is 0 and
+        ' Mid is given a length of -1, which throws before any check runs.
+        lngth = InStrRev(p_StrPicFullPath, IO.Path.DirectorySeparatorChar)
         PicExplorePath = Mid(p_StrPicFullPath, 1, lngth - 1)
         Dim ext As String
 
@@ -183,6 +183,8 @@ L0:
 
         p_StrPicRealName = strRealFileName
         ext = LCase(strfileext)
+        ' Bitmap.Save does not map "\" to the system's separator as the file calls do under Mono.
+        strNewPicPath = strNewPicPath.Replace("\", IO.Path.DirectorySeparatorChar)
 
         ' All four known extensions write JPEG data under the name in p_StrPicName. Any other
         ' extension writes no file, yet the sub exits with p_StrPicFullPath still set.

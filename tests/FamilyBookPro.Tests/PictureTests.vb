@@ -254,6 +254,35 @@ Public Class PictureTests
         l.Dispose()
     End Sub
 
+    ' Job 4: Save after a drop on the family card: the loader's worker resizes the picture into
+    ' FBPictures, adds its tbl_pic row and keeps a backup copy.
+    <Test>
+    Public Sub LoaderSavesDroppedFamilyPicture()
+        Dim src As String = Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)
+        DragPicCount = 1
+        DragPicUserCount(24) = 1
+        DragPicUserStr(24, 1) = src
+        m_StrFamId = 3
+        p_StrPicNameSetAll = ""
+        CopyPicBackuptmp = "True"
+        FormFocusAddPics = "SavefrmTopAddPicsParameters"
+        FormFocusLoader = "None"
+        FormFocus20PicsShow = ""
+        Dim l As New loader
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() l.Close()
+        t.Start()
+        l.ShowDialog()
+        t.Stop()
+        l.Dispose()
+        Dim name As String = CStr(TestDb.Scalar("SELECT picname FROM tbl_pic WHERE famid = 3 AND picsize = 'L' AND realpicname = 'drop.jpg'"))
+        Using saved As Image = Image.FromFile(Path.Combine(picFolder, name))
+            Assert.AreEqual(New Size(1024, 768), saved.Size)
+        End Using
+        Assert.IsTrue(File.Exists(Path.Combine(appPath.Replace("\", "/"), "FBPicturesCopy", name)))
+        Assert.AreEqual("All the Pictures Saved", msgStr)
+    End Sub
+
     ' Job 4: the loader checks dropped files on its worker thread and keeps the valid pictures.
     <Test>
     Public Sub LoaderChecksDroppedFilesOnItsWorker()
