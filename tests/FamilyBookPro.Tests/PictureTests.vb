@@ -207,18 +207,27 @@ Public Class PictureTests
         End Try
     End Sub
 
-    ' Job 5 and the add details: the subject window opened from frmAddPics refreshes frmAddPics
-    ' even after frmEditPic was used; saving the details sets the date-size code.
+    ' Job 5 and the add details: the subject window adds and renames a subject and, opened from
+    ' frmAddPics, refreshes frmAddPics even after frmEditPic was used; saving the details sets
+    ' the date-size code.
     <Test>
     Public Sub AddPicsSubjectsAndDateSize()
         EditPicForm = "User"
         Dim add As frmAddPics = FamilyBookPro.My.MyProject.Forms.frmAddPics
         Try
             add.Show()
-            TestDb.Scalar("INSERT INTO tbl_sys (sysName, var1) VALUES ('PicCategory', 'Zoo')")
             Dim s As New frmPicSubject
+            s.Show()
+            TestDb.Invoke(s, "BtnAdd_Click", s, EventArgs.Empty)
+            s.txtSubject.Text = "Zoo"
+            TestDb.Invoke(s, "BtnSave_Click", s, EventArgs.Empty)
+            Assert.AreEqual("Zoo", s.dtg.Rows(1).Cells(1).Value)
+            TestDb.Invoke(s, "dtg_CellClick", s, New DataGridViewCellEventArgs(1, 1))
+            s.txtSubject.Text = "Zoos"
+            TestDb.Invoke(s, "BtnSave_Click", s, EventArgs.Empty)
+            Assert.AreEqual("Zoos", TestDb.Scalar("SELECT var1 FROM tbl_sys WHERE sysName = 'PicCategory' ORDER BY sysid DESC"))
             TestDb.Invoke(s, "BtnHome_Click", s, EventArgs.Empty)
-            Assert.IsTrue(add.CmbCategory1.Items.Contains("Zoo"))
+            Assert.IsTrue(add.CmbCategory1.Items.Contains("Zoos"))
             add.txtPicDate.Text = "25/12/1990"
             p_StrDSize = "x"
             TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
