@@ -455,7 +455,8 @@ pofff:
 
         Saveto = AppPath & "\FBPrintScreen\" & PicName
 
-        myImage.Save(Saveto)
+        ' Bitmap.Save does not map "\" to the system's separator as the file calls do under Mono.
+        myImage.Save(Saveto.Replace("\", IO.Path.DirectorySeparatorChar))
 
         System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & Saveto)
 

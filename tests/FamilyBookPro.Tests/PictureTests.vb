@@ -159,6 +159,29 @@ Public Class PictureTests
         Assert.AreEqual({1, 0}, {defs(1), defs(2)})
     End Sub
 
+    ' Job 8: a screenshot of the big picture is saved in FBPrintScreen.
+    <Test>
+    Public Sub GalleryScreenshotIsSavedInPrintScreenFolder()
+        Jpeg("a.jpg")
+        AddPic("a.jpg", 5, 0, 0, 1)
+        FamUserIdEdit = 5
+        FormFocus20PicsShow = "ShowUserPic"
+        Dim folder As String = Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen")
+        Dim before As Integer = Directory.GetFiles(folder, "FBPs*").Length
+        Dim f As New frm20Pics
+        Try
+            f.Show()
+            Try
+                TestDb.Invoke(f, "GetScreenshot_Click", f, EventArgs.Empty)
+            Catch ex As Exception
+                ' rundll32, started after the save, may be missing here.
+            End Try
+            Assert.AreEqual(before + 1, Directory.GetFiles(folder, "FBPs*").Length)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Job 3: the table editor shows period, age and subject from their own columns, the date by
     ' its size code, and searches the column double-clicked.
     <Test>
