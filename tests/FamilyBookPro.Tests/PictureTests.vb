@@ -206,6 +206,28 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' The editor's date check marks a wrong date and tells of a year-only one, by the codes
+    ' CheckDateValidation gives.
+    <Test>
+    Public Sub EditorDateCheckUsesValidationCodes()
+        FamUserIdEdit = 5
+        EditPicForm = "User"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.TxtPicDate.Text = "45/45/1990"
+            TestDb.Invoke(f, "TxtPicDate_Validating", f.TxtPicDate, New ComponentModel.CancelEventArgs())
+            Assert.AreEqual(Color.Yellow, f.TxtPicDate.BackColor)
+            f.LblMessage.Text = ""
+            f.TxtPicDate.Text = "00/00/1990"
+            TestDb.Invoke(f, "TxtPicDate_Validating", f.TxtPicDate, New ComponentModel.CancelEventArgs())
+            Assert.AreEqual(Color.White, f.TxtPicDate.BackColor)
+            Assert.AreNotEqual("", f.LblMessage.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Saving a couple's picture in the editor reloads the grid with all the couple's pictures.
     <Test>
     Public Sub EditorSaveReloadsCoupleGrid()
