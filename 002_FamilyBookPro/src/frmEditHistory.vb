@@ -105,13 +105,14 @@ Public Class frmEditHistory
             dtg.Columns.Add(Combo)
             Combo.HeaderText = "בחר"
             Combo.Name = "chk"
-            Combo.Width = 0
+            ' 5 is the least width a column takes: .NET raises a smaller width to it, Mono throws.
+            Combo.Width = 5
 
             '---------------------------------------
             .Columns(0).Name = "FamInfoId"
             .Columns(0).HeaderText = "His Id"
             .Columns(0).DataPropertyName = "FamInfoId"
-            .Columns(0).Width = 0
+            .Columns(0).Width = 5
             .Columns(0).Visible = False
             '-----------------------------------------
 
@@ -454,17 +455,15 @@ Public Class frmEditHistory
         '--Add
         If AddHisStatus = "Add" Then
             ' Both sides compare as numbers. With 4 paragraphs the label shows 5 and the combo
-            ' defaults to 4, and 4 + 1 = 5 appends at the end. Picking 2 gives 3, which takes the
-            ' insert path with h_StrHisId = 1 and order 1. Picking 1 gives order 0, which is
-            ' raised to 1.
+            ' defaults to 4, and 4 + 1 = 5 appends at the end. Picking 2 inserts before paragraph
+            ' 2: orders from 2 on move up one and the new paragraph takes order 2.
             If lblHisNum.Text <> ComboBox1.Text + 1 Then
-                '-DB order changed from 1 to database index starts from zero-------
-                h_StrHisId = ComboBox1.Text - 1
+                h_StrHisId = ComboBox1.Text
 
                 '------------------------------------
                 reArangeFamilyHisOrderPlus()
                 '------------------------------------
-                h_StrHisOrder = ComboBox1.Text - 1
+                h_StrHisOrder = ComboBox1.Text
                 '-------------- check order -------------------------------------
                 If h_StrHisOrder = 0 Then h_StrHisOrder = 1
                 '----------------------------------------------------------------
@@ -539,12 +538,13 @@ Public Class frmEditHistory
         End If
         ds.Clear()
 
-        sql = "SELECT * FROM tbl_fam_info where faminfo like ? "
+        sql = "SELECT * FROM tbl_fam_info where faminfo like ? and famid = ?"
         da = New OleDb.OleDbDataAdapter(sql, con)
         ' The wildcards go into the parameter value, so the text is matched anywhere inside
-        ' faminfo. The query has no famid condition, so matching rows of every family fill the
-        ' table. It runs on every change of txtFind, including text set by code.
+        ' faminfo, among the loaded family's rows. It runs on every change of txtFind, including
+        ' text set by code.
         da.SelectCommand.Parameters.AddWithValue("@faminfo", "%" & txtFind.Text & "%")
+        da.SelectCommand.Parameters.AddWithValue("@famid", loadedFamId)
         da.Fill(ds, "history")
         If con.State = ConnectionState.Open Then
             con.Close()

@@ -145,14 +145,14 @@ Public Class frmEditVideo
             ' Turned off before binding so only the eight columns defined here appear.
             .AutoGenerateColumns = False
             .ColumnCount = 8
-            .DataSource = ds.Tables("video")
 
             .Columns(0).Name = "VidId"
             .Columns(0).HeaderText = "Vid Id"
             .Columns(0).DataPropertyName = "vidid"
             ' Hidden columns stay in the grid so ShowVid can read the id and the start and end
             ' values by index.
-            .Columns(0).Width = 0
+            ' 5 is the least width a column takes: .NET raises a smaller width to it, Mono throws.
+            .Columns(0).Width = 5
             .Columns(0).Visible = False
 
             .Columns(1).Name = "VidFile"
@@ -170,7 +170,7 @@ Public Class frmEditVideo
             .Columns(2).Name = "FamId"
             .Columns(2).HeaderText = "FamId"
             .Columns(2).DataPropertyName = "famid"
-            .Columns(2).Width = 0
+            .Columns(2).Width = 5
             .Columns(2).Visible = False
 
             .Columns(3).Name = "vidTitle"
@@ -207,21 +207,24 @@ Public Class frmEditVideo
             End If
 
 
-            .Columns(5).DataPropertyName = "Year"
+            .Columns(5).DataPropertyName = "VidYear"
             .Columns(5).Width = 80
             .Columns(5).Visible = True
 
             .Columns(6).Name = "var1"
             .Columns(6).HeaderText = "var1"
             .Columns(6).DataPropertyName = "var1"
-            .Columns(6).Width = 0
+            .Columns(6).Width = 5
             .Columns(6).Visible = False
 
             .Columns(7).Name = "var2"
             .Columns(7).HeaderText = "var2"
             .Columns(7).DataPropertyName = "var2"
-            .Columns(7).Width = 0
+            .Columns(7).Width = 5
             .Columns(7).Visible = False
+            ' Bound after the columns get their data names: Mono fills the cells only from the
+            ' names set when binding.
+            .DataSource = ds.Tables("video")
         End With
 
 
@@ -359,10 +362,12 @@ myExit:
     End Sub
 
     ''' <summary>
-    ''' Binds the grid to the family rows loaded by the last GetFamilyVideo.
+    ''' Binds the grid to the family rows, loaded afresh so that a link just saved is listed with
+    ''' its id.
     ''' </summary>
     Private Sub BtnEditVid_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnEditVid.Click
         VidStat = "Edit"
+        GetFamilyVideo()
         showVidToEdit()
         vidEditShow()
         If aLang = "Heb" Then
@@ -788,9 +793,8 @@ myExit:
 			' "0" so the next clip gets its own value.
 			If Not DorationSet And lblDuration.Text = "0" Then
 				Dim tempTime As Integer
-				' durationString is read as two digits of minutes, a separator, then two digits of
-				' seconds, so "03:25" gives 3*60+25 = 205 seconds.
-				tempTime = CDbl(Mid(AxWindowsMediaPlayer1.Ctlcontrols.currentItem.durationString, 1, 2)) * 60 + CDbl(Mid(AxWindowsMediaPlayer1.Ctlcontrols.currentItem.durationString, 4, 2))
+				' The clip's length in whole seconds, so "03:25" gives 205 and "1:02:05" 3725.
+				tempTime = Int(AxWindowsMediaPlayer1.Ctlcontrols.currentItem.duration)
 
 				lblDuration.Text = tempTime
 			End If

@@ -11,8 +11,8 @@ Public Class frmMp3
 
         getAudioInFolder()
         Application.DoEvents()
-        ' "Non" or an empty value means no starting track is loaded.
-        If varaiables.MP3Start <> "Non" And varaiables.MP3Start <> "" Then
+        ' "Non" or an empty value means no starting track is loaded, as does "play music" left off.
+        If varaiables.MP3Start <> "Non" And varaiables.MP3Start <> "" And varaiables.playMusic Then
             MediaAudio.URL = varaiables.FBMp3FolderLocation & "\" & varaiables.MP3Start
         End If
         ChangeVolume()
@@ -41,7 +41,7 @@ Public Class frmMp3
         System.Windows.Forms.Application.DoEvents()
     End Sub
     Private Sub tmrMusic_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrMusic.Tick
-        If MediaAudio.playState = WMPLib.WMPPlayState.wmppsStopped Then
+        If MediaAudio.playState = WMPLib.WMPPlayState.wmppsStopped And varaiables.playMusic Then
             frmTop.BtnMute.Visible = False
             mp3FileNextTemp = mp3FileNextTemp + 1
             ' Five stopped ticks at 1000 ms, about five seconds, pass before the next track loads.
@@ -61,11 +61,14 @@ Public Class frmMp3
         Dim ffolder As New System.IO.DirectoryInfo(varaiables.FBMp3FolderLocation)
         Dim foundfiles As Integer
         For Each ffiles As System.IO.FileInfo In ffolder.GetFiles
-
+            ' Only the sound files that frmSettings offers (*.mp3, *.wma) are played.
+            If ffiles.Extension.ToLower <> ".mp3" And ffiles.Extension.ToLower <> ".wma" Then Continue For
             foundfiles = foundfiles + 1
 
             mp3FileMax = foundfiles
             mp3File(foundfiles) = ffiles.Name
+            ' The tracks follow on from the start track.
+            If ffiles.Name = varaiables.MP3Start Then mp3FileNext = foundfiles
         Next
     End Sub
 End Class

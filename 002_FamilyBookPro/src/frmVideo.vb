@@ -86,9 +86,9 @@ Public Class frmVideo
 
     Private Sub tmrVideo_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrVideo.Tick
         ' The position is rounded to whole seconds. Example: 41.6 gives 42, which pauses a clip
-        ' whose end time is 42.
+        ' whose end time is 42. An end time of 0 (none set) plays the clip to its end.
         VidSec = CInt(Math.Round(AxWindowsMediaPlayer1.Ctlcontrols.currentPosition))
-        If VidSec = v_StrVideoEndTime(ivid) Then AxWindowsMediaPlayer1.Ctlcontrols.pause()
+        If VidSec = v_StrVideoEndTime(ivid) And v_StrVideoEndTime(ivid) <> 0 Then AxWindowsMediaPlayer1.Ctlcontrols.pause()
     End Sub
 
     Private Sub AxWindowsMediaPlayer1_PlayStateChange(ByVal sender As System.Object, ByVal e As AxWMPLib._WMPOCXEvents_PlayStateChangeEvent) Handles AxWindowsMediaPlayer1.PlayStateChange

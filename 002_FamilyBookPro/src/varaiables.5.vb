@@ -569,19 +569,20 @@ L2:
 
         ' Load history into array for displaying
         If h_StrHistoryMax > 0 Then
+            ' The paragraphs are shown in the order of column 3, as frmEditHistory numbers them.
+            Dim hisRows() As DataRow = ds.Tables("history").Select("", "[order]")
             For i As Integer = 0 To h_StrHistoryMax - 1
-                h_StrHistoryText(i) = ds.Tables("history").Rows(i).Item(1).ToString
-                h_StrHistoryOrder(i) = ds.Tables("history").Rows(i).Item(3).ToString
+                h_StrHistoryText(i) = hisRows(i).Item(1).ToString
+                h_StrHistoryOrder(i) = hisRows(i).Item(3).ToString
             Next
-            ' Slot h_StrHistoryMax is left as it was. One slot later comes an empty entry, and one
-            ' after that comes the closing marker text. For 3 rows, indexes 0-2 hold data, 4 is
-            ' empty, 5 holds the marker, and h_StrHistoryMax becomes 5. The arrays need at least
-            ' count + 3 elements. With no rows, no marker is added.
-            h_StrHistoryText(h_StrHistoryMax + 1) = ""
+            ' Right after the data comes an empty entry, then the closing marker text. For 3
+            ' rows, indexes 0-2 hold data, 3 is empty, 4 holds the marker, and h_StrHistoryMax
+            ' becomes 4. With no rows, no marker is added.
+            h_StrHistoryText(h_StrHistoryMax) = ""
+            h_StrHistoryOrder(h_StrHistoryMax) = h_StrHistoryMax
+            h_StrHistoryText(h_StrHistoryMax + 1) = "סוף ההסטוריה"
             h_StrHistoryOrder(h_StrHistoryMax + 1) = h_StrHistoryMax + 1
-            h_StrHistoryText(h_StrHistoryMax + 2) = "סוף ההסטוריה"
-            h_StrHistoryOrder(h_StrHistoryMax + 2) = h_StrHistoryMax + 2
-            h_StrHistoryMax = h_StrHistoryMax + 2
+            h_StrHistoryMax = h_StrHistoryMax + 1
         End If
 
         If con.State = ConnectionState.Open Then
@@ -632,9 +633,8 @@ L2:
         ' Load history into array for displaying
         If h_StrHistoryMax > 0 Then
             For i As Integer = 0 To h_StrHistoryMax - 1
-                ' The entry is found by its text, not its id. Only the first row with equal text
-                ' gets the new order.
-                If ds.Tables("history").Rows(i).Item(1) = h_StrHisText Then
+                ' The entry is found by its id, which frmEditHistory set in h_StrHisId.
+                If ds.Tables("history").Rows(i).Item(0) = h_StrHisId Then
                     ds.Tables("history").Rows(i).Item(3) = h_StrHisOrder
                     Dim cb As New OleDbCommandBuilder(da)
                     cb.QuotePrefix = "["
@@ -738,9 +738,14 @@ L2:
         If h_StrHistoryMax > 0 Then
             For i As Integer = 0 To h_StrHistoryMax - 1
                 ' Entries from the new order up to the old one, both ends included, move up by
-                ' one. With new = 2 and old = 4, orders 2, 3 and 4 become 3, 4 and 5.
+                ' one. With new = 2 and old = 4, orders 2, 3 and 4 become 3, 4 and 5. Moving
+                ' later, entries after the moved one up to the new order move down by one.
                 If ds.Tables("history").Rows(i).Item(3) >= h_StrHisOrder And ds.Tables("history").Rows(i).Item(3) <= h_StrHisOrderOld Then
                     ds.Tables("history").Rows(i).Item(3) = ds.Tables("history").Rows(i).Item(3) + 1
+                ElseIf ds.Tables("history").Rows(i).Item(3) > h_StrHisOrderOld + 1 And ds.Tables("history").Rows(i).Item(3) <= h_StrHisOrder Then
+                    ds.Tables("history").Rows(i).Item(3) = ds.Tables("history").Rows(i).Item(3) - 1
+                End If
+                If ds.Tables("history").Rows(i).RowState = DataRowState.Modified Then
                     Dim cb As New OleDbCommandBuilder(da)
                     cb.QuotePrefix = "["
                     cb.QuoteSuffix = "]"

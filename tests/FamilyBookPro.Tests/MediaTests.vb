@@ -1,0 +1,168 @@
+Imports System.Reflection
+Imports FamilyBookPro
+
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class MediaTests
+
+    <SetUp>
+    Public Sub SetUp()
+        TestDb.FreshDatabase()
+        aLang = "Heb"
+        loadedFamId = 1
+        m_StrFamId = 1
+        playMusic = True
+    End Sub
+
+    Private Shared Sub SetField(ByVal target As Object, ByVal name As String, ByVal value As Object)
+        target.GetType().GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(target, value)
+    End Sub
+
+    Private Shared Function Column(ByVal sqlText As String) As String
+        Return CStr(TestDb.Scalar("SELECT group_concat(x) FROM (" & sqlText & ")"))
+    End Function
+
+    ' Saves one paragraph through the edit form's Add, placed before position pos (0: at the end).
+    Private Shared Sub AddParagraph(ByVal f As frmEditHistory, ByVal text As String, ByVal pos As Integer)
+        TestDb.Invoke(f, "BtnAddInf_Click", f, EventArgs.Empty)
+        f.TxtHis.Text = text
+        If pos > 0 Then f.ComboBox1.Text = CStr(pos)
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+    End Sub
+
+    ' Moves the paragraph on grid row 'row' to position pos through the edit form's Edit.
+    Private Shared Sub MoveParagraph(ByVal f As frmEditHistory, ByVal row As Integer, ByVal pos As Integer)
+        TestDb.Invoke(f, "BtnEditInf_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(2, row))
+        f.ComboBox1.Text = CStr(pos)
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+    End Sub
+
+    <Test>
+    Public Sub HistoryEditInsertsMovesAndShowsParagraphsInOrder()
+        TestDb.Scalar("INSERT INTO tbl_fam_info (faminfo, famid, [order]) VALUES ('B of family 2', 2, 1)")
+        loadFamilyHistory()
+        Dim f As New frmEditHistory
+        f.Show()
+        AddParagraph(f, "A", 0)
+        AddParagraph(f, "B", 0)
+        AddParagraph(f, "C", 0)
+        AddParagraph(f, "X", 2)
+        Assert.AreEqual("A,X,B,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
+        MoveParagraph(f, 0, 3)
+        Assert.AreEqual("X,B,A,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
+        Assert.AreEqual("1,2,3,4", Column("SELECT [order] AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
+        f.txtFind.Text = "B"
+        Assert.AreEqual(1, ds.Tables("history").Rows.Count)
+        f.Close()
+
+        ' Show mode: frmTop's history card shows the loaded family's paragraphs by their order.
+        h_StrHistoryText(4) = "left from another family"
+        loadFamilyHistory()
+        Assert.AreEqual(5, h_StrHistoryMax)
+        Assert.AreEqual("X,B,A,C,", String.Join(",", h_StrHistoryText, 0, 5))
+        Dim top As frmTop = FamilyBookPro.My.MyProject.Forms.frmTop
+        SetField(top, "Status", "Show")
+        TestDb.Invoke(top, "BtnHistory_Click_2", top, EventArgs.Empty)
+        For i As Integer = 1 To 4
+            TestDb.Invoke(top, "Timer1_Tick", top, EventArgs.Empty)
+        Next
+        top.Timer1.Enabled = False
+        Assert.AreEqual("XBAC", top.TxtHis.Text.Replace(Environment.NewLine, ""))
+    End Sub
+
+    <Test>
+    Public Sub HistoryMoveFindsTheParagraphByIdNotText()
+        loadFamilyHistory()
+        Dim f As New frmEditHistory
+        f.Show()
+        AddParagraph(f, "same", 0)
+        AddParagraph(f, "B", 0)
+        AddParagraph(f, "same", 0)
+        MoveParagraph(f, 2, 1)
+        f.Close()
+        Assert.AreEqual("3,1,2", Column("SELECT faminfoid AS x FROM tbl_fam_info ORDER BY [order]"))
+    End Sub
+
+    <Test>
+    Public Sub VideoLinkKeepsItsPeriodAndPlaysFromStartToEnd()
+        File.WriteAllText(Path.Combine(FBVidFolderLocation, "clip.mp4"), "")
+        Dim f As New frmEditVideo
+        f.Show()
+        TestDb.Invoke(f, "BtnAddVid_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
+        f.TxtVidTitle.Text = "Wedding"
+        f.TxtVidPeriod.Text = "1990"
+        f.txtStart.Text = "5"
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "BtnEditVid_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
+        Assert.AreEqual("1990", f.TxtVidPeriod.Text)
+        Assert.AreEqual(5, f.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition, 0.5)
+        f.AxWindowsMediaPlayer1.Ctlcontrols.currentItem.duration = 3725
+        TestDb.Invoke(f, "tmrVideo_Tick", f, EventArgs.Empty)
+        Assert.AreEqual("3725", f.lblDuration.Text)
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        f.Close()
+        Assert.AreEqual("Wedding|1990|1|5|0", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
+
+        ' Show mode: the clip plays from its start; the album music pauses while it plays and
+        ' comes back when it stops at its end time. End time 0 means no end.
+        loadFamilyVideo()
+        Dim music As frmMp3 = FamilyBookPro.My.MyProject.Forms.frmMp3
+        music.MediaAudio.URL = "song.mp3"
+        Dim v As New frmVideo
+        v.Show()
+        v.lstVid.SelectedIndex = 0
+        Dim player = v.AxWindowsMediaPlayer1
+        Assert.AreEqual(Path.Combine(FBVidFolderLocation, "clip.mp4").Replace("/", "\"), player.URL.Replace("/", "\"))
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPaused, music.MediaAudio.playState)
+        TestDb.Invoke(v, "tmrVideo_Tick", v, EventArgs.Empty)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
+        v_StrVideoEndTime(1) = 5
+        TestDb.Invoke(v, "tmrVideo_Tick", v, EventArgs.Empty)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPaused, player.playState)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, music.MediaAudio.playState)
+        v.frmVideoClose()
+    End Sub
+
+    <Test>
+    Public Sub MusicPlaysTheSoundFilesInTurnFromTheStartTrack()
+        For Each name As String In {"a.mp3", "b.mp3", "notes.txt"}
+            File.WriteAllText(Path.Combine(FBMp3FolderLocation, name), "")
+        Next
+        MP3Start = "a.mp3"
+        Dim m As New frmMp3
+        TestDb.Invoke(m, "frmMp3_Load", m, EventArgs.Empty)
+        Dim played As New List(Of String)
+        For round As Integer = 1 To 3
+            If round = 3 Then playMusic = False
+            m.Mp3Stop()
+            For tick As Integer = 1 To 5
+                TestDb.Invoke(m, "tmrMusic_Tick", m, EventArgs.Empty)
+            Next
+            played.Add(Path.GetFileName(m.MediaAudio.URL.Replace("\", "/")))
+        Next
+        Assert.AreEqual({"b.mp3", "a.mp3", "a.mp3"}, played.ToArray())
+        m.Dispose()
+    End Sub
+
+    <Test>
+    Public Sub MemoryPageShowsWithItsFilesMissing()
+        ShowNomi = True
+        Dim music As frmMp3 = FamilyBookPro.My.MyProject.Forms.frmMp3
+        music.MediaAudio.URL = "song.mp3"
+        Dim f As New frmMemory
+        f.Show()
+        Assert.AreEqual("לזכרו של רינה", f.Text)
+        Assert.IsTrue(f.TlpNomi.Visible)
+        Assert.AreEqual("", f.MPlayerNomiVid.URL)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPaused, music.MediaAudio.playState)
+        TestDb.Invoke(f, "BtnWebNomi1_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "BtnNomiVid1_Click", f, EventArgs.Empty)
+        Assert.IsTrue(f.MPlayerNomiVid.Visible)
+        TestDb.Invoke(f, "BtnNomiHome_Click", f, EventArgs.Empty)
+        Assert.IsFalse(ShowNomi)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, music.MediaAudio.playState)
+    End Sub
+End Class
