@@ -105,13 +105,17 @@ Public Class MediaTests
         f.Close()
         Assert.AreEqual("Wedding|1990|1|5|0", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
 
-        ' Show mode: the clip plays from its start; the album music pauses while it plays and
-        ' comes back when it stops at its end time. End time 0 means no end.
+        ' Show mode, the link's times as frmEditVideo's defaults (0, 0): the clip plays, the album
+        ' music pauses while it plays and comes back when the clip stops at an end time set later.
         loadFamilyVideo()
+        v_StrVideoStartTime(1) = 0
         Dim music As frmMp3 = FamilyBookPro.My.MyProject.Forms.frmMp3
         music.MediaAudio.URL = "song.mp3"
-        Dim v As New frmVideo
-        v.Show()
+        Dim top As frmTop = FamilyBookPro.My.MyProject.Forms.frmTop
+        SetField(top, "Status", "Show")
+        TestDb.Invoke(top, "BtnVideo_Click_1", top, EventArgs.Empty)
+        Dim v As frmVideo = FamilyBookPro.My.MyProject.Forms.frmVideo
+        If v.lstVid.Items.Count = 0 Then TestDb.Invoke(v, "frmVideo_Load", v, EventArgs.Empty) ' frmTop is not on screen here
         v.lstVid.SelectedIndex = 0
         Dim player = v.AxWindowsMediaPlayer1
         Assert.AreEqual(Path.Combine(FBVidFolderLocation, "clip.mp4").Replace("/", "\"), player.URL.Replace("/", "\"))
@@ -119,11 +123,17 @@ Public Class MediaTests
         Assert.AreEqual(WMPLib.WMPPlayState.wmppsPaused, music.MediaAudio.playState)
         TestDb.Invoke(v, "tmrVideo_Tick", v, EventArgs.Empty)
         Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, player.playState)
+        player.Ctlcontrols.currentPosition = 5
         v_StrVideoEndTime(1) = 5
         TestDb.Invoke(v, "tmrVideo_Tick", v, EventArgs.Empty)
         Assert.AreEqual(WMPLib.WMPPlayState.wmppsPaused, player.playState)
         Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, music.MediaAudio.playState)
-        v.frmVideoClose()
+        TestDb.Invoke(top, "BtnVidBig_Click_1", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlBigVid.Contains(v))
+        Assert.AreEqual(5, player.Ctlcontrols.currentPosition, 0.5)
+        TestDb.Invoke(top, "BtnVideoClose_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("", player.URL)
+        Assert.IsFalse(top.PnlVid.Visible)
     End Sub
 
     <Test>
@@ -145,6 +155,9 @@ Public Class MediaTests
         Next
         Assert.AreEqual({"b.mp3", "a.mp3", "a.mp3"}, played.ToArray())
         m.Dispose()
+        m = New frmMp3
+        TestDb.Invoke(m, "frmMp3_Load", m, EventArgs.Empty)
+        Assert.AreEqual("", m.MediaAudio.URL)
     End Sub
 
     <Test>
