@@ -79,6 +79,9 @@ Public Class MediaTests
         AddParagraph(f, "B", 0)
         AddParagraph(f, "same", 0)
         MoveParagraph(f, 2, 1)
+        TestDb.Invoke(f, "BtnAllignEng_Click", f, EventArgs.Empty)
+        Assert.AreEqual(HorizontalAlignment.Right, f.TxtHis.TextAlign)
+        TestDb.Invoke(f, "BtnHeb_Click", f, EventArgs.Empty)
         f.Close()
         Assert.AreEqual("3,1,2", Column("SELECT faminfoid AS x FROM tbl_fam_info ORDER BY [order]"))
     End Sub
@@ -177,5 +180,15 @@ Public Class MediaTests
         TestDb.Invoke(f, "BtnNomiHome_Click", f, EventArgs.Empty)
         Assert.IsFalse(ShowNomi)
         Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, music.MediaAudio.playState)
+
+        ' A family's own page (id 12, one of those the code names), its files missing too.
+        loadedFamId = 12
+        f = New frmMemory
+        f.Show()
+        Assert.AreEqual("לזכרו של אליהו", f.Text)
+        Assert.IsTrue(f.tlpHaim.Visible)
+        TestDb.Invoke(f, "BtnHaimWords_Click", f, EventArgs.Empty)
+        Assert.IsTrue(f.WebHaim.Visible)
+        TestDb.Invoke(f, "BtnHaimHome_Click", f, EventArgs.Empty)
     End Sub
 End Class
