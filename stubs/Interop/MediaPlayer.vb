@@ -90,11 +90,6 @@ Namespace AxWMPLib
 
     Public Class PlayerMedia
         Public duration As Double
-        Public ReadOnly Property durationString() As String
-            Get
-                Return TimeSpan.FromSeconds(Math.Floor(duration)).ToString(If(duration >= 3600, "h\:mm\:ss", "mm\:ss"))
-            End Get
-        End Property
     End Class
 
     Public Class PlayerControls

@@ -104,6 +104,8 @@ Public Class MediaTests
         f.AxWindowsMediaPlayer1.Ctlcontrols.currentItem.duration = 3725
         TestDb.Invoke(f, "tmrVideo_Tick", f, EventArgs.Empty)
         Assert.AreEqual("3725", f.lblDuration.Text)
+        TestDb.Invoke(f, "BtnNext_Click", f, EventArgs.Empty)
+        Assert.AreEqual(6, f.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition, 0.01)
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         f.Close()
         Assert.AreEqual("Wedding|1990|1|5|0", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
