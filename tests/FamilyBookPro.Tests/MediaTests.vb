@@ -40,7 +40,7 @@ Public Class MediaTests
     <Test>
     Public Sub HistoryEditInsertsMovesAndShowsParagraphsInOrder()
         TestDb.Scalar("INSERT INTO tbl_fam_info (faminfo, famid, [order]) VALUES ('B of family 2', 2, 1)")
-        loadFamilyHistory()
+        loadFamilyHistory() ' as frmTop's family load does; it leaves the table the edit grid binds to
         Dim f As New frmEditHistory
         f.Show()
         AddParagraph(f, "A", 0)
