@@ -207,7 +207,6 @@ Public Class Frmlist
             ' With auto-generation off, only these 13 columns show, whatever tbl_fam holds.
             .AutoGenerateColumns = False
             .ColumnCount = 13
-            .DataSource = ds.Tables("familys")
 
             '0
             .Columns(0).Name = "FamId"
@@ -267,7 +266,7 @@ Public Class Frmlist
                 .Columns(6).Width = qh / dtgw * 120
                 .Columns(6).Visible = True
             Else
-                .Columns(6).Width = 0
+                .Columns(6).Width = .Columns(6).MinimumWidth
                 .Columns(6).Visible = False
             End If
 
@@ -296,7 +295,7 @@ Public Class Frmlist
             If aLang = "Heb" Then .Columns(10).HeaderText = "ילדים"
             If aLang = "Eng" Then .Columns(10).HeaderText = "Child"
             .Columns(10).DataPropertyName = "Childs"
-            .Columns(10).Width = 0
+            .Columns(10).Width = .Columns(10).MinimumWidth
             .Columns(10).Visible = False
 
             '11
@@ -310,9 +309,10 @@ Public Class Frmlist
             If aLang = "Heb" Then .Columns(12).HeaderText = "תאריך"
             If aLang = "Eng" Then .Columns(12).HeaderText = "Date"
             .Columns(12).DataPropertyName = "var4"
-            .Columns(12).Width = 0
+            .Columns(12).Width = .Columns(12).MinimumWidth
             .Columns(12).Visible = False
 
+            .DataSource = ds.Tables("familys")
         End With
 
         SortDirection = System.ComponentModel.ListSortDirection.Ascending
@@ -345,7 +345,6 @@ Public Class Frmlist
         With dtg
             .AutoGenerateColumns = False
             .ColumnCount = 13
-            .DataSource = ds.Tables("users")
 
             '0
             n = 0
@@ -431,7 +430,7 @@ Public Class Frmlist
                 .Columns(n).Width = qh / dtgw * 130
                 .Columns(n).Visible = True
             Else
-                .Columns(n).Width = 0
+                .Columns(n).Width = .Columns(n).MinimumWidth
                 .Columns(n).Visible = False
             End If
 
@@ -460,6 +459,7 @@ Public Class Frmlist
             .Columns(n).Visible = False
 
 
+            .DataSource = ds.Tables("users")
         End With
 
         SortDirection = System.ComponentModel.ListSortDirection.Ascending
@@ -623,7 +623,7 @@ Next1:
 
         Dim tbfam As String
 
-        ' tbfam is set only for these six userString values. The typed text reaches the query only
+        ' tbfam is set only for these seven userString values. The typed text reaches the query only
         ' through the parameter.
         If userString = "familyname" Then tbfam = "familyname & ' ' & fathername & ' ' & mothername & ' ' & familyoldname"
         If userString = "fathername" Then tbfam = "fathername & ' ' & familyname & ' ' & mothername & ' ' & familyoldname"
@@ -631,6 +631,7 @@ Next1:
         If userString = "familyoldname" Then tbfam = "familyoldname & ' ' & familyname & ' ' & fathername & ' ' & mothername"
         If userString = "weddate" Then tbfam = "weddate & ' ' &  familyname & ' ' & fathername & ' ' & mothername & ' ' & familyoldname"
         If userString = "str2" Then tbfam = "str2 & ' ' &  familyname & ' ' & fathername & ' ' & mothername & ' ' & familyoldname"
+        If userString = "childnum" Then tbfam = "childnum & ' ' &  familyname & ' ' & fathername & ' ' & mothername & ' ' & familyoldname"
 
         If TxtFindSetDef = False Then
             sql = "SELECT * FROM tbl_fam where " & tbfam & " like ?"
