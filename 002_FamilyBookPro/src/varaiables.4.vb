@@ -391,6 +391,7 @@ line2000:
         da.Fill(ds, "childfamily")
 
         Dim i = ds.Tables("childfamily").Rows.Count
+        Dim iFamId As Integer = If(i > 0, ds.Tables("childfamily").Rows(0).Item(1), 0)
 
         ds.Clear()
 
@@ -412,10 +413,10 @@ line2000:
         Next
         If con.State = ConnectionState.Open Then con.Close()
 
-        ' Both branches read the slot-above-20 rows now in ds. When both counts are 0, m_StrFamId
-        ' is left unchanged.
+        ' The first branch takes the family of the first slot-below-20 row, the second the
+        ' slot-above-20 rows now in ds. When both counts are 0, m_StrFamId is left unchanged.
         If i > 0 Then
-            m_StrFamId = ds.Tables("childfamily").Rows(0).Item(1)
+            m_StrFamId = iFamId
         ElseIf n > 0 Then
             m_StrFamId = ds.Tables("childfamily").Rows(0).Item(1)
         End If

@@ -35,8 +35,9 @@ Public Class FrmlistTests
 
     ' A person as SaveUsersAddNewFamilyInfo writes one, and their place as SaveFamilyUsersId does.
     Private Function AddPerson(ByVal first As String, ByVal family As String, ByVal famId As Integer, ByVal slot As Integer, ByVal ownFamily As Integer) As Integer
-        Dim id As Integer = Insert("INSERT INTO tbl_user (UserBName, userBFam, userOFam, userima, useraba, benbat, userDate, userBurndateHeb, str4, var3) VALUES (?, ?, '', '', '', ?, ?, '', '', '9999')",
-                                   first, family, If(slot = 22, 0, 1), New Date(1990, 5, 1))
+        Dim none As New Date(1111, 11, 11)
+        Dim id As Integer = Insert("INSERT INTO tbl_user (UserBName, userMName, userOName, userBFam, userOFam, userima, useraba, userDate, userBritD, userbarD, userEdate, userEdateHeb, benbat, userBurndateHeb, userInfo1, str1, str2, str3, str4, var1, var2, var3, var4, userInfo2, userInfo3) VALUES (?, '', '', ?, '', '', '', ?, ?, ?, ?, '', ?, '', '', '', '', '', '000000000000000000', '0', '0', '9999', '0', '', '')",
+                                   first, family, New Date(1990, 5, 1), none, none, none, If(slot = 22, 0, 1))
         Insert("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid, str1, str2, str3, str4, var1, var2, var3, var4) VALUES (?, ?, ?, ?, '', '', '', '', '0', '0', '0', '0')", famId, id, slot, ownFamily)
         Return id
     End Function
