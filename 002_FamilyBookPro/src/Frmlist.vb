@@ -1545,23 +1545,24 @@ Rt2:
     End Sub
     ''' <summary>
     ''' Deletion order: family users, then each slot's user and pictures, then history and video,
-    ''' then the family row. This works from the globals m_StrUsersId and m_StrFamId, not the c_
-    ''' fields filled during the click.
+    ''' then the family row. The clicked family comes from the c_ fields filled during the click,
+    ''' through m_StrFamId, which the delete routines read.
     ''' </summary>
     Private Sub DelFamilyApprove()
 
+        m_StrFamId = c_StrFamId
         DeleteFamilyUsers()
 
         Dim h As Integer
 
         For h = 1 To GetFamilyUsersNum
-            m_StrUserId = m_StrUsersId(h)
+            m_StrUserId = c_StrUsersId(h)
             DeleteUsers()
             DeleteUserPic()
         Next
 
         For h = 21 To 22
-            m_StrUserId = m_StrUsersId(h)
+            m_StrUserId = c_StrUsersId(h)
             DeleteUsers()
             DeleteUserPic()
         Next
@@ -1577,7 +1578,7 @@ Rt2:
             loadedFamId = 0
             frmTop.ResetAllFamInf()
         Else
-            loadedFamId = m_StrFamId
+            m_StrFamId = loadedFamId
             GetFamilyUsersId()
         End If
 

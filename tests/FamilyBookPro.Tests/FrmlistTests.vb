@@ -8,6 +8,7 @@ Imports FamilyBookPro
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class FrmlistTests
     Private levi, levin, cohen, dan As Integer
+    Private treeInfo As String
 
     <SetUp>
     Public Sub SetUp()
@@ -17,7 +18,7 @@ Public Class FrmlistTests
         ShowHebDates = "True"
         DateStrFormatM = "m"
         WReso = Screen.PrimaryScreen.Bounds.Right : HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100
-        m_StrFamId = 0 : loadedFamId = 0
+        m_StrFamId = 0 : loadedFamId = 0 : GolbalStrMessageSet = False
         levi = AddFamily("Levi", "David", "Sara", "Katz", 1)
         dan = AddPerson("Dan", "Levi", levi, 1, 0)
         levin = AddFamily("Levin", "Yosef", "Miri", "Adler", 0)
@@ -106,5 +107,100 @@ Public Class FrmlistTests
         Assert.AreEqual(CStr(dan), Find(f, "Dan L"))
         Click(f, dan)
         Assert.AreEqual(levi, loadedFamId)
+    End Sub
+
+    ' Closes the modal frmTree that a tree pick opens, before its timer starts drawing, keeping the
+    ' names it shows.
+    Private Sub CloseTreeWhenShown()
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each form As Form In Application.OpenForms
+                                   If TypeOf form Is frmTree Then t.Stop() : treeInfo = DirectCast(form, frmTree).LblInfo.Text : DirectCast(form, frmTree).Timer1.Enabled = False : form.Close() : Exit For
+                               Next
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Test>
+    Public Sub TreePicksHandThePersonOrFamilyToTheTree()
+        CloseTreeWhenShown()
+        Dim f As Frmlist = Open("ShowUsersTree")
+        Find(f, "Dan")
+        Click(f, dan)
+        Assert.AreEqual(dan, pp_StrUserId)
+        Assert.AreEqual("Dan Levi", treeInfo)
+        Assert.IsTrue(f.IsDisposed)
+        CloseTreeWhenShown()
+        f = Open("ShowFamilyTree")
+        Click(f, levin)
+        Assert.AreEqual(levin, pp_StrFamId)
+        Assert.AreEqual("Yosef and Miri Levin", treeInfo)
+    End Sub
+
+    <Test>
+    Public Sub SettingsPickSetsTheStartFamily()
+        Click(Open("DefFamilyList"), cohen)
+        Assert.AreEqual(cohen, StartFamId)
+        Assert.AreEqual("Moshe and Rina Cohen", FamilyBookPro.My.MyProject.Forms.frmSettings.LblStartFamName.Text)
+    End Sub
+
+    <Test>
+    Public Sub LinkPickRefusesTheSameFamilyAndOneWithoutChildren()
+        loadedFamId = levi
+        Dim f As Frmlist = Open("ShowFamilyListChooseExistFam")
+        Click(f, levi)
+        Assert.AreEqual("You can't Choose the same Family", f.lblExplain.Text)
+        FamUserNumEdit = 21
+        Click(f, cohen)
+        StringAssert.StartsWith("No Kids", f.lblExplain.Text)
+        Assert.AreEqual("", S_StrFamId.ToString.Replace("0", ""))
+    End Sub
+
+    <Test>
+    Public Sub DeleteRemovesTheClickedFamilyWithItsPeopleHistoryAndVideos()
+        m_StrFamId = levi : loadedFamId = levi
+        GetFamilyUsersId()
+        For Each id As Integer In {levi, cohen}
+            Insert("INSERT INTO tbl_fam_info (faminfo, famid) VALUES ('story', ?)", id)
+            Insert("INSERT INTO tbl_vid (VidTitle, famid) VALUES ('film', ?)", id)
+        Next
+        Dim f As Frmlist = Open("DeleteFamily")
+        Click(f, cohen)
+        Assert.AreEqual("Moshe and Rina Cohen", f.LblDelFamilyName.Text)
+        TestDb.Invoke(f, "BtnFamilyApproveDel_Click", f, EventArgs.Empty)
+        Assert.AreEqual(0, FamilyRows(cohen))
+        Assert.AreEqual(6, FamilyRows(levi))
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_user WHERE UserBName IN ('Moshe', 'Rina')"))
+        Assert.AreEqual(levi, loadedFamId)
+    End Sub
+
+    <Test>
+    Public Sub DeleteIsRefusedWhileAChildHasAFamilyOfTheirOwn()
+        Insert("UPDATE tbl_child_fam SET loadcfamid = ? WHERE userid = ?", levin, dan)
+        Dim f As Frmlist = Open("DeleteFamily")
+        Click(f, levi)
+        Assert.IsTrue(GolbalStrMessageSet)
+        Assert.IsTrue(f.IsDisposed)
+        Assert.AreEqual(6, FamilyRows(levi) + 2)
+    End Sub
+
+    ' The family's rows in tbl_fam, tbl_child_fam, tbl_fam_info and tbl_vid.
+    Private Function FamilyRows(ByVal id As Integer) As Integer
+        Return CInt(TestDb.Scalar("SELECT (SELECT count(*) FROM tbl_fam WHERE famid = " & id & ") + (SELECT count(*) FROM tbl_child_fam WHERE famid = " & id &
+                                  ") + (SELECT count(*) FROM tbl_fam_info WHERE famid = " & id & ") + (SELECT count(*) FROM tbl_vid WHERE famid = " & id & ")"))
+    End Function
+
+    <Test>
+    Public Sub ExcelGetsTheGridsHeadersAndRows()
+        Dim book As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Book1.txt")
+        File.Delete(book)
+        Dim f As Frmlist = Open("ShowFamilyList")
+        Find(f, "Levi D")
+        TestDb.Invoke(f, "BtnExcel_Click_1", f, EventArgs.Empty)
+        Dim lines() As String = File.ReadAllLines(book)
+        Assert.AreEqual("מספור" & vbTab & "Family Name" & vbTab & "Father N" & vbTab & "Mother N" & vbTab & "Youth N" & vbTab & "Wedding D" & vbTab & "Hebrew D" & vbTab & "Child", lines(1))
+        Assert.AreEqual("1" & vbTab & "Levi" & vbTab & "David" & vbTab & "Sara" & vbTab & "Katz" & vbTab & "15/03/1980" & vbTab & "" & vbTab & "1", lines(2))
+        Assert.AreEqual(3, lines.Length)
+        f.Close()
     End Sub
 End Class
