@@ -145,7 +145,7 @@ Public Class FrmlistTests
     End Sub
 
     <Test>
-    Public Sub LinkPickRefusesTheSameFamilyAndOneWithoutChildren()
+    Public Sub LinkPickRefusesTheSameFamilyOneWithoutChildrenOrALinkedFatherThenHandsOn()
         loadedFamId = levi
         Dim f As Frmlist = Open("ShowFamilyListChooseExistFam")
         Click(f, levi)
@@ -153,7 +153,15 @@ Public Class FrmlistTests
         FamUserNumEdit = 21
         Click(f, cohen)
         StringAssert.StartsWith("No Kids", f.lblExplain.Text)
-        Assert.AreEqual("", S_StrFamId.ToString.Replace("0", ""))
+        FamUserNumEdit = 1 : FamUserMinEdit = 1
+        Insert("UPDATE tbl_child_fam SET loadcfamid = ? WHERE famid = ? AND cnumber = 21", cohen, levin)
+        Click(f, levin)
+        StringAssert.StartsWith("The Father", f.lblExplain.Text)
+        Insert("UPDATE tbl_child_fam SET loadcfamid = 0 WHERE famid = ?", levin)
+        Click(f, levin)
+        Assert.AreEqual(levin, S_StrFamId)
+        Assert.IsTrue(f.IsDisposed)
+        StringAssert.EndsWith("Miri Levin", FamilyBookPro.My.MyProject.Forms.frmFamily.lbl2Fam.Text)
     End Sub
 
     <Test>
