@@ -189,7 +189,17 @@ Public Class FrmlistTests
         Click(f, levi)
         Assert.IsTrue(GolbalStrMessageSet)
         Assert.IsTrue(f.IsDisposed)
-        Assert.AreEqual(6, FamilyRows(levi) + 2)
+        Assert.AreEqual(4, FamilyRows(levi))
+    End Sub
+
+    <Test>
+    Public Sub DeleteOfTheFamilyOnShowClearsTheMainWindow()
+        m_StrFamId = cohen : loadedFamId = cohen
+        Dim f As Frmlist = Open("DeleteFamily")
+        Click(f, cohen)
+        TestDb.Invoke(f, "BtnFamilyApproveDel_Click", f, EventArgs.Empty)
+        Assert.AreEqual(0, FamilyRows(cohen))
+        Assert.AreEqual(0, loadedFamId)
     End Sub
 
     ' The family's rows in tbl_fam, tbl_child_fam, tbl_fam_info and tbl_vid.
