@@ -153,7 +153,7 @@ Partial Public Class frmTree
 
     End Sub
 
-    Private Sub ChkRtL_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ChkRtL_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkRtL.CheckedChanged
         If ChkRtL.Checked = True Then
             TreeR2L = True
         Else

@@ -20,7 +20,7 @@ Partial Public Class frmTree
         Slidey = 720 : Slidex = 540
         '====================add background====================================
         If BackgoundPicSelect <> "" Then
-            MyPowerSide.Shapes.AddPicture(BackgoundPicSelect, False, True, 0, 0, Slidex, Slidey)
+            MyPowerSide.Shapes.AddPicture(BackgoundPicSelect, False, True, 0, 0, Slidey, Slidex)
             ' Cleared so the background is used for this one slide only.
             BackgoundPicSelect = ""
         End If

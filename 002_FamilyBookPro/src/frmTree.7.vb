@@ -33,7 +33,7 @@ Partial Public Class frmTree
         ddWidth = 720
         ddHeight = 540
         If varaiables.BackgoundPicSelect <> "" Then
-            oSlide.Shapes.AddPicture(varaiables.BackgoundPicSelect, False, True, 0, 0, ddHeight, ddWidth)
+            oSlide.Shapes.AddPicture(varaiables.BackgoundPicSelect, False, True, 0, 0, ddWidth, ddHeight)
             ' Clearing the path keeps the next export from reusing this background.
             varaiables.BackgoundPicSelect = ""
         Else

@@ -712,10 +712,8 @@ no_cahcePs:
         Next
 
         ' After the loop i is lastFam + 1. A family of 5 leaves i = 6, so a second pass runs over
-        ' slots 1 to 22 to fill slots 21 and 22, and then i = 23 ends it. With 20 or more members
-        ' there is no second pass, so slots 21 and 22 keep what they held, and PPExportFamily puts
-        ' FBEmpty.jpg in any that are empty.
-        If i <= 20 Then
+        ' slots 1 to 22 to fill slots 21 and 22, and then i = 23 ends it.
+        If i <= 21 Then
             lastFam = 22
             GoTo no_cahcePs
         End If
