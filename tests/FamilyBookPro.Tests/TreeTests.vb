@@ -1,9 +1,9 @@
 Imports FamilyBookPro
 
 ''' <summary>
-''' Family trees and PowerPoint exports. A family of two grandparents (family 1), their son and
-''' his wife (family 2, linked to family 1 as the father's parents) with two children, and the
-''' first child's own family (3) with one grandchild; each person has a picture. The PowerPoint
+''' Family trees and PowerPoint exports. Family 1: Avraham and Sara, their son Yitzhak. Family 2
+''' (linked to 1 as the father's parents): Yitzhak and Rivka, children Yaakov and Esav. Family 3:
+''' Yaakov and Rachel, child Yosef. Each person has one picture named after him. The PowerPoint
 ''' stand-in writes each presentation to Presentation&lt;n&gt;.txt in the test folder.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
@@ -15,23 +15,29 @@ Public Class TreeTests
         aLang = "Eng"
         licenseStatus = "yeEdit"
         HReso = 1000 : WReso = 1600
+        BackgoundPicSelect = ""
         For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "Presentation*.txt")
             File.Delete(f)
         Next
         Dim people() As String = {"Avraham", "Sara", "Yitzhak", "Rivka", "Yaakov", "Esav", "Rachel", "Yosef"}
         For i As Integer = 0 To people.Length - 1
             Exec("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, benbat) VALUES (?, 'Cohen', '', '', 1)", people(i))
-            Exec("INSERT INTO tbl_pic (picname, userid, defPic) VALUES (?, ?, 1)", people(i) & ".jpg", i + 1)
+            Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES (?, 'H', ?, 1)", people(i) & ".jpg", i + 1)
         Next
-        Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, ChildNum, abaGaros, imaGrosa, ShowBothFam, var1) VALUES ('Cohen', 'Avraham', 'Sara', 1, 0, 0, 0, '1')")
-        Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, ChildNum, abaGaros, imaGrosa, ShowBothFam, var1) VALUES ('Cohen', 'Yitzhak', 'Rivka', 2, 1, 0, 0, '1')")
-        Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, ChildNum, abaGaros, imaGrosa, ShowBothFam, var1) VALUES ('Cohen', 'Yaakov', 'Rachel', 1, 2, 0, 0, '1')")
-        ' famid, userid, cnumber, loadcfamid
+        AddFamily("Avraham", "Sara", 1, 0)
+        AddFamily("Yitzhak", "Rivka", 2, 1)
+        AddFamily("Yaakov", "Rachel", 1, 2)
+        ' famid, userid, cnumber (1-20 children, 21 father, 22 mother), loadcfamid
         For Each row() As Integer In {New Integer() {1, 1, 21, 0}, New Integer() {1, 2, 22, 0}, New Integer() {1, 3, 1, 2},
                                       New Integer() {2, 3, 21, 1}, New Integer() {2, 4, 22, 0}, New Integer() {2, 5, 1, 3}, New Integer() {2, 6, 2, 0},
                                       New Integer() {3, 5, 21, 2}, New Integer() {3, 7, 22, 0}, New Integer() {3, 8, 1, 0}}
             Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid) VALUES (?, ?, ?, ?)", row(0), row(1), row(2), row(3))
         Next
+    End Sub
+
+    Private Shared Sub AddFamily(ByVal father As String, ByVal mother As String, ByVal children As Integer, ByVal fathersParents As Integer)
+        Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, FamilyOldName, WedDate, ChildNum, abaGaros, imaGrosa, ShowBothFam, str1, var1, var3) VALUES ('Cohen', ?, ?, '', '1111-11-11 00:00:00', ?, ?, 0, 0, '0', '1', '9')",
+             father, mother, children, fathersParents)
     End Sub
 
     Private Shared Sub Exec(ByVal sqlText As String, ParamArray values() As Object)
@@ -46,11 +52,15 @@ Public Class TreeTests
         End Using
     End Sub
 
-    ''' <summary>The one presentation written since SetUp, as text.</summary>
-    Private Shared Function Slides() As String
-        Dim files() As String = Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "Presentation*.txt")
-        Assert.AreEqual(1, files.Length, "presentations written")
-        Return File.ReadAllText(files(0))
+    ''' <summary>The newest presentation, as text, picture folders left out.</summary>
+    Private Shared Function LastSlides() As String
+        Dim newest As String = Nothing, number As Integer = 0
+        For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "Presentation*.txt")
+            Dim n As Integer = CInt(Path.GetFileNameWithoutExtension(f).Substring(12))
+            If n > number Then number = n : newest = f
+        Next
+        Assert.IsNotNull(newest, "no presentation written")
+        Return Text.RegularExpressions.Regex.Replace(File.ReadAllText(newest), "Picture [^ ]*\\", "Picture ")
     End Function
 
     ''' <summary>Opens frmTree as Frmlist does and lets its timer work out the tree.</summary>
@@ -58,44 +68,142 @@ Public Class TreeTests
         FormFocusList = mode
         Dim tree As New frmTree
         tree.Show()
-        Dim until As Date = Now.AddSeconds(20)
+        Dim until As Date = Now.AddSeconds(30)
         Do While tree.Timer1.Enabled AndAlso Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(20)
         Loop
-        TestContext.WriteLine("tSnia=" & TestDb.Field(tree, "tSnia") & " timer=" & tree.Timer1.Enabled)
+        Return tree
+    End Function
+
+    Private Shared Function PersonTree(ByVal generations As Integer) As frmTree
+        pp_StrUserId = 5 : pp_strUserName = "Yaakov" : pp_StrFamName = "Cohen" : pp_StrUserMin = 1
+        Dim tree As frmTree = OpenTree("ShowUsersTree")
+        Dim choice() As RadioButton = {tree.RbtDor1, tree.RbtDor2, tree.RbtDor3}
+        choice(generations - 1).Checked = True
         Return tree
     End Function
 
     <Test>
-    Public Sub PersonTree()
-        pp_StrUserId = 5 : pp_strUserName = "Yaakov" : pp_StrFamName = "Cohen" : pp_StrUserMin = 1
-        Dim tree As frmTree = OpenTree("ShowUsersTree")
-        TestContext.WriteLine("setPPs=" & setPPs & " r1=" & tree.RbtDor1.Checked & " r2=" & tree.RbtDor2.Checked & " r3=" & tree.RbtDor3.Checked)
-        For r As Integer = 1 To 3
-            Dim rb As RadioButton = {tree.RbtDor1, tree.RbtDor2, tree.RbtDor3}(r - 1)
-            
-            For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "Presentation*.txt")
-                File.Delete(f)
-            Next
-            setPPs = {5, 15, 20}(r - 1)
-            Try
-                TestDb.Invoke(tree, "PPExport")
-            Catch ex As Exception
-                TestContext.WriteLine("gen " & r & ": " & ex.ToString())
-            End Try
-            For Each f As String In Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "Presentation*.txt")
-                TestContext.WriteLine("gen " & r & ": " & File.ReadAllText(f))
-            Next
-        Next
+    Public Sub PersonTreeOfThreeGenerationsShowsParentsSiblingsSpouseAndChild()
+        Dim tree As frmTree = PersonTree(3)
+        Assert.IsTrue(tree.RbtDor3.Enabled)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yitzhak.jpg left 380 top 270 width 100 height 125", slides)
+        StringAssert.Contains("Picture Rivka.jpg left 260 top 270", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 275 top 100 width 120 height 160", slides)
+        StringAssert.Contains("Picture Esav.jpg left 220 top 190", slides)
+        StringAssert.Contains("Picture Rachel.jpg left 400 top 100", slides)
+        StringAssert.Contains("Picture Yosef.jpg left 305 top 20", slides)
     End Sub
 
     <Test>
-    Public Sub FamilyTree()
+    Public Sub OneAndTwoGenerationTreesLayTheBackgroundAcrossTheSlideAndFollowTheRtLChoice()
+        Dim tree As frmTree = PersonTree(2)
+        TestDb.Invoke(tree, "PicTree1_Click", tree, EventArgs.Empty)
+        tree.ChkRtL.Checked = False
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture FBTree1.jpg left 0 top 0 width 720 height 540", slides)
+        ' Left to right puts the spouse in the upper parent place.
+        StringAssert.Contains("Picture Rachel.jpg left 390 top 23", slides)
+
+        tree = PersonTree(1)
+        TestDb.Invoke(tree, "PicTree2_Click", tree, EventArgs.Empty)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        slides = LastSlides()
+        StringAssert.Contains("Picture FBTree2.jpg left 0 top 0 width 720 height 540", slides)
+        StringAssert.Contains("Picture Yosef.jpg", slides)
+        Assert.AreEqual("", BackgoundPicSelect)
+    End Sub
+
+    <Test>
+    Public Sub FamilyTreeShowsParentsChildrenSpousesAndGrandchildren()
         pp_StrFamId = 2 : pp_StrFullFamilyName = "Yitzhak and Rivka Cohen"
         Dim tree As frmTree = OpenTree("ShowFamilyTree")
-        TestContext.WriteLine("setPPs=" & setPPs)
         TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
-        TestContext.WriteLine(Slides())
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yitzhak.jpg left 230 top 10 width 120 height 160", slides)
+        StringAssert.Contains("Picture Rivka.jpg left 370 top 10", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 124 top 200", slides)
+        StringAssert.Contains("Picture Rachel.jpg left 240 top 200", slides)
+        StringAssert.Contains("Picture Esav.jpg left 356 top 200", slides)
+        StringAssert.Contains("Picture Yosef.jpg", slides)
+
+        ' A family without grandchildren is drawn by the one-generation layout.
+        pp_StrFamId = 3 : pp_StrFullFamilyName = "Yaakov and Rachel Cohen"
+        tree = OpenTree("ShowFamilyTree")
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        slides = LastSlides()
+        StringAssert.Contains("Picture Yaakov.jpg left 158 top 285", slides)
+        StringAssert.Contains("Picture Rachel.jpg left 370 top 285", slides)
+        StringAssert.Contains("Picture Yosef.jpg", slides)
+    End Sub
+    ''' <summary>frmTop's "print the family" button on the family it shows.</summary>
+    Private Shared Sub ExportShownFamily(ByVal famId As Integer)
+        Dim top As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop
+        loadedFamId = famId
+        TestDb.Invoke(top, "CheckFamInfo")
+        m_StrFamId = famId
+        GetFamilyUsersId()
+        TestDb.Invoke(top, "GetPicturesExport_Click", top, EventArgs.Empty)
+    End Sub
+
+    <Test>
+    Public Sub CurrentFamilyGoesOnASlideChildrenAboveParents()
+        ExportShownFamily(2)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yaakov.jpg left 177 top 20 width 168 height 218.4", slides)
+        StringAssert.Contains("Picture Esav.jpg left 365 top 20", slides)
+        StringAssert.Contains("Picture Yitzhak.jpg left 370 top 270 width 200 height 260", slides)
+        StringAssert.Contains("Picture Rivka.jpg left 150 top 270", slides)
+    End Sub
+
+    <Test>
+    Public Sub AFamilyOfTwentyChildrenStillShowsItsParents()
+        For c As Integer = 3 To 20
+            Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid) VALUES (2, 6, ?, 0)", c)
+        Next
+        Exec("UPDATE tbl_fam SET ChildNum = 20 WHERE famid = 2")
+        ExportShownFamily(2)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Rivka.jpg left 150 top 260", slides)
+        StringAssert.Contains("Picture Yitzhak.jpg left 370 top 260", slides)
+    End Sub
+
+    <Test>
+    Public Sub GalleryPicturesGoOnePerSlide()
+        Exec("UPDATE tbl_pic SET picsize = 'L' WHERE userid = 5")
+        Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES ('Yaakov2.jpg', 'H', 5, 0)")
+        Exec("UPDATE tbl_pic SET picdate = '1111-11-11 00:00:00', str1 = '0', var1 = 0, var2 = 0, var3 = 0")
+        For Each name As String In {"Yaakov.jpg", "Yaakov2.jpg"}
+            Using picture As New Bitmap(4, 4)
+                picture.Save(Path.Combine(FBFileLocation, "FBPictures", name), Imaging.ImageFormat.Jpeg)
+            End Using
+        Next
+        FormFocus20PicsShow = "ShowUserPic" : FamUserIdEdit = 5
+        Dim gallery As New frm20Pics
+        gallery.Show()
+        TestDb.Invoke(gallery, "BtnExportAllPP_Click", gallery, EventArgs.Empty)
+        StringAssert.Contains("Slide 1 layout 12" & vbLf & "Picture Yaakov.jpg left 10 top 10 width 700 height 520" & vbLf &
+                              "Slide 2 layout 12" & vbLf & "Picture Yaakov2.jpg left 140 top 10 width 420 height 520", LastSlides().Replace(vbCr, ""))
+        ' The picture the user clicks is the current one (once the shown one has loaded).
+        Dim until As Date = Now.AddMilliseconds(500)
+        Do While Now < until
+            Application.DoEvents()
+        Loop
+        Dim tiles() As PictureBox = TestDb.Field(gallery, "arr20Pic")
+        TestDb.Invoke(gallery, "newPictureBox_MouseClick", tiles(2), New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        TestDb.Invoke(gallery, "BtnExport1PP_Click", gallery, EventArgs.Empty)
+        StringAssert.EndsWith("Slide 1 layout 12" & vbLf & "Picture Yaakov2.jpg left 140 top 10 width 420 height 520" & vbLf, LastSlides().Replace(vbCr, ""))
+        gallery.Dispose()
+    End Sub
+
+    <Test>
+    Public Sub StartUpFindsPowerPoint()
+        PPsAppExist = False
+        TestDb.Invoke(New frmFirst, "CheckPP")
+        Assert.IsTrue(PPsAppExist)
     End Sub
 End Class
