@@ -1,10 +1,11 @@
 Imports FamilyBookPro
 
 ''' <summary>
-''' Family trees and PowerPoint exports. Family 1: Avraham and Sara, their son Yitzhak. Family 2
-''' (linked to 1 as the father's parents): Yitzhak and Rivka, children Yaakov and Esav. Family 3:
-''' Yaakov and Rachel, child Yosef. Each person has one picture named after him. The PowerPoint
-''' stand-in writes each presentation to Presentation&lt;n&gt;.txt in the test folder.
+''' Family trees and PowerPoint exports. Family 1: Avraham and Sara, their son Yitzhak. Family 2:
+''' Yitzhak and Rivka, children Yaakov and Esav. Family 3: Yaakov and Rachel, child Yosef. Each
+''' row links the person's other family (loadcfamid) as the program writes it. Each person has one
+''' picture named after him. The PowerPoint stand-in writes each presentation to
+''' Presentation&lt;n&gt;.txt in the test folder.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class TreeTests
@@ -24,9 +25,9 @@ Public Class TreeTests
             Exec("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, benbat) VALUES (?, 'Cohen', '', '', 1)", people(i))
             Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES (?, 'H', ?, 1)", people(i) & ".jpg", i + 1)
         Next
-        AddFamily("Avraham", "Sara", 1, 0)
-        AddFamily("Yitzhak", "Rivka", 2, 1)
-        AddFamily("Yaakov", "Rachel", 1, 2)
+        AddFamily("Avraham", "Sara", 1)
+        AddFamily("Yitzhak", "Rivka", 2)
+        AddFamily("Yaakov", "Rachel", 1)
         ' famid, userid, cnumber (1-20 children, 21 father, 22 mother), loadcfamid
         For Each row() As Integer In {New Integer() {1, 1, 21, 0}, New Integer() {1, 2, 22, 0}, New Integer() {1, 3, 1, 2},
                                       New Integer() {2, 3, 21, 1}, New Integer() {2, 4, 22, 0}, New Integer() {2, 5, 1, 3}, New Integer() {2, 6, 2, 0},
@@ -35,9 +36,9 @@ Public Class TreeTests
         Next
     End Sub
 
-    Private Shared Sub AddFamily(ByVal father As String, ByVal mother As String, ByVal children As Integer, ByVal fathersParents As Integer)
-        Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, FamilyOldName, WedDate, ChildNum, abaGaros, imaGrosa, ShowBothFam, str1, var1, var3) VALUES ('Cohen', ?, ?, '', '1111-11-11 00:00:00', ?, ?, 0, 0, '0', '1', '9')",
-             father, mother, children, fathersParents)
+    Private Shared Sub AddFamily(ByVal father As String, ByVal mother As String, ByVal children As Integer)
+        Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, FamilyOldName, WedDate, ChildNum, abaGaros, imaGrosa, ShowBothFam, str1, var1, var3) VALUES ('Cohen', ?, ?, '', '1111-11-11 00:00:00', ?, 0, 0, 0, '0', '1', '9')",
+             father, mother, children)
     End Sub
 
     Private Shared Sub Exec(ByVal sqlText As String, ParamArray values() As Object)
@@ -85,13 +86,15 @@ Public Class TreeTests
     End Function
 
     <Test>
-    Public Sub PersonTreeOfThreeGenerationsShowsParentsSiblingsSpouseAndChild()
+    Public Sub PersonTreeOfThreeGenerationsShowsGrandparentsParentsSiblingsSpouseAndChild()
         Dim tree As frmTree = PersonTree(3)
         Assert.IsTrue(tree.RbtDor3.Enabled)
         TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
         Dim slides As String = LastSlides()
         StringAssert.Contains("Picture Yitzhak.jpg left 380 top 270 width 100 height 125", slides)
         StringAssert.Contains("Picture Rivka.jpg left 260 top 270", slides)
+        StringAssert.Contains("Picture Avraham.jpg left 540 top 405", slides)
+        StringAssert.Contains("Picture Sara.jpg left 420 top 405", slides)
         StringAssert.Contains("Picture Yaakov.jpg left 275 top 100 width 120 height 160", slides)
         StringAssert.Contains("Picture Esav.jpg left 220 top 190", slides)
         StringAssert.Contains("Picture Rachel.jpg left 400 top 100", slides)
