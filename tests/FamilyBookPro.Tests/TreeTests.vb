@@ -77,8 +77,8 @@ Public Class TreeTests
         Return tree
     End Function
 
-    Private Shared Function PersonTree(ByVal generations As Integer) As frmTree
-        pp_StrUserId = 5 : pp_strUserName = "Yaakov" : pp_StrFamName = "Cohen" : pp_StrUserMin = 1
+    Private Shared Function PersonTree(ByVal generations As Integer, Optional ByVal userId As Integer = 5) As frmTree
+        pp_StrUserId = userId : pp_strUserName = "Yaakov" : pp_StrFamName = "Cohen" : pp_StrUserMin = 1
         Dim tree As frmTree = OpenTree("ShowUsersTree")
         Dim choice() As RadioButton = {tree.RbtDor1, tree.RbtDor2, tree.RbtDor3}
         choice(generations - 1).Checked = True
@@ -119,6 +119,19 @@ Public Class TreeTests
         StringAssert.Contains("Picture FBTree2.jpg left 0 top 0 width 720 height 540", slides)
         StringAssert.Contains("Picture Yosef.jpg", slides)
         Assert.AreEqual("", BackgoundPicSelect)
+    End Sub
+
+    <Test>
+    Public Sub AChildWithoutAFamilyIsOfferedTwoGenerations()
+        Dim tree As frmTree = PersonTree(2, 6)
+        Assert.IsTrue(tree.RbtDor1.Enabled)
+        Assert.IsFalse(tree.RbtDor3.Enabled)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Esav.jpg left 170 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 295 top 240", slides)
+        StringAssert.Contains("Picture Yitzhak.jpg left 370 top 360", slides)
+        StringAssert.Contains("Picture Rivka.jpg left 230 top 360", slides)
     End Sub
 
     <Test>
