@@ -862,9 +862,8 @@ licenseDone:
 
         End If
 
-        ' Each block below writes a default for a setting still at its "None" or 1000 mark. Only
-        ' some blocks also update the in-memory value; the others keep the mark until the next
-        ' start.
+        ' Each block below writes a default for a setting still at its "None" or 1000 mark and
+        ' sets the in-memory value to it.
         If DateSyntaxInt = 1000 Then
 
             TblSysFixStr = "DateSyntax"
@@ -879,7 +878,7 @@ licenseDone:
             TblSysFixStr = "ShowHebDates"
             TblSysVar1 = "True"
             writeTblSysFix()
-            ShowHebDates = "0"
+            ShowHebDates = "True"
 
         End If
 
@@ -888,6 +887,7 @@ licenseDone:
             TblSysFixStr = "StartFamId"
             TblSysVar1 = "0"
             writeTblSysFix()
+            StartFamName = ""
 
         End If
 
@@ -905,6 +905,7 @@ licenseDone:
             TblSysFixStr = "PicTiming"
             TblSysVar1 = CType(3, String)
             writeTblSysFix()
+            PicTiming = 3
 
         End If
 
@@ -913,6 +914,7 @@ licenseDone:
             TblSysFixStr = "ShowUserPicInFam"
             TblSysVar1 = "True"
             writeTblSysFix()
+            ShowUserPicInFam = "True"
 
         End If
 
@@ -921,6 +923,7 @@ licenseDone:
             TblSysFixStr = "UserBigPic"
             TblSysVar1 = "True"
             writeTblSysFix()
+            UserBigPic = "True"
 
         End If
 
@@ -929,6 +932,7 @@ licenseDone:
             TblSysFixStr = "ShowEvents"
             TblSysVar1 = "EngEvents"
             writeTblSysFix()
+            ShowEventsBy = "EngEvents"
 
         End If
 
@@ -937,6 +941,7 @@ licenseDone:
             TblSysFixStr = "ChangeUserPic"
             TblSysVar1 = "True"
             writeTblSysFix()
+            ChangeUserPic = "True"
 
         End If
 
@@ -945,6 +950,7 @@ licenseDone:
             TblSysFixStr = "CopyPicBackup"
             TblSysVar1 = "True"
             writeTblSysFix()
+            CopyPicBackup = "True"
 
         End If
 
@@ -953,6 +959,7 @@ licenseDone:
             TblSysFixStr = "ColorSet"
             TblSysVar1 = "True"
             writeTblSysFix()
+            ColorSet = "True"
 
         End If
 

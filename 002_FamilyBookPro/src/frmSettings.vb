@@ -343,6 +343,7 @@ Public Class frmSettings
         LoadSysInf()
         'show the live syst inf
         ShowSysInf()
+        ColorSelectIntCahnge = ColorSelectInt
         If ColorSelectInt = 0 Then
             BtnResetColor.Visible = False
         End If
