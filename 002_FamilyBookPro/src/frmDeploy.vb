@@ -94,18 +94,9 @@ Public Class frmDeploy
 
 
         GetDeploySettings()
-        ' Any language other than "Heb" gets the English title strings.
-        If Not aLang = "Heb" Then
 
-            txtWellcome1.Text = lblWelcomeStrEng
-            txtWellcome2.Text = lblWelcome2StrEng
-
-        Else
-
-            txtWellcome1.Text = lblWelcomeStr
-            txtWellcome2.Text = lblWelcome2Str
-
-        End If
+        txtWellcome1.Text = lblWelcomeStr
+        txtWellcome2.Text = lblWelcome2Str
 
         txtDeployUser.Text = lblDeployUserStr
         txtUserCredit.Text = lblDeployUserCreditStr

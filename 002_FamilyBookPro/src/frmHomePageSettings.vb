@@ -119,16 +119,6 @@ Public Class frmHomePageSettings
             ld = Nothing
         End If
 
-        ' The confirmation starts before SaveChanges runs and is shown whatever the save does.
-        If aLang = "Heb" Then
-            msgStr = "הנתונים נשמרו"
-        End If
-        If aLang = "Eng" Then
-            msgStr = "Data Saved"
-        End If
-        messageOnHomeSet()
-
-
         ' The update button stays hidden until a text box is clicked or a new picture is chosen.
         BtnSaveOrEdit.Visible = False
         ' This runs before SaveChanges, which then reads UserDeployNotSetYet.
@@ -136,6 +126,14 @@ Public Class frmHomePageSettings
 
 
         SaveChanges()
+
+        If aLang = "Heb" Then
+            msgStr = "הנתונים נשמרו"
+        End If
+        If aLang = "Eng" Then
+            msgStr = "Data Saved"
+        End If
+        messageOnHomeSet()
 
     End Sub
 
@@ -162,18 +160,19 @@ Public Class frmHomePageSettings
 
         MaxRows = ds.Tables("sys").Rows.Count
 
-        ' Each row is matched on column 1 as a key. Column 2 takes the edited value, and column 3
+        ' Each row is matched on column 1 as a key. Column 2 takes the edited value (column 4 the
+        ' English titles), and column 3
         ' is written too only while UserDeployNotSetYet is true. Rows with other keys are left as
         ' read, and a missing key row is never inserted.
         For X As Integer = 0 To MaxRows - 1
 
             If ds.Tables("sys").Rows(X).Item(1).ToString = "TitleTop" Then
-                ds.Tables("sys").Rows(X).Item(2) = txtWellcome1.Text
+                ds.Tables("sys").Rows(X).Item(If(aLang = "Heb", 2, 4)) = txtWellcome1.Text
                 If UserDeployNotSetYet Then ds.Tables("sys").Rows(X).Item(3) = txtWellcome1.Text
             End If
 
             If ds.Tables("sys").Rows(X).Item(1).ToString = "Title" Then
-                ds.Tables("sys").Rows(X).Item(2) = txtWellcome2.Text
+                ds.Tables("sys").Rows(X).Item(If(aLang = "Heb", 2, 4)) = txtWellcome2.Text
                 If UserDeployNotSetYet Then ds.Tables("sys").Rows(X).Item(3) = txtWellcome2.Text
             End If
 

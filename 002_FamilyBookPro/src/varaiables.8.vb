@@ -333,21 +333,21 @@ Partial Module varaiables
         Dim a As Integer
         For a = 0 To MaxRows - 1
             If ds.Tables("sys").Rows(a).Item(1).ToString = "TitleTop" Then
-                If ds.Tables("sys").Rows(a).Item(2).ToString <> "0" Then
+                If ds.Tables("sys").Rows(a).Item(3).ToString <> "0" Then
                     lblWelcomeStr = ds.Tables("sys").Rows(a).Item(3).ToString
                 Else
                     lblWelcomeStr = ""
                 End If
             End If
             If ds.Tables("sys").Rows(a).Item(1).ToString = "Title" Then
-                If ds.Tables("sys").Rows(a).Item(2).ToString <> "0" Then
+                If ds.Tables("sys").Rows(a).Item(3).ToString <> "0" Then
                     lblWelcome2Str = ds.Tables("sys").Rows(a).Item(3).ToString
                 Else
                     lblWelcome2Str = ""
                 End If
             End If
             If ds.Tables("sys").Rows(a).Item(1).ToString = "PicStart" Then
-                If ds.Tables("sys").Rows(a).Item(2).ToString <> "0" Then
+                If ds.Tables("sys").Rows(a).Item(3).ToString <> "0" Then
                     picStartDeploy = ds.Tables("sys").Rows(a).Item(3).ToString
                 Else
                     If picStartDeploy = "" Then
@@ -356,21 +356,21 @@ Partial Module varaiables
                 End If
             End If
             If ds.Tables("sys").Rows(a).Item(1).ToString = "UserDeploy" Then
-                If ds.Tables("sys").Rows(a).Item(2).ToString <> "0" Then
+                If ds.Tables("sys").Rows(a).Item(3).ToString <> "0" Then
                     lblDeployUserStr = ds.Tables("sys").Rows(a).Item(3).ToString
                 Else
                     lblDeployUserStr = ""
                 End If
             End If
             If ds.Tables("sys").Rows(a).Item(1).ToString = "CreditTop" Then
-                If ds.Tables("sys").Rows(a).Item(2).ToString <> "0" Then
+                If ds.Tables("sys").Rows(a).Item(3).ToString <> "0" Then
                     lblDeployUserCreditStr = ds.Tables("sys").Rows(a).Item(3).ToString
                 Else
                     lblDeployUserCreditStr = ""
                 End If
             End If
             If ds.Tables("sys").Rows(a).Item(1).ToString = "CreditDown" Then
-                If ds.Tables("sys").Rows(a).Item(2).ToString <> "0" Then
+                If ds.Tables("sys").Rows(a).Item(3).ToString <> "0" Then
                     lblDeployUserCredit2Str = ds.Tables("sys").Rows(a).Item(3).ToString
                 Else
                     lblDeployUserCredit2Str = ""

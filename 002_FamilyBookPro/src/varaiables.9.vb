@@ -411,6 +411,8 @@ Partial Module varaiables
 
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "TitleTop" Then If ds.Tables("sys").Rows(irow).Item(2).ToString <> "0" Then lblWelcomeStr = ds.Tables("sys").Rows(irow).Item(2).ToString Else lblWelcomeStr = ""
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "Title" Then If ds.Tables("sys").Rows(irow).Item(2).ToString <> "0" Then lblWelcome2Str = ds.Tables("sys").Rows(irow).Item(2).ToString Else lblWelcome2Str = ""
+            If ds.Tables("sys").Rows(irow).Item(1).ToString = "TitleTop" Then If ds.Tables("sys").Rows(irow).Item(4).ToString <> "0" Then lblWelcomeStrEng = ds.Tables("sys").Rows(irow).Item(4).ToString Else lblWelcomeStrEng = ""
+            If ds.Tables("sys").Rows(irow).Item(1).ToString = "Title" Then If ds.Tables("sys").Rows(irow).Item(4).ToString <> "0" Then lblWelcome2StrEng = ds.Tables("sys").Rows(irow).Item(4).ToString Else lblWelcome2StrEng = ""
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "PicStart" Then If ds.Tables("sys").Rows(irow).Item(2).ToString <> "0" Then picStart = ds.Tables("sys").Rows(irow).Item(2).ToString Else picStart = ""
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "UserDeploy" Then If ds.Tables("sys").Rows(irow).Item(2).ToString <> "0" Then lblDeployUserStr = ds.Tables("sys").Rows(irow).Item(2).ToString Else lblDeployUserStr = ""
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "CreditTop" Then If ds.Tables("sys").Rows(irow).Item(2).ToString <> "0" Then lblDeployUserCreditStr = ds.Tables("sys").Rows(irow).Item(2).ToString Else lblDeployUserCreditStr = ""

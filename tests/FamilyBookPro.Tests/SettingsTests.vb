@@ -13,6 +13,7 @@ Public Class SettingsTests
             writeTblSysFix()
         Next
         TestDb.Scalar("UPDATE tbl_sys SET var1 = 'Eng' WHERE sysName = 'Lang'")
+        UserDeployNotSetYet = False
         NextStart()
     End Sub
 
@@ -57,5 +58,89 @@ Public Class SettingsTests
         f.ChkShowUserBigPic.Checked = False
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         Assert.AreEqual("-65536", TestDb.Scalar("SELECT var2 FROM tbl_sys WHERE sysName = 'ColorSet'"))
+    End Sub
+
+    Private Function Sys(ByVal name As String, ByVal column As String) As Object
+        Return TestDb.Scalar("SELECT " & column & " FROM tbl_sys WHERE sysName = '" & name & "'")
+    End Function
+
+    <Test>
+    Public Sub HomePageTitlesGoToTheirLanguagesColumnAndTheNextStartShowsThem()
+        For Each lang As String In {"Eng", "Heb"}
+            aLang = lang
+            Dim f As New frmHomePageSettings
+            TestDb.Invoke(f, "frmHomePageSettings_Load", f, EventArgs.Empty)
+            f.txtWellcome1.Text = lang & " title"
+            f.txtDeployUser.Text = "Dan"
+            TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+            Assert.AreEqual(lang & " title", f.txtWellcome1.Text)
+        Next
+        Assert.AreEqual("Heb title", Sys("TitleTop", "var1"))
+        Assert.AreEqual("Eng title", Sys("TitleTop", "var3"))
+        aLang = "Eng"
+        Dim again As New frmHomePageSettings
+        TestDb.Invoke(again, "frmHomePageSettings_Load", again, EventArgs.Empty)
+        Assert.AreEqual("Eng title", again.txtWellcome1.Text)
+        NextStart()
+        Assert.AreEqual("Heb title", lblWelcomeStr)
+        Assert.AreEqual("Eng title", lblWelcomeStrEng)
+        Assert.AreEqual("Dan", lblDeployUserStr)
+    End Sub
+
+    <Test>
+    Public Sub HomePageShowsDataSavedOnlyAfterTheSave()
+        Dim f As New frmHomePageSettings
+        TestDb.Invoke(f, "frmHomePageSettings_Load", f, EventArgs.Empty)
+        TestDb.Scalar("DROP TABLE tbl_sys")
+        Assert.That(Sub() TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty), Throws.Exception)
+        Assert.AreNotEqual("Data Saved", f.lblMessage.Text)
+    End Sub
+
+    <Test>
+    Public Sub DeployTextsAreKeptInColumnThreeAndShownAgain()
+        Dim f As New frmDeploy
+        TestDb.Invoke(f, "frmDeploy_Load", f, EventArgs.Empty)
+        f.txtWellcome1.Text = "For the cousins"
+        f.txtDeployUser.Text = "Dan"
+        f.ChkPasswordMust.Checked = True
+        f.txtUserPassword.Text = "pw"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual("For the cousins", Sys("TitleTop", "var2"))
+        Assert.AreEqual("0", Sys("TitleTop", "var1"))
+        Assert.AreEqual("1", Sys("Password", "var2"))
+        Assert.AreEqual("pw", Sys("Password", "var6"))
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT COUNT(*) FROM tbl_sys WHERE sysName = 'UserDeploySet'"))
+        f = New frmDeploy
+        TestDb.Invoke(f, "frmDeploy_Load", f, EventArgs.Empty)
+        Assert.AreEqual("For the cousins", f.txtWellcome1.Text)
+        Assert.AreEqual("Dan", f.txtDeployUser.Text)
+    End Sub
+
+    <Test>
+    Public Sub ManageDbDeletesOnlyThePictureRowsWhoseFileIsMissing()
+        File.WriteAllText(Path.Combine(FBPicFolderLocation, "here.jpg"), "x")
+        TestDb.Scalar("INSERT INTO tbl_pic (picname) VALUES ('here.jpg'), ('gone.jpg')")
+        Dim f As New frmManageDb
+        TestDb.Invoke(f, "frmManageDb_Load", f, EventArgs.Empty)
+        TestDb.Invoke(f, "btnPicNoLink_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "BtnDelMissingPic_Click", f, EventArgs.Empty)
+        Assert.AreEqual(1, f.LstMissingPic.Items.Count)
+        TestDb.Invoke(f, "BtnDel_Click", f, EventArgs.Empty)
+        Assert.AreEqual("here.jpg", TestDb.Scalar("SELECT group_concat(picname) FROM tbl_pic"))
+    End Sub
+
+    <Test>
+    Public Sub ManageFilesShowsTheFolderSizesAndKeepsTheBackupSetting()
+        File.WriteAllBytes(Path.Combine(FBPicFolderLocation, "a.jpg"), New Byte(3 * 1024 * 1024 - 1) {})
+        Dim f As New FrmFileSet
+        TestDb.Invoke(f, "FrmFileSet_Load", f, EventArgs.Empty)
+        f.BtnPic.Checked = True
+        StringAssert.Contains("There is 1 Pictures", f.LblFilesCount.Text)
+        StringAssert.EndsWith(": 3M", f.lblFolderSize.Text)
+        StringAssert.EndsWith("G", f.lblCSize.Text)
+        f.chkCopyPicBackup.Checked = False
+        TestDb.Invoke(f, "chkCopyPicBackup_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        Assert.AreEqual("False", Sys("CopyPicBackup", "var1"))
     End Sub
 End Class
