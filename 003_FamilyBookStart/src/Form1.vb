@@ -84,9 +84,9 @@ Public Class Form1
             End If
             If ds.Tables("sys").Rows(i).Item(1).ToString = "PicStart" Then
                 If ds.Tables("sys").Rows(i).Item(2).ToString <> "0" Then
-                    ' The image file name is taken from column 3 under FBFiles\FBPictures. If that
+                    ' The image file name is taken from column 3 under FBFiles\FBData. If that
                     ' file is missing, the designer image stays.
-                    findIfFileExistStr = appPath & "\FBFiles\FBPictures\" & ds.Tables("sys").Rows(i).Item(3).ToString
+                    findIfFileExistStr = appPath & "\FBFiles\FBData\" & ds.Tables("sys").Rows(i).Item(3).ToString
                     findIfFileExist()
                     If findIfFileExistBoolean = True Then
                         PicStartDeploy.ImageLocation = findIfFileExistStr
@@ -117,6 +117,7 @@ Public Class Form1
             End If
             If ds.Tables("sys").Rows(i).Item(1).ToString = "Password" Then
             End If
+            If ds.Tables("sys").Rows(i).Item(1).ToString = "Lang" Then alang = ds.Tables("sys").Rows(i).Item(2).ToString
         Next
 
     End Sub
@@ -233,7 +234,7 @@ Public Class Form1
         InstalledFolderPathAndName = InstalledFolderPath & "\FamilyBookView8.exe"
         If System.IO.File.Exists(InstalledFolderPathAndName) Then
             ' The disc's FBFiles folder is passed as the viewer's command-line argument.
-            InstalledFolderPathAndName = InstalledFolderPath & "\FamilyBookView8.exe " & appPath & "\FBFiles"
+            InstalledFolderPathAndName = Chr(34) & InstalledFolderPath & "\FamilyBookView8.exe" & Chr(34) & " " & Chr(34) & appPath & "\FBFiles" & Chr(34)
             Shell(InstalledFolderPathAndName, 1)
         End If
         End
