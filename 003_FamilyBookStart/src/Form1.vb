@@ -234,7 +234,7 @@ Public Class Form1
         InstalledFolderPathAndName = InstalledFolderPath & "\FamilyBookView8.exe"
         If System.IO.File.Exists(InstalledFolderPathAndName) Then
             ' The disc's FBFiles folder is passed as the viewer's command-line argument.
-            InstalledFolderPathAndName = Chr(34) & InstalledFolderPath & "\FamilyBookView8.exe" & Chr(34) & " " & Chr(34) & appPath & "\FBFiles" & Chr(34)
+            InstalledFolderPathAndName = InstalledFolderPath & "\FamilyBookView8.exe " & appPath & "\FBFiles"
             Shell(InstalledFolderPathAndName, 1)
         End If
         End

@@ -60,4 +60,47 @@ Public Class LauncherTests
         File.Copy(GetType(Assert).Assembly.Location, Path.Combine(folder, "FBFiles", "FamilyBookView8Setup.exe"), True)
         AssertButtons(Start(), False, True, True)
     End Sub
+
+    ''' <summary>
+    ''' Each button ends the program (End), so the click runs in a child test run (ClickInChildRun) and
+    ''' the program it starts, a script standing in for the viewer or its setup, writes its command line
+    ''' to started.txt beside it.
+    ''' </summary>
+    Private Function Click(ByVal button As String, ByVal program As String) As String
+        File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo ""$0|$*"" >> ""$(dirname ""$0"")/started.txt""" & vbLf)
+        Process.Start("chmod", "+x """ & program & """").WaitForExit()
+        Dim console As String = Path.Combine(Path.GetDirectoryName(Environment.GetCommandLineArgs()(0)), "..", "..", "nunit3-console.exe")
+        Dim child As New ProcessStartInfo("mono", """" & console & """ """ & GetType(LauncherTests).Assembly.Location & """ --where ""method == ClickInChildRun"" --noresult")
+        child.UseShellExecute = False
+        child.RedirectStandardOutput = True
+        child.EnvironmentVariables("FB_LAUNCHER_CLICK") = folder & "|" & installed & "|" & button
+        Using p As Process = Process.Start(child)
+            p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+        End Using
+        Dim started As String = Path.Combine(Path.GetDirectoryName(program), "started.txt")
+        Return If(File.Exists(started), File.ReadAllText(started).Trim(), "")
+    End Function
+
+    <Test, Explicit("runs inside Click's child test run")>
+    Public Sub ClickInChildRun()
+        Dim args() As String = Environment.GetEnvironmentVariable("FB_LAUNCHER_CLICK").Split("|"c)
+        Dim f As New Form1
+        f.appPath = args(0)
+        f.InstalledFolderPath = args(1)
+        TestDb.Invoke(f, args(2), f, EventArgs.Empty)
+    End Sub
+
+    <Test>
+    Public Sub RunStartsTheInstalledViewerWithTheFBFilesPath()
+        Dim viewer As String = Path.Combine(installed, "FamilyBookView8.exe")
+        Assert.AreEqual(viewer & "|" & folder & "\FBFiles", Click("BtnRun_Click", viewer))
+    End Sub
+
+    <Test>
+    Public Sub InstallAndUpdateStartTheSetupOnTheDisc()
+        Dim setup As String = Path.Combine(folder, "FBFiles", "FamilyBookView8Setup.exe")
+        Assert.AreEqual(setup & "|", Click("BtnInstall_Click", setup))
+        Assert.AreEqual(setup & "|" & vbLf & setup & "|", Click("BtnUpdate_Click", setup))
+    End Sub
 End Class
