@@ -26,7 +26,7 @@ Partial Module varaiables
 
             ' The password lives in column 6, not column 2 like most settings.
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "Password" Then ds.Tables("sys").Rows(irow).Item(6) = adminPassword
-            If ds.Tables("sys").Rows(irow).Item(1).ToString = "Lang" Then ds.Tables("sys").Rows(irow).Item(2) = aLang
+            If ds.Tables("sys").Rows(irow).Item(1).ToString = "Lang" Then ds.Tables("sys").Rows(irow).Item(2) = SetaLang
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "DateSyntax" Then ds.Tables("sys").Rows(irow).Item(2) = DateSyntaxInt
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "ShowHebDates" Then ds.Tables("sys").Rows(irow).Item(2) = ShowHebDates
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "ShowUserPicInFam" Then ds.Tables("sys").Rows(irow).Item(2) = ShowUserPicInFam

@@ -51,6 +51,24 @@ Public Class SettingsTests
     End Sub
 
     <Test>
+    Public Sub SaveStoresTheChosenStartLanguageAndRemovedStartFamily()
+        TestDb.Scalar("UPDATE tbl_sys SET var1 = '5', var2 = 'Cohen' WHERE sysName = 'StartFamId'")
+        NextStart()
+        Dim f As frmSettings = OpenSettings()
+        TestDb.Invoke(f, "BtnDelStartFam_Click", f, EventArgs.Empty)
+        f.RbtnHeb.Checked = True
+        ' frmTop is not loaded in tests, so its refresh after a language change fails; the save has run by then.
+        Try
+            TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        Catch ex As Reflection.TargetInvocationException When TypeOf ex.InnerException Is NullReferenceException
+        End Try
+        NextStart()
+        Assert.AreEqual("Heb", aLang)
+        Assert.AreEqual(0, StartFamId)
+        Assert.AreEqual("", StartFamName)
+    End Sub
+
+    <Test>
     Public Sub SaveWithoutANewColourKeepsTheCustomColour()
         TestDb.Scalar("UPDATE tbl_sys SET var2 = '-65536' WHERE sysName = 'ColorSet'")
         NextStart()
