@@ -161,9 +161,8 @@ Public Class frmHomePageSettings
         MaxRows = ds.Tables("sys").Rows.Count
 
         ' Each row is matched on column 1 as a key. Column 2 takes the edited value (column 4 the
-        ' English titles), and column 3
-        ' is written too only while UserDeployNotSetYet is true. Rows with other keys are left as
-        ' read, and a missing key row is never inserted.
+        ' English titles), and column 3 is written too only while UserDeployNotSetYet is true.
+        ' Rows with other keys are left as read, and a missing key row is never inserted.
         For X As Integer = 0 To MaxRows - 1
 
             If ds.Tables("sys").Rows(X).Item(1).ToString = "TitleTop" Then
