@@ -26,13 +26,13 @@ Partial Public Class frmTop
             .Columns(0).Name = "Id"
             .Columns(0).HeaderText = "Id"
             .Columns(0).DataPropertyName = "UserId"
-            .Columns(0).Width = 0
+            .Columns(0).Width = .Columns(0).MinimumWidth
             .Columns(0).Visible = False
 
             .Columns(1).Name = "EventId"
             .Columns(1).HeaderText = "Event Id"
             .Columns(1).DataPropertyName = "EventId"
-            .Columns(1).Width = 0
+            .Columns(1).Width = .Columns(1).MinimumWidth
             .Columns(1).Visible = False
 
             .Columns(2).Name = "EventType"
@@ -144,19 +144,19 @@ Partial Public Class frmTop
             .Columns(10).Name = "UserDateNum"
             .Columns(10).HeaderText = "UserDateNum"
             .Columns(10).DataPropertyName = "UserDateNum"
-            .Columns(10).Width = 0
+            .Columns(10).Width = .Columns(10).MinimumWidth
             .Columns(10).Visible = False
 
             .Columns(11).Name = "InX"
             .Columns(11).HeaderText = "InX"
             .Columns(11).DataPropertyName = "InX"
-            .Columns(11).Width = 0
+            .Columns(11).Width = .Columns(11).MinimumWidth
             .Columns(11).Visible = False
 
             .Columns(12).Name = "YearsX"
             .Columns(12).HeaderText = "YearsX"
             .Columns(12).DataPropertyName = "YearsX"
-            .Columns(12).Width = 0
+            .Columns(12).Width = .Columns(12).MinimumWidth
             .Columns(12).Visible = False
 
             If ShowEventsBy = "EngEvents" Then
