@@ -364,7 +364,7 @@ Partial Public Class frmTop
     Private Sub CmbSetLang_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub CmbSetView_SelectedIndexChanged_2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CmbSetView_SelectedIndexChanged_2(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmbSetView.SelectedIndexChanged
         ' This matches the Text option in either interface language.
         If CmbSetView.Text = "טקסט" Or CmbSetView.Text = "Text" Then
             SetFormLangShowControlText()

@@ -34,9 +34,9 @@ Partial Public Class frmTop
         Catch ex As Exception
             Sheet = Book.Sheets("גיליון1")
         End Try
-        ' RowCount - 2 leaves out the last grid row, and ColumnCount - 4 leaves out the last three
+        ' Every grid row is exported (the grid has no new-row line), and ColumnCount - 4 leaves out the last three
         ' columns.
-        For i = 0 To dtg.RowCount - 2
+        For i = 0 To dtg.RowCount - 1
             For j = 0 To dtg.ColumnCount - 4
                 If j = 0 Then  ' the first Column
                     ' Column 0 of the sheet is a running number (i + 1), not the grid's first

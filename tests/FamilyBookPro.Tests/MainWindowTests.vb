@@ -52,7 +52,7 @@ Public Class MainWindowTests
         DateCurrent = Date.Today : DateCurrentStr = Format(DateCurrent, today)
         DateD = Mid(DateCurrentStr, If(today(0) = "M"c, 4, 1), 2) : DateM = Mid(DateCurrentStr, If(today(0) = "M"c, 1, 4), 2) : DateY = Mid(DateCurrentStr, 7, 4)
         GetApplicationInfo()
-        aLang = "Eng" : lblAppStr = "FamilyBookPro" : licenseStatus = "yeEdit" : UserLicense = "" : DBWrite = True : PasswordIsSet = True : adminPassword = ""
+        aLang = "Eng" : lblAppStr = "FamilyBookPro" : licenseStatus = "yeEdit" : UserLicense = "" : DBWrite = True : loadedFamId = 0 : PasswordIsSet = True : adminPassword = ""
         TwoFamilies()
         Dim f As New frmTop
         f.Show()
@@ -60,20 +60,72 @@ Public Class MainWindowTests
         Return f
     End Function
 
+    Private Function Ctl(ByVal name As String) As Control
+        Return top.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Logs in with family 1 as the start family.</summary>
+    Private Sub Login()
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+    End Sub
+
+    <Test>
+    Public Sub FamilyCardShowsParentsChildAndDatesAndMovesToChildFamilyAndBack()
+        top = OpenMain() : Login()
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+        Assert.AreEqual("05/03/1950", Ctl("Lbl21").Text)
+        Assert.AreEqual("Moshe", Ctl("Btn1").Text)
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        Assert.AreEqual("Moshe", Ctl("Btn21").Text)
+        Assert.IsTrue(top.BtnFamMoveMinus.Visible)
+        Invoke(top, "BtnFamMoveMinus_Click_1", top.BtnFamMoveMinus, EventArgs.Empty)
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+    End Sub
+
+    <Test>
+    Public Sub TextViewShowsControlTexts()
+        top = OpenMain() : Login()
+        top.CmbSetView.SelectedItem = "Text"
+        Assert.AreEqual("Print Screen", top.GetScreenshot.Text)
+    End Sub
+
+    <Test>
+    Public Sub MonthEventsListBirthdayAnniversaryAndMemorialAndExportToExcel()
+        top = OpenMain()
+        Dim y As Integer = CInt(DateY), m As Integer = CInt(DateM)
+        AddPerson(5, "Yossi", "Levi", New Date(y - 40, m, 3), 1)
+        AddPerson(6, "Avraham", "Levi", New Date(y - 90, If(m = 1, 2, 1), 3), 1)
+        Exec("UPDATE tbl_user SET userEdate = ?, var4 = '1' WHERE userid = 6", New Date(y - 10, m, 9))
+        AddFamily(3, "Levi", "Yossi", "Dina", New Date(y - 15, m, 20), 0, 0)
+        Place(3, 5, 21, 3) : Place(3, 6, 1, 0)
+        Login()
+        Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
+        Assert.AreEqual(2, top.dtg.Rows.Count)
+        Assert.AreEqual("Yossi", top.dtg(3, 0).Value)
+        Assert.AreEqual("Wedding Date", top.dtg(2, 1).Value)
+        Invoke(top, "btnMemoryEngEvents_CheckedChanged_2", top, EventArgs.Empty)
+        Assert.AreEqual(1, top.dtg.Rows.Count)
+        Assert.AreEqual("Avraham", top.dtg(3, 0).Value)
+        Dim book As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "Book1.txt")
+        If File.Exists(book) Then File.Delete(book)
+        Invoke(top, "BtnExcel_Click_1", top.BtnExcel, EventArgs.Empty)
+        Dim lines() As String = File.ReadAllLines(book)
+        Assert.AreEqual(3, lines.Length)
+        StringAssert.StartsWith("1" & vbTab, lines(2))
+        StringAssert.Contains("Avraham", lines(2))
+    End Sub
+
+    Shared Sub Dump(c As Control, ind As String)
+        For Each ch As Control In c.Controls
+            If ch.Text IsNot Nothing AndAlso (ch.Text.Contains("Cohen") Or ch.Text.Contains("Moshe") Or ch.Text.Contains("David") Or ch.Text.Contains("19")) Then Console.WriteLine("CTRL " & ch.Name & " " & ch.GetType().Name & " vis=" & ch.Visible & " [" & ch.Text & "] tag=" & Convert.ToString(ch.Tag))
+            Dump(ch, ind & " ")
+        Next
+    End Sub
+
     <TearDown>
     Public Sub Close()
         If top IsNot Nothing Then top.Dispose()
     End Sub
 
-    <Test>
-    Public Sub Explore()
-        top = OpenMain()
-        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
-        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
-        Application.DoEvents()
-        top.Refresh()
-        Dim bmp As New Bitmap(top.Width, top.Height)
-        top.DrawToBitmap(bmp, New Rectangle(0, 0, top.Width, top.Height))
-        bmp.Save("/tmp/top1.png")
-    End Sub
 End Class
