@@ -678,7 +678,7 @@ Partial Public Class frmTop
             ' Font sizes are Single and are rounded to whole points when assigned to an Integer.
             sizeParentNameX = Me.lblParentNameX(k).Font.Size
             sizeParentDateX = Me.lblParentDateX(k).Font.Size
-            size = Me.arrBtnX(1, k).Font.Size
+            If Me.arrBtnX(1, k) IsNot Nothing Then size = Me.arrBtnX(1, k).Font.Size
             LocationL = Me.tlpFamRemLocationL(k, Me.MapChangeNum)
             LocationT = Me.tlpFamRemLocationT(k, Me.MapChangeNum)
             LocationW = Me.tlpFamRemLocationW(k, Me.MapChangeNum)
@@ -698,7 +698,7 @@ Partial Public Class frmTop
             ' repeat on every line.
             SaveLine = k & ";" & id & ";" & sizeParentNameX & ";" & sizeParentDateX & ";" & size & ";" & LocationL & ";" & LocationT & ";" & LocationW & ";" & LocationH _
                        & ";" & TrackBarSetterStr & ";" & Me.tlpFamUp & ";" & Me.tlpFamDown _
-                       & ";" & Color & ";" & Btp & ";" & Hide & Reserv1 & ";" & Reserv2 & ";" & Reserv3 & ";" & Reserv4 & ";" & Reserv5
+                       & ";" & Color & ";" & Btp & ";" & Hide & ";" & Reserv1 & ";" & Reserv2 & ";" & Reserv3 & ";" & Reserv4 & ";" & Reserv5
 
             ' The writer opens in append mode, so existing lines in the file are kept and each
             ' save adds one line per panel.
