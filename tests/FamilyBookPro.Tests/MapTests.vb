@@ -27,6 +27,17 @@ Public Class MapTests
         top.GetType().GetField(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(top, value)
     End Sub
 
+    ''' <summary>Each card's slot, family, place, size, zoom, range, colour and hide flag: the fields a reopened map reads back.</summary>
+    Private Function Layout(ByVal lines() As String) As String
+        Dim cards As New List(Of String)
+        For Each line As String In lines
+            Dim f As New List(Of String)(line.Split(";"c))
+            f.RemoveAt(13) : f.RemoveRange(2, 3)
+            cards.Add(String.Join(";", f))
+        Next
+        Return String.Join(vbLf, cards)
+    End Function
+
     Private Function MapFile(ByVal name As String) As String
         Return FBDataMapFolderLocation.Replace("\", "/") & "/" & name & ".map"
     End Function
@@ -34,16 +45,24 @@ Public Class MapTests
     <Test>
     Public Sub SavedLayoutOfThreeFamiliesReopensTheSame()
         MapOfThree()
-        Dim lp = CType(Field(top, "lblParentNameX"), Array), tf = CType(Field(top, "tlpFam"), Array)
-        Console.WriteLine("UP " & Field(top, "tlpFamUp") & " DOWN " & Field(top, "tlpFamDown") & " " & SetSize)
-        For i As Integer = 0 To 5
-            Console.WriteLine(i & " lbl " & (lp.GetValue(i) IsNot Nothing) & " tlp " & (tf.GetValue(i) IsNot Nothing))
-        Next
         top.txtMapName.Text = "three"
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
         Dim saved() As String = File.ReadAllLines(MapFile("three"))
-        Console.WriteLine(String.Join(vbLf, saved))
         Assert.AreEqual(3, saved.Length)
         Assert.AreEqual(20, saved(0).Split(";"c).Length)
+        top.OpenFileMap.FileName = MapFile("three")
+        Dim t As New Timer With {.Interval = 500}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f IsNot top AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
+        t.Stop()
+        File.Delete(MapFile("three"))
+        top.txtMapName.Text = "three"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(Layout(saved), Layout(File.ReadAllLines(MapFile("three"))))
     End Sub
 End Class
