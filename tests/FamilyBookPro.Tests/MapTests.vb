@@ -38,6 +38,23 @@ Public Class MapTests
         Return String.Join(vbLf, cards)
     End Function
 
+    ''' <summary>Opens a map with BtnOpenMap, answering its file dialog with the given file.</summary>
+    Private Sub OpenMap(ByVal file As String)
+        top.OpenFileMap.FileName = file
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f IsNot top AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
     Private Function MapFile(ByVal name As String) As String
         Return FBDataMapFolderLocation.Replace("\", "/") & "/" & name & ".map"
     End Function
@@ -50,19 +67,31 @@ Public Class MapTests
         Dim saved() As String = File.ReadAllLines(MapFile("three"))
         Assert.AreEqual(3, saved.Length)
         Assert.AreEqual(20, saved(0).Split(";"c).Length)
-        top.OpenFileMap.FileName = MapFile("three")
-        Dim t As New Timer With {.Interval = 500}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f IsNot top AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
-                               Next
-                           End Sub
-        t.Start()
-        Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
-        t.Stop()
+        OpenMap(MapFile("three"))
         File.Delete(MapFile("three"))
         top.txtMapName.Text = "three"
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
         Assert.AreEqual(Layout(saved), Layout(File.ReadAllLines(MapFile("three"))))
+    End Sub
+    <Test>
+    Public Sub MovedCardReturnsOnUndoAndMovesAgainOnRedo()
+        MapOfThree()
+        Dim card As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())(2)
+        Dim x0 As Integer = card.Left
+        Invoke(top, "tlpFamMouseDown", card, New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Invoke(top, "tlpFamMouseMove", card, New MouseEventArgs(MouseButtons.Left, 0, 70, 20, 0))
+        Invoke(top, "tlpFamMouseUp", card, New MouseEventArgs(MouseButtons.Left, 1, 70, 20, 0))
+        Assert.AreEqual(x0 + 50, card.Left)
+        Invoke(top, "BtnUndoMap_Click", top, EventArgs.Empty)
+        Assert.AreEqual(x0, card.Left)
+        Invoke(top, "BtnRedoMap_Click", top, EventArgs.Empty)
+        Assert.AreEqual(x0 + 50, card.Left)
+    End Sub
+    <Test>
+    Public Sub MalformedMapFileStopsTheOpen()
+        MapOfThree()
+        File.WriteAllText(MapFile("bad"), "x;1" & vbCrLf)
+        Dim ex = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() OpenMap(MapFile("bad")))
+        Assert.IsInstanceOf(Of InvalidCastException)(ex.InnerException)
     End Sub
 End Class
