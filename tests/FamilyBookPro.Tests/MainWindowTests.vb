@@ -116,6 +116,56 @@ Public Class MainWindowTests
         StringAssert.Contains("Avraham", lines(2))
     End Sub
 
+    <Test>
+    Public Sub RecentFamiliesListReopensAFamilyAndIsCleared()
+        top = OpenMain()
+        File.Delete(Path.Combine(AppPath, "CachedFams8.dat"))
+        Login()
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        Invoke(top, "BtnShowFamilyList_MouseEnter1", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlCache.Visible)
+        Dim names As New List(Of String)
+        For Each item As ListViewItem In top.LstFamily.Items
+            names.Add(item.SubItems(1).Text & ":" & item.SubItems(2).Text)
+        Next
+        Assert.AreEqual({"1:David and Sarah Cohen", "2:Moshe and Rachel Cohen"}, names)
+        Dim first As ListViewItem = top.LstFamily.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "1")
+        first.Selected = True : first.Focused = True
+        Invoke(top, "LstFamily_Click", top.LstFamily, EventArgs.Empty)
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+        Invoke(top, "lblFamilyCacheDel_Click", top, EventArgs.Empty)
+        top.PnlCache.Visible = False
+        Invoke(top, "BtnShowFamilyList_MouseEnter1", top, EventArgs.Empty)
+        Assert.IsFalse(top.PnlCache.Visible)
+    End Sub
+
+    <Test>
+    Public Sub ShowEditSwitchNeedsAnEditLicence()
+        top = OpenMain() : Login()
+        Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Edit", Field(top, "Status"))
+        Assert.AreEqual("Show", top.BtnShow.Text)
+        Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Show", Field(top, "Status"))
+        licenseStatus = "noEdit"
+        Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Show", Field(top, "Status"))
+        Assert.AreEqual("You Dont Have Edit License", top.lblMessage.Text)
+    End Sub
+
+    <Test>
+    Public Sub ViewOptionsChangeDatesCardSizeAndLanguage()
+        top = OpenMain() : Login()
+        top.CmbDatesShow.SelectedIndex = 1
+        Assert.AreEqual("1950", Ctl("Lbl21").Text)
+        top.cmbView.SelectedIndex = 1
+        Assert.AreEqual("Big", SetSize)
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+        top.CmbSetLang.SelectedItem = "Heb"
+        Assert.AreEqual("Heb", aLang)
+        Assert.AreEqual("מלא", top.cmbView.Items(0))
+    End Sub
+
     Shared Sub Dump(c As Control, ind As String)
         For Each ch As Control In c.Controls
             If ch.Text IsNot Nothing AndAlso (ch.Text.Contains("Cohen") Or ch.Text.Contains("Moshe") Or ch.Text.Contains("David") Or ch.Text.Contains("19")) Then Console.WriteLine("CTRL " & ch.Name & " " & ch.GetType().Name & " vis=" & ch.Visible & " [" & ch.Text & "] tag=" & Convert.ToString(ch.Tag))
