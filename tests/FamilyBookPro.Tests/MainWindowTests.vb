@@ -45,17 +45,19 @@ Public Class MainWindowTests
     End Sub
 
     ''' <summary>Opens the main window as frmFirst's Timer1 does, with the globals a trial start sets.</summary>
-    Friend Shared Function OpenMain() As frmTop
+    Friend Shared Function OpenMain(Optional ByVal music As String = "") As frmTop
         TestDb.FreshDatabase()
         GetSystemDateFormat()
         Dim today As String = If(DateStrFormatM.StartsWith("s"), "MM/dd/yyyy", "dd/MM/yyyy")
         DateCurrent = Date.Today : DateCurrentStr = Format(DateCurrent, today)
         DateD = Mid(DateCurrentStr, If(today(0) = "M"c, 4, 1), 2) : DateM = Mid(DateCurrentStr, If(today(0) = "M"c, 1, 4), 2) : DateY = Mid(DateCurrentStr, 7, 4)
         GetApplicationInfo()
+        If music <> "" Then File.WriteAllText(Path.Combine(FBMp3FolderLocation.Replace("\", "/"), music), "") : MP3Start = music
         aLang = "Eng" : lblAppStr = "FamilyBookPro" : licenseStatus = "yeEdit" : UserLicense = "" : DBWrite = True : loadedFamId = 0 : PasswordIsSet = True : adminPassword = ""
         TwoFamilies()
-        Dim f As New frmTop
+        Dim f As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop
         f.Show()
+        Global.FamilyBookPro.My.MyProject.Forms.frmMp3.Show()
         Application.DoEvents()
         Return f
     End Function
@@ -166,6 +168,19 @@ Public Class MainWindowTests
         Assert.AreEqual("מלא", top.cmbView.Items(0))
     End Sub
 
+    <Test>
+    Public Sub MusicMuteButtonPlaysAgainAndVolumeFollowsTheBar()
+        top = OpenMain("song.mp3") : Login()
+        Dim mp3 As frmMp3 = Global.FamilyBookPro.My.MyProject.Forms.frmMp3
+        Assert.IsTrue(top.BtnMute.Visible)
+        Invoke(top, "BtnMute_Click", top.BtnMute, EventArgs.Empty)
+        Assert.IsFalse(top.BtnMute.Visible)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, mp3.MediaAudio.playState)
+        top.TrackBar1.Value = 4
+        Invoke(top, "TrackBar1_Scroll_1", top.TrackBar1, EventArgs.Empty)
+        Assert.AreEqual(40, mp3.MediaAudio.settings.volume)
+    End Sub
+
     Shared Sub Dump(c As Control, ind As String)
         For Each ch As Control In c.Controls
             If ch.Text IsNot Nothing AndAlso (ch.Text.Contains("Cohen") Or ch.Text.Contains("Moshe") Or ch.Text.Contains("David") Or ch.Text.Contains("19")) Then Console.WriteLine("CTRL " & ch.Name & " " & ch.GetType().Name & " vis=" & ch.Visible & " [" & ch.Text & "] tag=" & Convert.ToString(ch.Tag))
@@ -176,6 +191,7 @@ Public Class MainWindowTests
     <TearDown>
     Public Sub Close()
         If top IsNot Nothing Then top.Dispose()
+        Global.FamilyBookPro.My.MyProject.Forms.frmMp3.Dispose()
     End Sub
 
 End Class

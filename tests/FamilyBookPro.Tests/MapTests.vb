@@ -8,6 +8,7 @@ Public Class MapTests
     <TearDown>
     Public Sub Close()
         If top IsNot Nothing Then top.Dispose()
+        Global.FamilyBookPro.My.MyProject.Forms.frmMp3.Dispose()
     End Sub
 
     ''' <summary>Logs in, turns the view to Map and adds three families as a user does from the family list.</summary>
