@@ -44,6 +44,15 @@ Public Class MainWindowTests
         Place(2, 3, 21, 2) : Place(2, 4, 22, 2)
     End Sub
 
+    ''' <summary>A day of this month as a Hebrew date number, as frmFirst's Loader computes them at start.</summary>
+    Private Shared Function HebrewDayNumber(ByVal day As String) As String
+        DateTextGandH = day & "/" & DateM & "/" & DateY
+        DateGtoHFunction()
+        StrHebrewDateString = DateTextGandH
+        HebrewDateToNumber()
+        Return FullHeberewDateNumber
+    End Function
+
     ''' <summary>Opens the main window as frmFirst's Timer1 does, with the globals a trial start sets.</summary>
     Friend Shared Function OpenMain(Optional ByVal music As String = "") As frmTop
         TestDb.FreshDatabase()
@@ -51,6 +60,8 @@ Public Class MainWindowTests
         Dim today As String = If(DateStrFormatM.StartsWith("s"), "MM/dd/yyyy", "dd/MM/yyyy")
         DateCurrent = Date.Today : DateCurrentStr = Format(DateCurrent, today)
         DateD = Mid(DateCurrentStr, If(today(0) = "M"c, 4, 1), 2) : DateM = Mid(DateCurrentStr, If(today(0) = "M"c, 1, 4), 2) : DateY = Mid(DateCurrentStr, 7, 4)
+        CurrentFullHeberewDateNumber = HebrewDayNumber(DateD) : StartFullHeberewDateNumber = HebrewDayNumber("01")
+        EndFullHeberewDateNumber = HebrewDayNumber(CStr(Date.DaysInMonth(CInt(DateY), CInt(DateM))))
         GetApplicationInfo()
         If music <> "" Then File.WriteAllText(Path.Combine(FBMp3FolderLocation.Replace("\", "/"), music), "") : MP3Start = music
         aLang = "Eng" : lblAppStr = "FamilyBookPro" : licenseStatus = "yeEdit" : UserLicense = "" : DBWrite = True : loadedFamId = 0 : PasswordIsSet = True : adminPassword = ""
@@ -92,8 +103,8 @@ Public Class MainWindowTests
         Assert.AreEqual("Print Screen", top.GetScreenshot.Text)
     End Sub
 
-    <Test>
-    Public Sub MonthEventsListBirthdayAnniversaryAndMemorialAndExportToExcel()
+    ''' <summary>The Levi family this month: Yossi's birthday on the 3rd, his wedding day on the 20th, and his late son Avraham's memorial day on the 9th.</summary>
+    Private Sub EventsThisMonth()
         top = OpenMain()
         Dim y As Integer = CInt(DateY), m As Integer = CInt(DateM)
         AddPerson(5, "Yossi", "Levi", New Date(y - 40, m, 3), 1)
@@ -102,6 +113,29 @@ Public Class MainWindowTests
         AddFamily(3, "Levi", "Yossi", "Dina", New Date(y - 15, m, 20), 0, 0)
         Place(3, 5, 21, 3) : Place(3, 6, 1, 0)
         Login()
+    End Sub
+
+    <Test>
+    Public Sub OtherMonthsHaveNoEventsAndClickingAnEventOpensItsFamily()
+        EventsThisMonth()
+        Invoke(top, "btnMemoryEngEvents_CheckedChanged_2", top, EventArgs.Empty)
+        Invoke(top, "BtnEventNext_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(0, top.dtg.Rows.Count)
+        Invoke(top, "BtnEventPrevios_Click_1", top, EventArgs.Empty)
+        Invoke(top, "BtnEventPrevios_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(0, top.dtg.Rows.Count)
+        Invoke(top, "BtnThisMonth_Click", top, EventArgs.Empty)
+        Assert.AreEqual(DateM & "/" & DateY, top.LblCurrentEngDate.Text)
+        Assert.AreEqual(1, top.dtg.Rows.Count)
+        Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
+        top.ChkOnClickGotoFamily.Checked = True
+        Invoke(top, "dtg_CellClick", top.dtg, New DataGridViewCellEventArgs(3, 0))
+        Assert.AreEqual("Yossi", Ctl("Btn21").Text)
+    End Sub
+
+    <Test>
+    Public Sub MonthEventsListBirthdayAnniversaryAndMemorialAndExportToExcel()
+        EventsThisMonth()
         Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
         Assert.AreEqual(2, top.dtg.Rows.Count)
         Assert.AreEqual("Yossi", top.dtg(3, 0).Value)
@@ -179,6 +213,17 @@ Public Class MainWindowTests
         top.TrackBar1.Value = 4
         Invoke(top, "TrackBar1_Scroll_1", top.TrackBar1, EventArgs.Empty)
         Assert.AreEqual(40, mp3.MediaAudio.settings.volume)
+    End Sub
+
+    <Test>
+    Public Sub AboutPanelShowsTheProgramAndEndAsksForASecondClick()
+        top = OpenMain() : Login()
+        Invoke(top, "BtnAbout2_Click", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlMyFamilyApps.Visible)
+        Assert.AreEqual("FamilyBookPro", top.lblAbout3.Text)
+        Invoke(top, "BtnEnd_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("To Close the Application" & vbCrLf & "Press Again", top.lblMessage.Text)
+        Assert.IsTrue(Field(top, "endApprove"))
     End Sub
 
     Shared Sub Dump(c As Control, ind As String)
