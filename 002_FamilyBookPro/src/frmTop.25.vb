@@ -28,7 +28,7 @@ Partial Public Class frmTop
             ' The FBPrintScreen folder must already exist. Otherwise Save throws and the catch
             ' shows the message.
             Dim apath As String = varaiables.AppPath & "\" & "FBPrintScreen" & "\" & aFileName
-            Btm.Save(apath)
+            Btm.Save(apath.Replace("\", IO.Path.DirectorySeparatorChar))
 
             Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & apath)
 

@@ -39,21 +39,25 @@ Public Class MapTests
         Return String.Join(vbLf, cards)
     End Function
 
-    ''' <summary>Opens a map with BtnOpenMap, answering its file dialog with the given file.</summary>
-    Private Sub OpenMap(ByVal file As String)
-        top.OpenFileMap.FileName = file
+    ''' <summary>Runs a handler that opens a modal dialog, pressing the dialog's default button once it shows.</summary>
+    Private Sub AcceptingDialog(ByVal handler As String)
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
                                For Each f As Form In Application.OpenForms
-                                   If f IsNot top AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
+                                   If f IsNot top AndAlso f.Modal AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
                                Next
                            End Sub
         t.Start()
         Try
-            Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
+            Invoke(top, handler, top, EventArgs.Empty)
         Finally
             t.Stop()
         End Try
+    End Sub
+
+    Private Sub OpenMap(ByVal file As String)
+        top.OpenFileMap.FileName = file
+        AcceptingDialog("BtnOpenMap_Click_1")
     End Sub
 
     Private Function MapFile(ByVal name As String) As String
@@ -94,5 +98,21 @@ Public Class MapTests
         File.WriteAllText(MapFile("bad"), "x;1" & vbCrLf)
         Dim ex = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() OpenMap(MapFile("bad")))
         Assert.IsInstanceOf(Of InvalidCastException)(ex.InnerException)
+    End Sub
+    <Test>
+    Public Sub SeqViewShowsTheFamilyAndPrintScreenSavesThePicture()
+        top = MainWindowTests.OpenMain()
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        top.cmbView.SelectedIndex = 2
+        Assert.AreEqual("Seq", SetSize)
+        Assert.AreEqual("David", top.Controls.Find("Btn21," & Field(top, "tlpFamUp"), True)(0).Text)
+        Dim folder As String = Path.Combine(AppPath, "FBPrintScreen")
+        Directory.CreateDirectory(folder)
+        For Each old As String In Directory.GetFiles(folder, "FBPs*")
+            File.Delete(old)
+        Next
+        AcceptingDialog("BtnSeqPrintScreen_Click")
+        Assert.AreEqual(1, Directory.GetFiles(folder, "FBPs*.jpg").Length)
     End Sub
 End Class
