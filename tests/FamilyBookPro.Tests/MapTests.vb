@@ -65,7 +65,7 @@ Public Class MapTests
     End Function
 
     <Test>
-    Public Sub SavedLayoutOfThreeFamiliesReopensTheSame()
+    Public Sub SavedLayoutOfThreeFamiliesReopensTheSameAndNewClearsIt()
         MapOfThree()
         top.txtMapName.Text = "three"
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
@@ -77,6 +77,8 @@ Public Class MapTests
         top.txtMapName.Text = "three"
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
         Assert.AreEqual(Layout(saved), Layout(File.ReadAllLines(MapFile("three"))))
+        Invoke(top, "BtnNewMap_Click", top, EventArgs.Empty)
+        Assert.IsFalse(top.PnlSet.Controls.ContainsKey("tlpFam1"))
     End Sub
     <Test>
     Public Sub MovedCardReturnsOnUndoAndMovesAgainOnRedo()
@@ -114,5 +116,24 @@ Public Class MapTests
         Next
         AcceptingDialog("BtnSeqPrintScreen_Click")
         Assert.AreEqual(1, Directory.GetFiles(folder, "FBPs*.jpg").Length)
+    End Sub
+    <Test>
+    Public Sub RightClickMenuRemovesAndRaisesCardsAndZoomShrinksThem()
+        MapOfThree()
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        For Each k As Integer In {3, 2}
+            Invoke(top, "tlpFamMouseMove", cards(k), New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0))
+            Invoke(top, "tlpFamMouseDown", cards(k), New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0))
+            cards(k).ContextMenu.MenuItems(If(k = 3, 0, 2)).PerformClick()
+        Next
+        Assert.IsFalse(cards(3).Visible)
+        Assert.AreEqual(0, cards(1).Parent.Controls.GetChildIndex(cards(2)))
+        Dim width As Integer = cards(1).Width
+        Invoke(top, "BtnValueMinus_Click", top, EventArgs.Empty)
+        Assert.AreEqual(86, top.TrackBar2.Value)
+        Assert.Less(cards(1).Width, width)
+        top.txtMapName.Text = "two"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("Hide", File.ReadAllLines(MapFile("two"))(2).Split(";"c)(14))
     End Sub
 End Class
