@@ -77,6 +77,7 @@ Public Class MapTests
         top.txtMapName.Text = "three"
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
         Assert.AreEqual(Layout(saved), Layout(File.ReadAllLines(MapFile("three"))))
+        Assert.IsTrue(top.PnlSet.Controls.ContainsKey("tlpFam1"))
         Invoke(top, "BtnNewMap_Click", top, EventArgs.Empty)
         Assert.IsFalse(top.PnlSet.Controls.ContainsKey("tlpFam1"))
     End Sub
