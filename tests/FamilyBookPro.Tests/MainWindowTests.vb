@@ -44,6 +44,23 @@ Public Class MainWindowTests
         Place(2, 3, 21, 2) : Place(2, 4, 22, 2)
     End Sub
 
+    ''' <summary>Runs a handler that opens a modal dialog, pressing the dialog's default button once it shows.</summary>
+    Friend Shared Sub AcceptingDialog(ByVal top As Form, ByVal handler As String)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f IsNot top AndAlso f.Modal AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
+                                   If f IsNot top AndAlso f.Modal Then t.Stop() : f.DialogResult = DialogResult.OK : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Invoke(top, handler, top, EventArgs.Empty)
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
     ''' <summary>A day of this month as a Hebrew date number, as frmFirst's Loader computes them at start.</summary>
     Private Shared Function HebrewDayNumber(ByVal day As String) As String
         DateTextGandH = day & "/" & DateM & "/" & DateY
@@ -224,6 +241,16 @@ Public Class MainWindowTests
         Invoke(top, "BtnEnd_Click_2", top, EventArgs.Empty)
         Assert.AreEqual("To Close the Application" & vbCrLf & "Press Again", top.lblMessage.Text)
         Assert.IsTrue(Field(top, "endApprove"))
+    End Sub
+
+    <Test>
+    Public Sub ColourChoiceRecoloursTheCardPanel()
+        top = OpenMain() : Login()
+        top.ColorDialog1.Color = Color.Orange
+        Dim before As Integer = top.PnlSet.BackColor.ToArgb()
+        AcceptingDialog(top, "BtnChangeColor_Click_1")
+        Assert.AreEqual(Color.Orange.ToArgb(), ColorSelectInt)
+        Assert.AreNotEqual(before, top.PnlSet.BackColor.ToArgb())
     End Sub
 
     Shared Sub Dump(c As Control, ind As String)

@@ -39,25 +39,9 @@ Public Class MapTests
         Return String.Join(vbLf, cards)
     End Function
 
-    ''' <summary>Runs a handler that opens a modal dialog, pressing the dialog's default button once it shows.</summary>
-    Private Sub AcceptingDialog(ByVal handler As String)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f IsNot top AndAlso f.Modal AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            Invoke(top, handler, top, EventArgs.Empty)
-        Finally
-            t.Stop()
-        End Try
-    End Sub
-
     Private Sub OpenMap(ByVal file As String)
         top.OpenFileMap.FileName = file
-        AcceptingDialog("BtnOpenMap_Click_1")
+        MainWindowTests.AcceptingDialog(top, "BtnOpenMap_Click_1")
     End Sub
 
     Private Function MapFile(ByVal name As String) As String
@@ -115,7 +99,7 @@ Public Class MapTests
         For Each old As String In Directory.GetFiles(folder, "FBPs*")
             File.Delete(old)
         Next
-        AcceptingDialog("BtnSeqPrintScreen_Click")
+        MainWindowTests.AcceptingDialog(top, "BtnSeqPrintScreen_Click")
         Assert.AreEqual(1, Directory.GetFiles(folder, "FBPs*.jpg").Length)
     End Sub
     <Test>
