@@ -253,12 +253,6 @@ Public Class MainWindowTests
         Assert.AreNotEqual(before, top.PnlSet.BackColor.ToArgb())
     End Sub
 
-    Shared Sub Dump(c As Control, ind As String)
-        For Each ch As Control In c.Controls
-            If ch.Text IsNot Nothing AndAlso (ch.Text.Contains("Cohen") Or ch.Text.Contains("Moshe") Or ch.Text.Contains("David") Or ch.Text.Contains("19")) Then Console.WriteLine("CTRL " & ch.Name & " " & ch.GetType().Name & " vis=" & ch.Visible & " [" & ch.Text & "] tag=" & Convert.ToString(ch.Tag))
-            Dump(ch, ind & " ")
-        Next
-    End Sub
 
     <TearDown>
     Public Sub Close()
