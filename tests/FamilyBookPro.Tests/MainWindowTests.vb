@@ -1,0 +1,263 @@
+Imports FamilyBookPro
+
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class MainWindowTests
+
+    Private top As frmTop
+
+    ''' <summary>Runs SQL with parameters on the test database.</summary>
+    Friend Shared Sub Exec(ByVal sqlText As String, ParamArray values() As Object)
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(FBFileLocation, "FamilyBookDataBase.mdb"))
+            c.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sqlText, c)
+                For Each v As Object In values
+                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
+                Next
+                cmd.ExecuteNonQuery()
+            End Using
+        End Using
+    End Sub
+
+    Friend Shared Sub AddPerson(ByVal id As Integer, ByVal name As String, ByVal fam As String, ByVal born As Date, ByVal son As Integer)
+        Exec("INSERT INTO tbl_user VALUES (?,?,'','',?,'','','',?,?,?,?,'0',?,'0','','','','','0','0','0','0','0','','')",
+             id, name, fam, born, #11/11/1111#, #11/11/1111#, #11/11/1111#, son)
+    End Sub
+
+    Friend Shared Sub AddFamily(ByVal id As Integer, ByVal fam As String, ByVal father As String, ByVal mother As String, ByVal wed As Date, ByVal children As Integer, ByVal abaGaros As Integer)
+        Exec("INSERT INTO tbl_fam VALUES (?,?,?,?,'',?,?,'0',0,?,0,0,'0','0','0','','1','0','9','0')",
+             id, fam, father, mother, wed, children, abaGaros)
+    End Sub
+
+    Friend Shared Sub Place(ByVal famid As Integer, ByVal userid As Integer, ByVal cnumber As Integer, ByVal ownFam As Integer)
+        Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid, str1, str2, str3, str4, var1, var2, var3, var4) VALUES (?,?,?,?,'0','0','0','0','1','0','0','0')", famid, userid, cnumber, ownFam)
+    End Sub
+
+    ''' <summary>Two linked families: David and Sarah Cohen with their son Moshe, and Moshe's own family.</summary>
+    Friend Shared Sub TwoFamilies()
+        AddPerson(1, "David", "Cohen", #3/5/1950#, 1)
+        AddPerson(2, "Sarah", "Cohen", #7/20/1952#, 0)
+        AddPerson(3, "Moshe", "Cohen", #1/10/1975#, 1)
+        AddPerson(4, "Rachel", "Cohen", #2/14/1977#, 0)
+        AddFamily(1, "Cohen", "David", "Sarah", #6/1/1973#, 1, 0)
+        AddFamily(2, "Cohen", "Moshe", "Rachel", #8/15/2000#, 0, 1)
+        Place(1, 1, 21, 1) : Place(1, 2, 22, 1) : Place(1, 3, 1, 2)
+        Place(2, 3, 21, 2) : Place(2, 4, 22, 2)
+    End Sub
+
+    ''' <summary>Runs a handler that opens a modal dialog, pressing the dialog's default button once it shows.</summary>
+    Friend Shared Sub AcceptingDialog(ByVal top As Form, ByVal handler As String)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If f IsNot top AndAlso f.Modal AndAlso f.AcceptButton IsNot Nothing Then t.Stop() : f.BeginInvoke(New MethodInvoker(AddressOf f.AcceptButton.PerformClick)) : Exit For
+                                   If f IsNot top AndAlso f.Modal Then t.Stop() : f.DialogResult = DialogResult.OK : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            Invoke(top, handler, top, EventArgs.Empty)
+        Finally
+            t.Stop()
+        End Try
+    End Sub
+
+    ''' <summary>A day of this month as a Hebrew date number, as frmFirst's Loader computes them at start.</summary>
+    Private Shared Function HebrewDayNumber(ByVal day As String) As String
+        DateTextGandH = day & "/" & DateM & "/" & DateY
+        DateGtoHFunction()
+        StrHebrewDateString = DateTextGandH
+        HebrewDateToNumber()
+        Return FullHeberewDateNumber
+    End Function
+
+    ''' <summary>Opens the main window as frmFirst's Timer1 does, with the globals a trial start sets.</summary>
+    Friend Shared Function OpenMain(Optional ByVal music As String = "") As frmTop
+        TestDb.FreshDatabase()
+        GetSystemDateFormat()
+        Dim today As String = If(DateStrFormatM.StartsWith("s"), "MM/dd/yyyy", "dd/MM/yyyy")
+        DateCurrent = Date.Today : DateCurrentStr = Format(DateCurrent, today)
+        DateD = Mid(DateCurrentStr, If(today(0) = "M"c, 4, 1), 2) : DateM = Mid(DateCurrentStr, If(today(0) = "M"c, 1, 4), 2) : DateY = Mid(DateCurrentStr, 7, 4)
+        CurrentFullHeberewDateNumber = HebrewDayNumber(DateD) : StartFullHeberewDateNumber = HebrewDayNumber("01")
+        EndFullHeberewDateNumber = HebrewDayNumber(CStr(Date.DaysInMonth(CInt(DateY), CInt(DateM))))
+        GetApplicationInfo()
+        If music <> "" Then File.WriteAllText(Path.Combine(FBMp3FolderLocation.Replace("\", "/"), music), "") : MP3Start = music
+        aLang = "Eng" : lblAppStr = "FamilyBookPro" : licenseStatus = "yeEdit" : UserLicense = "" : DBWrite = True : loadedFamId = 0 : PasswordIsSet = True : adminPassword = ""
+        TwoFamilies()
+        Dim f As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop
+        f.Show()
+        Global.FamilyBookPro.My.MyProject.Forms.frmMp3.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    Private Function Ctl(ByVal name As String) As Control
+        Return top.Controls.Find(name, True)(0)
+    End Function
+
+    ''' <summary>Logs in with family 1 as the start family.</summary>
+    Private Sub Login()
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+    End Sub
+
+    <Test>
+    Public Sub FamilyCardShowsParentsChildAndDatesAndMovesToChildFamilyAndBack()
+        top = OpenMain() : Login()
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+        Assert.AreEqual("05/03/1950", Ctl("Lbl21").Text)
+        Assert.AreEqual("Moshe", Ctl("Btn1").Text)
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        Assert.AreEqual("Moshe", Ctl("Btn21").Text)
+        Assert.IsTrue(top.BtnFamMoveMinus.Visible)
+        Invoke(top, "BtnFamMoveMinus_Click_1", top.BtnFamMoveMinus, EventArgs.Empty)
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+    End Sub
+
+    <Test>
+    Public Sub TextViewShowsControlTexts()
+        top = OpenMain() : Login()
+        top.CmbSetView.SelectedItem = "Text"
+        Assert.AreEqual("Print Screen", top.GetScreenshot.Text)
+    End Sub
+
+    ''' <summary>The Levi family this month: Yossi's birthday on the 3rd, his wedding day on the 20th, and his late son Avraham's memorial day on the 9th.</summary>
+    Private Sub EventsThisMonth()
+        top = OpenMain()
+        Dim y As Integer = CInt(DateY), m As Integer = CInt(DateM)
+        AddPerson(5, "Yossi", "Levi", New Date(y - 40, m, 3), 1)
+        AddPerson(6, "Avraham", "Levi", New Date(y - 90, If(m = 1, 2, 1), 3), 1)
+        Exec("UPDATE tbl_user SET userEdate = ?, var4 = '1' WHERE userid = 6", New Date(y - 10, m, 9))
+        AddFamily(3, "Levi", "Yossi", "Dina", New Date(y - 15, m, 20), 0, 0)
+        Place(3, 5, 21, 3) : Place(3, 6, 1, 0)
+        Login()
+    End Sub
+
+    <Test>
+    Public Sub OtherMonthsHaveNoEventsAndClickingAnEventOpensItsFamily()
+        EventsThisMonth()
+        Invoke(top, "btnMemoryEngEvents_CheckedChanged_2", top, EventArgs.Empty)
+        Invoke(top, "BtnEventNext_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(0, top.dtg.Rows.Count)
+        Invoke(top, "BtnEventPrevios_Click_1", top, EventArgs.Empty)
+        Invoke(top, "BtnEventPrevios_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(0, top.dtg.Rows.Count)
+        Invoke(top, "BtnThisMonth_Click", top, EventArgs.Empty)
+        Assert.AreEqual(DateM & "/" & DateY, top.LblCurrentEngDate.Text)
+        Assert.AreEqual(1, top.dtg.Rows.Count)
+        Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
+        top.ChkOnClickGotoFamily.Checked = True
+        Invoke(top, "dtg_CellClick", top.dtg, New DataGridViewCellEventArgs(3, 0))
+        Assert.AreEqual("Yossi", Ctl("Btn21").Text)
+    End Sub
+
+    <Test>
+    Public Sub MonthEventsListBirthdayAnniversaryAndMemorialAndExportToExcel()
+        EventsThisMonth()
+        Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
+        Assert.AreEqual(2, top.dtg.Rows.Count)
+        Assert.AreEqual("Yossi", top.dtg(3, 0).Value)
+        Assert.AreEqual("Wedding Date", top.dtg(2, 1).Value)
+        Invoke(top, "btnMemoryEngEvents_CheckedChanged_2", top, EventArgs.Empty)
+        Assert.AreEqual(1, top.dtg.Rows.Count)
+        Assert.AreEqual("Avraham", top.dtg(3, 0).Value)
+        Dim book As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "Book1.txt")
+        If File.Exists(book) Then File.Delete(book)
+        Invoke(top, "BtnExcel_Click_1", top.BtnExcel, EventArgs.Empty)
+        Dim lines() As String = File.ReadAllLines(book)
+        Assert.AreEqual(3, lines.Length)
+        StringAssert.StartsWith("1" & vbTab, lines(2))
+        StringAssert.Contains("Avraham", lines(2))
+    End Sub
+
+    <Test>
+    Public Sub RecentFamiliesListReopensAFamilyAndIsCleared()
+        top = OpenMain()
+        File.Delete(Path.Combine(AppPath, "CachedFams8.dat"))
+        Login()
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        Invoke(top, "BtnShowFamilyList_MouseEnter1", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlCache.Visible)
+        Dim names As New List(Of String)
+        For Each item As ListViewItem In top.LstFamily.Items
+            names.Add(item.SubItems(1).Text & ":" & item.SubItems(2).Text)
+        Next
+        Assert.AreEqual({"1:David and Sarah Cohen", "2:Moshe and Rachel Cohen"}, names)
+        Dim first As ListViewItem = top.LstFamily.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(1).Text = "1")
+        first.Selected = True : first.Focused = True
+        Invoke(top, "LstFamily_Click", top.LstFamily, EventArgs.Empty)
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+        Invoke(top, "lblFamilyCacheDel_Click", top, EventArgs.Empty)
+        top.PnlCache.Visible = False
+        Invoke(top, "BtnShowFamilyList_MouseEnter1", top, EventArgs.Empty)
+        Assert.IsFalse(top.PnlCache.Visible)
+    End Sub
+
+    <Test>
+    Public Sub ShowEditSwitchNeedsAnEditLicence()
+        top = OpenMain() : Login()
+        Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Edit", Field(top, "Status"))
+        Assert.AreEqual("Show", top.BtnShow.Text)
+        Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Show", Field(top, "Status"))
+        licenseStatus = "noEdit"
+        Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Show", Field(top, "Status"))
+        Assert.AreEqual("You Dont Have Edit License", top.lblMessage.Text)
+    End Sub
+
+    <Test>
+    Public Sub ViewOptionsChangeDatesCardSizeAndLanguage()
+        top = OpenMain() : Login()
+        top.CmbDatesShow.SelectedIndex = 1
+        Assert.AreEqual("1950", Ctl("Lbl21").Text)
+        top.cmbView.SelectedIndex = 1
+        Assert.AreEqual("Big", SetSize)
+        Assert.AreEqual("David", Ctl("Btn21").Text)
+        top.CmbSetLang.SelectedItem = "Heb"
+        Assert.AreEqual("Heb", aLang)
+        Assert.AreEqual("מלא", top.cmbView.Items(0))
+    End Sub
+
+    <Test>
+    Public Sub MusicMuteButtonPlaysAgainAndVolumeFollowsTheBar()
+        top = OpenMain("song.mp3") : Login()
+        Dim mp3 As frmMp3 = Global.FamilyBookPro.My.MyProject.Forms.frmMp3
+        Assert.IsTrue(top.BtnMute.Visible)
+        Invoke(top, "BtnMute_Click", top.BtnMute, EventArgs.Empty)
+        Assert.IsFalse(top.BtnMute.Visible)
+        Assert.AreEqual(WMPLib.WMPPlayState.wmppsPlaying, mp3.MediaAudio.playState)
+        top.TrackBar1.Value = 4
+        Invoke(top, "TrackBar1_Scroll_1", top.TrackBar1, EventArgs.Empty)
+        Assert.AreEqual(40, mp3.MediaAudio.settings.volume)
+    End Sub
+
+    <Test>
+    Public Sub AboutPanelShowsTheProgramAndEndAsksForASecondClick()
+        top = OpenMain() : Login()
+        Invoke(top, "BtnAbout2_Click", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlMyFamilyApps.Visible)
+        Assert.AreEqual("FamilyBookPro", top.lblAbout3.Text)
+        Invoke(top, "BtnEnd_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("To Close the Application" & vbCrLf & "Press Again", top.lblMessage.Text)
+        Assert.IsTrue(Field(top, "endApprove"))
+    End Sub
+
+    <Test>
+    Public Sub ColourChoiceRecoloursTheCardPanel()
+        top = OpenMain() : Login()
+        top.ColorDialog1.Color = Color.Orange
+        Dim before As Integer = top.PnlSet.BackColor.ToArgb()
+        AcceptingDialog(top, "BtnChangeColor_Click_1")
+        Assert.AreEqual(Color.Orange.ToArgb(), ColorSelectInt)
+        Assert.AreNotEqual(before, top.PnlSet.BackColor.ToArgb())
+    End Sub
+
+
+    <TearDown>
+    Public Sub Close()
+        If top IsNot Nothing Then top.Dispose()
+        Global.FamilyBookPro.My.MyProject.Forms.frmMp3.Dispose()
+    End Sub
+
+End Class

@@ -1,0 +1,124 @@
+Imports FamilyBookPro
+
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class MapTests
+
+    Private top As frmTop
+
+    <TearDown>
+    Public Sub Close()
+        If top IsNot Nothing Then top.Dispose()
+        Global.FamilyBookPro.My.MyProject.Forms.frmMp3.Dispose()
+    End Sub
+
+    ''' <summary>Logs in, turns the view to Map and adds three families as a user does from the family list.</summary>
+    Private Sub MapOfThree()
+        top = MainWindowTests.OpenMain()
+        MainWindowTests.AddFamily(3, "Levi", "Yossi", "Dina", #5/5/1990#, 0, 0)
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        top.cmbView.SelectedIndex = 3
+        For id As Integer = 2 To 3
+            loadedFamId = id : LoadOrRefresh = "Load" : SetField("SetDorDownOrUp", "add")
+            top.loadFamily()
+        Next
+    End Sub
+
+    Private Sub SetField(ByVal name As String, ByVal value As Object)
+        top.GetType().GetField(name, Reflection.BindingFlags.Public Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(top, value)
+    End Sub
+
+    ''' <summary>Each card's slot, family, place, size, zoom, range, colour and hide flag: the fields a reopened map reads back.</summary>
+    Private Function Layout(ByVal lines() As String) As String
+        Dim cards As New List(Of String)
+        For Each line As String In lines
+            Dim f As New List(Of String)(line.Split(";"c))
+            f.RemoveAt(13) : f.RemoveRange(2, 3)
+            cards.Add(String.Join(";", f))
+        Next
+        Return String.Join(vbLf, cards)
+    End Function
+
+    Private Sub OpenMap(ByVal file As String)
+        top.OpenFileMap.FileName = file
+        MainWindowTests.AcceptingDialog(top, "BtnOpenMap_Click_1")
+    End Sub
+
+    Private Function MapFile(ByVal name As String) As String
+        Return FBDataMapFolderLocation.Replace("\", "/") & "/" & name & ".map"
+    End Function
+
+    <Test>
+    Public Sub SavedLayoutOfThreeFamiliesReopensTheSameAndNewClearsIt()
+        MapOfThree()
+        top.txtMapName.Text = "three"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Dim saved() As String = File.ReadAllLines(MapFile("three"))
+        Assert.AreEqual(3, saved.Length)
+        Assert.AreEqual(20, saved(0).Split(";"c).Length)
+        OpenMap(MapFile("three"))
+        File.Delete(MapFile("three"))
+        top.txtMapName.Text = "three"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(Layout(saved), Layout(File.ReadAllLines(MapFile("three"))))
+        Assert.IsTrue(top.PnlSet.Controls.ContainsKey("tlpFam1"))
+        Invoke(top, "BtnNewMap_Click", top, EventArgs.Empty)
+        Assert.IsFalse(top.PnlSet.Controls.ContainsKey("tlpFam1"))
+    End Sub
+    <Test>
+    Public Sub MovedCardReturnsOnUndoAndMovesAgainOnRedo()
+        MapOfThree()
+        Dim card As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())(2)
+        Dim x0 As Integer = card.Left
+        Invoke(top, "tlpFamMouseDown", card, New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Invoke(top, "tlpFamMouseMove", card, New MouseEventArgs(MouseButtons.Left, 0, 70, 20, 0))
+        Invoke(top, "tlpFamMouseUp", card, New MouseEventArgs(MouseButtons.Left, 1, 70, 20, 0))
+        Assert.AreEqual(x0 + 50, card.Left)
+        Invoke(top, "BtnUndoMap_Click", top, EventArgs.Empty)
+        Assert.AreEqual(x0, card.Left)
+        Invoke(top, "BtnRedoMap_Click", top, EventArgs.Empty)
+        Assert.AreEqual(x0 + 50, card.Left)
+    End Sub
+    <Test>
+    Public Sub MalformedMapFileStopsTheOpen()
+        MapOfThree()
+        File.WriteAllText(MapFile("bad"), "x;1" & vbCrLf)
+        Dim ex = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() OpenMap(MapFile("bad")))
+        Assert.IsInstanceOf(Of InvalidCastException)(ex.InnerException)
+    End Sub
+    <Test>
+    Public Sub SeqViewShowsTheFamilyAndPrintScreenSavesThePicture()
+        top = MainWindowTests.OpenMain()
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        top.cmbView.SelectedIndex = 2
+        Assert.AreEqual("Seq", SetSize)
+        Assert.AreEqual("David", top.Controls.Find("Btn21," & Field(top, "tlpFamUp"), True)(0).Text)
+        Dim folder As String = Path.Combine(AppPath, "FBPrintScreen")
+        Directory.CreateDirectory(folder)
+        For Each old As String In Directory.GetFiles(folder, "FBPs*")
+            File.Delete(old)
+        Next
+        MainWindowTests.AcceptingDialog(top, "BtnSeqPrintScreen_Click")
+        Assert.AreEqual(1, Directory.GetFiles(folder, "FBPs*.jpg").Length)
+    End Sub
+    <Test>
+    Public Sub RightClickMenuRemovesAndRaisesCardsAndZoomShrinksThem()
+        MapOfThree()
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        For Each k As Integer In {3, 2}
+            Invoke(top, "tlpFamMouseMove", cards(k), New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0))
+            Invoke(top, "tlpFamMouseDown", cards(k), New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0))
+            cards(k).ContextMenu.MenuItems(If(k = 3, 0, 2)).PerformClick()
+        Next
+        Assert.IsFalse(cards(3).Visible)
+        Assert.AreEqual(0, cards(1).Parent.Controls.GetChildIndex(cards(2)))
+        Dim width As Integer = cards(1).Width
+        Invoke(top, "BtnValueMinus_Click", top, EventArgs.Empty)
+        Assert.AreEqual(86, top.TrackBar2.Value)
+        Assert.Less(cards(1).Width, width)
+        top.txtMapName.Text = "two"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("Hide", File.ReadAllLines(MapFile("two"))(2).Split(";"c)(14))
+    End Sub
+End Class
