@@ -302,12 +302,12 @@ ExitHere:
        Dim UserId_i As Integer
        Dim UserId As Integer
        ' UserId is the id handed to DelUserLinked, and UserId_i the id the family entries point
-       ' to afterwards. FamUserNumEdit 21 fails the middle test and takes the last branch.
+       ' to afterwards.
        If FamUserNumEdit < 21 Then
            updateUserInfo()
            UserId_i = FamUserIdEdit
            UserId = m_StrUserId
-       ElseIf FamUserNumEdit > 21 And FamUserNumEdit < 23 Then
+       ElseIf FamUserNumEdit > 20 And FamUserNumEdit < 23 Then
            UserId_i = m_StrUsersId(iCheck)
            UserId = FamUserIdEdit
        Else
@@ -366,15 +366,15 @@ ExitHere:
    ''' Copies the second record's shown text into the variable picked by Unext, then marks Unext as
    ''' solved. CDate and CInt throw InvalidCastException when the text does not convert.
    ''' </summary>
-   Private Sub RBtn2user_Click(sender As System.Object, e As System.EventArgs)
+   Private Sub RBtn2user_Click(sender As System.Object, e As System.EventArgs) Handles RBtn2user.Click
        If Unext = 1 Then
            u_StrFName = RBtn2user.Text
        End If
        If Unext = 2 Then
-           u_StrMName = RBtn2user.Text
+           u_StrOName = RBtn2user.Text
        End If
        If Unext = 3 Then
-           u_StrOName = RBtn2user.Text
+           u_StrMName = RBtn2user.Text
        End If
        If Unext = 4 Then
            u_StrBfamName = RBtn2user.Text
@@ -432,7 +432,7 @@ ExitHere:
        End If
        UnextSolved = Unext
        USolvedStr(Unext) = CStr(Unext)
-       BtnConflictNext_Click(sender, e)
+       BtnConflictNext_Click1(sender, e)
 
    End Sub
    Private Sub RBtn1user_CheckedChanged(sender As System.Object, e As System.EventArgs)
@@ -440,15 +440,15 @@ ExitHere:
    ''' <summary>
    ''' Same mapping as RBtn2user_Click, taking the first record's text.
    ''' </summary>
-   Private Sub RBtn1user_Click(sender As System.Object, e As System.EventArgs)
+   Private Sub RBtn1user_Click(sender As System.Object, e As System.EventArgs) Handles RBtn1user.Click
        If Unext = 1 Then
            u_StrFName = RBtn1user.Text
        End If
        If Unext = 2 Then
-           u_StrMName = RBtn1user.Text
+           u_StrOName = RBtn1user.Text
        End If
        If Unext = 3 Then
-           u_StrOName = RBtn1user.Text
+           u_StrMName = RBtn1user.Text
        End If
        If Unext = 4 Then
            u_StrBfamName = RBtn1user.Text
@@ -506,7 +506,7 @@ ExitHere:
        End If
        UnextSolved = Unext
        USolvedStr(Unext) = CStr(Unext)
-       BtnConflictNext_Click(sender, e)
+       BtnConflictNext_Click1(sender, e)
 
    End Sub
    Private Sub lbl1famUp_Click(sender As System.Object, e As System.EventArgs)
@@ -542,7 +542,7 @@ ExitHere:
 
    ''' <summary>
    ''' Each tick advances snia. Ticks 1 to 8 alternate yellow and light sky blue, tick 9 keeps the
-   ''' last colour, and tick 10 hides PnlError and stops TmrMessage.
+   ''' last colour, and tick 10 hides PnlError and stops Timer1.
    ''' </summary>
    Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
 
@@ -553,7 +553,7 @@ ExitHere:
        ' colour is set. The next start flashes from 1 again.
        If snia >= 10 Then 'there are no more messages to give the user so we can stop the timer...
            snia = 0
-           TmrMessage.Enabled = False
+           Timer1.Enabled = False
            PnlError.Visible = False
        End If
 

@@ -249,7 +249,6 @@ NextIsOk:
             GoTo NextIsOk
         Else
             UnextCheck = True
-            MsgBox(USolvedStr(Unext))
             BtnConflictNext.Enabled = True
 
         End If

@@ -38,7 +38,7 @@ Partial Public Class frmFamily
 
         Else
             localStat = "SetMin"
-            FamUserMinEditTmp = 1
+            FamUserMinEditTmp = 0
             If aLang = "Heb" Then lblSetMIn.Text = "לחץ על המשך"
             If aLang = "Eng" Then lblSetMIn.Text = "Press on Continue"
         End If
@@ -58,7 +58,7 @@ Partial Public Class frmFamily
             If aLang = "Eng" Then lblSetMIn.Text = "The Child You Linked is a Girl and the Parnet is Male"
         Else
             localStat = "SetMin"
-            FamUserMinEditTmp = 0
+            FamUserMinEditTmp = 1
 
             If aLang = "Heb" Then lblSetMIn.Text = "לחץ על המשך"
             If aLang = "Eng" Then lblSetMIn.Text = "Press on Continue"

@@ -370,7 +370,7 @@ Another1:
             ChkShowGrosaChilds.Checked = False
         End If
 
-        For i As Integer = 1 To GrosaFamOrderNum
+        For i As Integer = 1 To GrosaFamOrderMax
             CmbGrosaFamilyShowOrder.Items.Add(i)
         Next
         CmbGrosaFamilyShowOrder.Text = GrosaFamOrderNum
@@ -498,8 +498,8 @@ Another1:
             lblMotherName.Text = "שם האם"
             lblFamilyName.Text = "שם המשפחה"
             lblOldFamilyName.Text = "שם נעורים"
-            txtFatherDate.Text = "תאריך לידה"
-            txtMotherDate.Text = "תאריך לידה"
+            lblFatherDate.Text = "תאריך לידה"
+            lblMotherDate.Text = "תאריך לידה"
             lblWedDate.Text = "ת. נישואים"
             lblHebWedDate.Text = "ת. עברי"
             lblParentsTitle.Text = "ציין כאן את פרטי ההורים"

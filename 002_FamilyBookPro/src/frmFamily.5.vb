@@ -109,13 +109,13 @@ Partial Public Class frmFamily
                 tblnamename = tblname & " The " & FamUserNumEdit
             End If
             lbl1famUp.Text = "In Family"
-            If FamUserNumEdit < 21 Then
+            If FamUserNumEdit < 21 Or FamUserNumEdit > 22 Then
                 If FamUserMinEditTmp = 1 Then
                     lbl2userUp.Text = "To Father " & m_StrAbaName
                 Else
                     lbl2userUp.Text = "To Mother " & m_StrImaName
                 End If
-            Else
+            ElseIf Not iCheck = 0 Then
                 If arrTxtName(iCheck).Text = "" Then
                     tblname = iCheck
                     lbl2userUp.Text = "To Child Number - " & tblname
@@ -332,7 +332,7 @@ Partial Public Class frmFamily
         ' The father goes to slot 21 and the mother to slot 22.
         If m_StrParentOneSet = "Mother" And chkOneFather.Checked = False Then
             u_StrFName = txtFatherName.Text
-            If txtFatherDate.Text = "  / /" Then
+            If txtFatherDate.Text <> "  /  /" Then
                 u_StrBurnD = txtFatherDate.Text
             Else
                 u_StrBurnD = "11/11/1111"
@@ -353,12 +353,12 @@ Partial Public Class frmFamily
             UpdateFamilyInfo()
         ElseIf m_StrParentOneSet = "Father" And chkOneMother.Checked = False Then
             u_StrFName = txtMotherName.Text
-            If txtMotherDate.Text = "  / /" Then
+            If txtMotherDate.Text <> "  /  /" Then
                 u_StrBurnD = txtMotherDate.Text
             Else
                 u_StrBurnD = "11/11/1111"
             End If
-            u_StrMin = 1
+            u_StrMin = 0
             u_StrAbaName = ""
             u_StrImaName = ""
             u_StrBfamName = ""

@@ -36,11 +36,11 @@ Partial Public Class frmFamily
 		Dim y As Integer
 		y = ds.Tables("childfamily").Rows.Count
 		For iChild As Integer = 0 To y - 1
-			If CmbGarosFamilyShowOrder.Text = ds.Tables("childfamily").Rows(iChild).Item(9) Then
+			If CmbGrosaFamilyShowOrder.Text = ds.Tables("childfamily").Rows(iChild).Item(9) Then
 				ds.Tables("childfamily").Rows(iChild).Item(9) = GrosaFamOrderNum
 				ds.Tables("childfamily").Rows(iChild).Item(4) = lKnownChildKeyID '总览里面不可以重复冲突的!
 			Else
-				If GarosFamOrderNum = ds.Tables("childfamily").Rows(iChild).Item(9) Then
+				If GrosaFamOrderNum = ds.Tables("childfamily").Rows(iChild).Item(9) Then
 					ds.Tables("childfamily").Rows(iChild).Item(9) = CmbGrosaFamilyShowOrder.Text
 					ds.Tables("childfamily").Rows(iChild).Item(4) = g_StrFamIdsIma(CmbGrosaFamilyShowOrder.Text) '总览里面不可以重复冲突的!
 				End If
@@ -380,13 +380,12 @@ AfterSavingChangeChildInTheNewFamily:
 						u_StrOfamName = txtOldFamilyName.Text
 					End If
 					' Always true inside this loop, so both parents reach
-					' SaveUsersAddNewFamilyInfo with empty parent names, txtFamilyName as family
-					' name and an empty u_StrOfamName, including the mother.
+					' SaveUsersAddNewFamilyInfo with empty parent names and txtFamilyName as family
+					' name.
 					If iFather = 21 Or iFather = 22 Then
 						u_StrAbaName = ""
 						u_StrImaName = ""
 						u_StrBfamName = txtFamilyName.Text
-						u_StrOfamName = ""
 					End If
 					SaveUsersAddNewFamilyInfo()
 					f_StrFamId = m_StrFamId

@@ -6,7 +6,7 @@ Partial Public Class frmFamily
     End Sub
 
 
-    Private Sub txtWedDate_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtWedDate_KeyDown(sender As Object, e As KeyEventArgs) Handles txtWedDate.KeyDown
         ' Enter moves focus along the entry order: father, mother, family name, maiden name, civil
         ' wedding date, Hebrew wedding date.
         If e.KeyData = Keys.Enter Then
@@ -22,7 +22,7 @@ Partial Public Class frmFamily
 
     End Sub
 
-    Private Sub txtFatherName_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtFatherName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtFatherName.KeyDown
 
         If e.KeyData = Keys.Enter Then
 
@@ -37,7 +37,7 @@ Partial Public Class frmFamily
     ''' Backspace skips the filter. Other keys go through KeyAllowOnlyWords via the shared ch and
     ''' KeyAllowed, and ChrW(0) swallows a rejected key.
     ''' </summary>
-    Private Sub txtFatherName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtFatherName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFatherName.KeyPress
         If e.KeyChar = ChrW(Keys.Back) Then
         Else
             ch = e.KeyChar
@@ -139,13 +139,13 @@ Partial Public Class frmFamily
     End Sub
 
 
-    Private Sub txtMotherName_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtMotherName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtMotherName.KeyDown
         If e.KeyData = Keys.Enter Then
             txtFamilyName.Focus()
         End If
     End Sub
 
-    Private Sub txtMotherName_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtMotherName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtMotherName.KeyPress
 
         If e.KeyChar = ChrW(Keys.Back) Then
         Else
@@ -164,14 +164,14 @@ Partial Public Class frmFamily
     End Sub
 
 
-    Private Sub txtFamilyName_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtFamilyName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtFamilyName.KeyDown
         If e.KeyData = Keys.Enter Then
             txtOldFamilyName.Focus()
         End If
     End Sub
 
 
-    Private Sub txtFamilyName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtFamilyName_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtFamilyName.KeyPress
 
 
         If e.KeyChar = ChrW(Keys.Back) Then
@@ -492,13 +492,13 @@ Partial Public Class frmFamily
 
     End Sub
 
-    Private Sub txtOldFamilyName_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub txtOldFamilyName_KeyDown(sender As Object, e As KeyEventArgs) Handles txtOldFamilyName.KeyDown
         If e.KeyData = Keys.Enter Then
             txtWedDate.Focus()
         End If
     End Sub
 
-    Private Sub txtOldFamilyName_KeyPress(sender As Object, e As KeyPressEventArgs)
+    Private Sub txtOldFamilyName_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtOldFamilyName.KeyPress
 
 
         If e.KeyChar = ChrW(Keys.Back) Then

@@ -160,7 +160,7 @@ Partial Public Class frmFamily
     End Sub
 
 
-    Private Sub txtFatherName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtFatherName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFatherName.Validating
         ' checkLettersOnly works on the shared checkString, so the text is put there first and the
         ' result is copied back into the box. The same pattern repeats for each name field and the
         ' Hebrew wedding date.
@@ -168,22 +168,22 @@ Partial Public Class frmFamily
         checkLettersOnly()
         txtFatherName.Text = checkString
     End Sub
-    Private Sub txtMotherName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtMotherName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtMotherName.Validating
         checkString = txtMotherName.Text
         checkLettersOnly()
         txtMotherName.Text = checkString
     End Sub
-    Private Sub txtFamilyName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtFamilyName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtFamilyName.Validating
         checkString = txtFamilyName.Text
         checkLettersOnly()
         txtFamilyName.Text = checkString
     End Sub
-    Private Sub txtOldFamilyName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtOldFamilyName_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtOldFamilyName.Validating
         checkString = txtOldFamilyName.Text
         checkLettersOnly()
         txtOldFamilyName.Text = checkString
     End Sub
-    Private Sub txtHebWedDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs)
+    Private Sub txtHebWedDate_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles txtHebWedDate.Validating
         checkString = txtHebWedDate.Text
         checkLettersOnly()
         txtHebWedDate.Text = checkString
@@ -533,8 +533,8 @@ Partial Public Class frmFamily
         Dim usecomp As Int32
         usecomp = 1
         UserBNameComp(usecomp) = u_StrFName
-        userONameComp(usecomp) = u_StrMName
-        userMNameComp(usecomp) = u_StrOName
+        userMNameComp(usecomp) = u_StrMName
+        userONameComp(usecomp) = u_StrOName
         userBFamComp(usecomp) = u_StrBfamName
         userOFamComp(usecomp) = u_StrOfamName
         userimaComp(usecomp) = u_StrImaName
@@ -558,8 +558,8 @@ Partial Public Class frmFamily
         loadUserInfo()
         usecomp = 2
         UserBNameComp(usecomp) = u_StrFName
-        userONameComp(usecomp) = u_StrMName
-        userMNameComp(usecomp) = u_StrOName
+        userMNameComp(usecomp) = u_StrMName
+        userONameComp(usecomp) = u_StrOName
         userBFamComp(usecomp) = u_StrBfamName
         userOFamComp(usecomp) = u_StrOfamName
         userimaComp(usecomp) = u_StrImaName

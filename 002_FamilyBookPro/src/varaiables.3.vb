@@ -161,9 +161,8 @@ Partial Module varaiables
         da.Fill(ds, "familys")
         MaxRows = ds.Tables("familys").Rows.Count
         Dim luser As Integer
-        ' If the loop ends without Exit For, luser equals MaxRows. With 0 or 1 rows the loop never
-        ' runs and luser is 1, which is still >= MaxRows. Either way msgStr is cleared below.
-        For luser = 1 To MaxRows - 1
+        ' If the loop ends without Exit For, luser equals MaxRows, and msgStr is cleared below.
+        For luser = 0 To MaxRows - 1
             If g_StrAbaName = ds.Tables("familys").Rows(luser).Item(2).ToString And g_StrImaName = ds.Tables("familys").Rows(luser).Item(3).ToString And g_StrFamName = ds.Tables("familys").Rows(luser).Item(1).ToString Then
                 msgStr = "FamilyAlreadyExist"
                 Exit For
@@ -187,7 +186,7 @@ Partial Module varaiables
         da.Fill(ds, "familys")
         MaxRows = ds.Tables("familys").Rows.Count
         Dim luser As Integer
-        For luser = 1 To MaxRows - 1
+        For luser = 0 To MaxRows - 1
             ' The AndAlso clause skips the family whose famid equals loadedFamId, so a family
             ' being edited is not reported as a duplicate of itself.
             If g_StrAbaName = ds.Tables("familys").Rows(luser).Item(2).ToString And g_StrImaName = ds.Tables("familys").Rows(luser).Item(3).ToString And g_StrFamName = ds.Tables("familys").Rows(luser).Item(1).ToString AndAlso ds.Tables("familys").Rows(luser).Item(0).ToString <> loadedFamId Then

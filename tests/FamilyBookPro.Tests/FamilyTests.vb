@@ -1,0 +1,285 @@
+Imports FamilyBookPro
+
+<TestFixture, Apartment(Threading.ApartmentState.STA)>
+Public Class FamilyTests
+
+    <SetUp>
+    Public Sub Fresh()
+        TestDb.FreshDatabase()
+        aLang = "Heb"
+        licenseStatus = "yeEdit"
+        msgStr = ""
+    End Sub
+
+    ''' <summary>Opens frmFamily in the given FormFocusFamily mode as frmTop's frmFamilyShow does (shown modeless here).</summary>
+    Friend Shared Function OpenFamily(ByVal mode As String) As frmFamily
+        FormFocusFamily = mode
+        Dim f As New frmFamily
+        f.Show()
+        Return f
+    End Function
+
+    Friend Shared Function Names(ByVal f As frmFamily) As TextBox()
+        Return CType(TestDb.Field(f, "arrTxtName"), TextBox())
+    End Function
+
+    ''' <summary>Adds an unlinked family (frmTop's Add Family: "AddOnlyFamily") through frmFamily's
+    ''' save button, children named in order; returns its famid.</summary>
+    Friend Shared Function AddFamily(ByVal father As String, ByVal mother As String, ByVal family As String, ParamArray children() As String) As Integer
+        msgStr = ""
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = father
+        f.txtMotherName.Text = mother
+        f.txtFamilyName.Text = family
+        f.txtOldFamilyName.Text = "Maiden" & family
+        f.ListBox1.Text = children.Length.ToString()
+        For i As Integer = 1 To children.Length
+            Names(f)(i).Text = children(i - 1)
+        Next
+        Save(f)
+        Return CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+    End Function
+
+    Private Shared Sub Save(ByVal f As frmFamily)
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        If Not f.IsDisposed Then f.Close()
+    End Sub
+
+    Private Shared Function UserOf(ByVal famid As Integer, ByVal slot As Integer, ByVal column As String) As Object
+        Return TestDb.Scalar("SELECT u." & column & " FROM tbl_user u JOIN tbl_child_fam c ON c.userid = u.userid WHERE c.famid = " & famid & " AND c.cnumber = " & slot)
+    End Function
+
+    ''' <summary>Opens the family for editing as frmTop's Edit Family button does.</summary>
+    Private Shared Function EditFamily(ByVal famid As Integer) As frmFamily
+        loadedFamId = famid
+        m_StrFamId = famid
+        Return OpenFamily("EditFamily")
+    End Function
+
+    <Test>
+    Public Sub AddFamilySavesFamilyParentsAndChildren()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi", "Ron", "Tal")
+        Assert.AreEqual("Levi", TestDb.Scalar("SELECT FamilyName FROM tbl_fam WHERE famid=" & id))
+        Assert.AreEqual(4L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE famid=" & id))
+        Assert.AreEqual("Tal", UserOf(id, 2, "UserBName"))
+        Assert.AreEqual("Dina", UserOf(id, 22, "UserBName"))
+        Assert.AreEqual("MaidenLevi", UserOf(id, 22, "userOFam"))
+    End Sub
+
+    <Test>
+    Public Sub AddingTheFirstFamilyAgainIsCaughtAsDuplicate()
+        AddFamily("Avi", "Dina", "Levi")
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual("FamilyAlreadyExist", msgStr)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_fam"))
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub EditFamilyInfoSavesNamesAndChecksDuplicateById()
+        Dim first As Integer = AddFamily("Avi", "Dina", "Levi", "Ron")
+        Dim second As Integer = AddFamily("Moshe", "Rut", "Cohen")
+        Dim f As frmFamily = EditFamily(second)
+        TestDb.Invoke(f, "BtnEditFam_Click", f, EventArgs.Empty)
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual("FamilyAlreadyExist", msgStr)
+        msgStr = ""
+        f.txtFatherName.Text = "Moti" : f.txtFamilyName.Text = "Katz"
+        Save(f)
+        Assert.AreEqual("Katz", TestDb.Scalar("SELECT FamilyName FROM tbl_fam WHERE famid=" & second))
+        Assert.AreEqual("Moti", UserOf(second, 21, "UserBName"))
+    End Sub
+
+    <Test>
+    Public Sub EditFamilyOfferLoadsTheHebrewDateLabels()
+        Dim f As frmFamily = EditFamily(AddFamily("Avi", "Dina", "Levi"))
+        Assert.AreEqual("תאריך לידה", f.lblFatherDate.Text)
+        Assert.AreEqual("  /  /", f.txtFatherDate.Text)
+        f.Close()
+    End Sub
+    Private Shared Function Tmp(ByVal f As frmFamily) As Integer
+        Return CInt(TestDb.Field(f, "FamUserMinEditTmp"))
+    End Function
+
+    ''' <summary>Sets the FamUser*Edit globals as frmtopa's add-family button does for child slot 1.</summary>
+    Private Shared Sub PointAtChild(ByVal famid As Integer, ByVal min As Integer)
+        loadedFamId = famid
+        FamUserIdEdit = CInt(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & famid & " AND cnumber=1"))
+        FamUserNumEdit = 1
+        FamUserMinEdit = min
+        FamUserNameEdit = CStr(UserOf(famid, 1, "UserBName"))
+        FamUserDateEdit = "11/11/1111"
+        FamUserDateEditLong = "0"
+        FamUserFamilyNameEdit = "Levi"
+    End Sub
+
+    <Test>
+    Public Sub ChoosingTheSexOfAChildBeforeAddingTheirFamily()
+        PointAtChild(AddFamily("Avi", "Dina", "Levi", "Noa"), 2)
+        Dim f As frmFamily = OpenFamily("AddFamilyMin")
+        f.RBtnFeMale.PerformClick()
+        Assert.AreEqual(0, Tmp(f))
+        Assert.AreEqual("Noa", f.txtMotherName.Text)
+        Assert.AreEqual("Levi", f.txtOldFamilyName.Text)
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub ChoosingTheSexWhileLinkingSetsTheChosenSex()
+        FamUserMinEdit = 2
+        Dim f As frmFamily = OpenFamily("LinkFamily")
+        f.RBtnFeMale.PerformClick()
+        Assert.AreEqual(0, Tmp(f))
+        f.RBtnMale.PerformClick()
+        Assert.AreEqual(1, Tmp(f))
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub AddFamilyToAChildLinksThemAsFatherAndRemoveLinkUndoesIt()
+        Dim parents As Integer = AddFamily("Avi", "Dina", "Levi", "Ron")
+        PointAtChild(parents, 1)
+        Dim ron As Integer = FamUserIdEdit
+        Dim f As frmFamily = OpenFamily("AddFamily")
+        Assert.AreEqual("Ron", f.txtFatherName.Text)
+        f.txtMotherName.Text = "Yael"
+        Save(f)
+        Dim own As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        Assert.AreEqual(CLng(ron), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & own & " AND cnumber=21"))
+        Assert.AreEqual(CLng(own), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & parents & " AND cnumber=1"))
+
+        m_StrFamId = parents
+        FamUserMinEdit = 1
+        f = OpenFamily("DelLinkFamily")
+        TestDb.Invoke(f, "BtnRemoveLinkedFamYes_Click_2", f, EventArgs.Empty)
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE loadcfamid <> 0"))
+        Assert.AreEqual("Ron", UserOf(own, 21, "UserBName"))
+        Assert.AreNotEqual(CLng(ron), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & own & " AND cnumber=21"))
+    End Sub
+
+    <Test>
+    Public Sub ChangeChildNumberAddsPlaceholdersAndDeletesSurplusAfterWarning()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi", "Ron")
+        Dim f As frmFamily = EditFamily(id)
+        TestDb.Invoke(f, "BtnChangeChildNum_Click", f, EventArgs.Empty)
+        f.ListBox1.Text = "3"
+        Save(f)
+        Assert.AreEqual(3L, TestDb.Scalar("SELECT ChildNum FROM tbl_fam WHERE famid=" & id))
+        Assert.AreEqual(5L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE famid=" & id))
+        f = EditFamily(id)
+        TestDb.Invoke(f, "BtnChangeChildNum_Click", f, EventArgs.Empty)
+        f.ListBox1.Text = "1"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual(5L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE famid=" & id))
+        Save(f)
+        Assert.AreEqual(3L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE famid=" & id))
+        Assert.AreEqual("Ron", UserOf(id, 1, "UserBName"))
+    End Sub
+
+    <Test>
+    Public Sub EditChildrenInfoAndOrder()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi", "Ron", "Tal")
+        Dim f As frmFamily = EditFamily(id)
+        TestDb.Invoke(f, "BtnEditChildInf_Click", f, EventArgs.Empty)
+        Names(f)(2).Text = "Tali"
+        CType(TestDb.Field(f, "arrOptBat"), RadioButton())(2).Checked = True
+        Save(f)
+        Assert.AreEqual("Tali", UserOf(id, 2, "UserBName"))
+        Assert.AreEqual(0L, UserOf(id, 2, "benbat"))
+        f = EditFamily(id)
+        TestDb.Invoke(f, "BtnChangeChildOrder_Click", f, EventArgs.Empty)
+        CType(TestDb.Field(f, "arrLst1"), ComboBox())(1).Text = "2"
+        Save(f)
+        Assert.AreEqual("Tali", UserOf(id, 1, "UserBName"))
+        Assert.AreEqual("Ron", UserOf(id, 2, "UserBName"))
+    End Sub
+
+    <Test>
+    Public Sub SpecialSettingsStoreDivorceAndReAddTheMissingMother()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtFamilyName.Text = "Levi" : f.chkOneFather.Checked = True
+        Save(f)
+        Dim id As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        Assert.IsNull(UserOf(id, 22, "UserBName"))
+        f = EditFamily(id)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.ChkSecoundMerried.Checked = True
+        f.rbtDivorse.Checked = True
+        f.chkOneFather.Checked = False
+        f.txtMotherName.Text = "Dina"
+        f.txtMotherDate.Text = "05/06/1970"
+        Save(f)
+        Assert.AreEqual("1", TestDb.Scalar("SELECT str1 FROM tbl_fam WHERE famid=" & id))
+        Assert.AreEqual("Dina", UserOf(id, 22, "UserBName"))
+        Assert.AreEqual(0L, UserOf(id, 22, "benbat"))
+        Assert.AreEqual("1970", UserOf(id, 22, "strftime('%Y', userDate)"))
+    End Sub
+
+    <Test>
+    Public Sub ShowOrderListsOfferEveryFamilyOfEachParent()
+        GarosFamOrderMax = 3 : GarosFamOrderNum = 2
+        GrosaFamOrderMax = 3 : GrosaFamOrderNum = 1
+        Dim f As frmFamily = EditFamily(AddFamily("Avi", "Dina", "Levi"))
+        Assert.AreEqual(3, f.CmbGarosFamilyShowOrder.Items.Count)
+        Assert.AreEqual(3, f.CmbGrosaFamilyShowOrder.Items.Count)
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub WeddingDateConvertsToHebrewAndBack()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtWedDate.Text = "01/01/2000"
+        TestDb.Invoke(f, "BtnConvertGtoH_Click_1", f, EventArgs.Empty)
+        Dim heb As String = f.txtHebWedDate.Text
+        Assert.AreNotEqual("", heb)
+        f.txtWedDate.Text = ""
+        TestDb.Invoke(f, "BtnConvertHtoG_Click_1", f, EventArgs.Empty)
+        Assert.AreEqual("01/01/2000", f.txtWedDate.Text)
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub ErrorPanelTimerStopsItselfAfterTenTicks()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.Timer1.Enabled = True
+        For i As Integer = 1 To 10
+            TestDb.Invoke(f, "Timer1_Tick", f, EventArgs.Empty)
+        Next
+        Assert.IsFalse(f.Timer1.Enabled)
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub EnglishLinkQuestionNamesTheParentOfASecondFamily()
+        aLang = "Eng"
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi")
+        loadedFamId = id : S_StrFamId = id
+        FamUserNumEdit = 23 : FamUserNameEdit = "Avi"
+        Dim f As frmFamily = OpenFamily("LinkFamily")
+        f.RBtnMale.PerformClick()
+        TestDb.Invoke(f, "SaveLinkedFam")
+        Assert.AreEqual("To Father Avi", f.lbl2userUp.Text)
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub MergeChoiceIsRecordedForTheRightName()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi")
+        FamUserIdEdit = CInt(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & id & " AND cnumber=21"))
+        TestDb.Scalar("UPDATE tbl_user SET userOName='Old2', userMName='Mid2' WHERE userid=" & FamUserIdEdit)
+        u_StrFName = "Avi" : u_StrOName = "Old1" : u_StrMName = "Mid1"
+        Dim f As frmFamily = OpenFamily("LinkFamily")
+        TestDb.Invoke(f, "CompareTwoUsers")
+        TestDb.Invoke(f, "showConflict")
+        Assert.AreEqual("Old1", f.RBtn1user.Text)
+        f.RBtn1user.PerformClick()
+        Assert.AreEqual("Old1", u_StrOName)
+        Assert.AreEqual("Mid1", f.RBtn1user.Text)
+        f.RBtn2user.PerformClick()
+        Assert.AreEqual("Mid2", u_StrMName)
+        f.Close()
+    End Sub
+End Class
