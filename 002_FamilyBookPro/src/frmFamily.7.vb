@@ -29,7 +29,7 @@ Partial Public Class frmFamily
 		lBuilder = New OleDbCommandBuilder(da)
 		da.Update(ds, "childfamily")
 		ds.Clear()
-		sql = "SELECT * FROM tbl_child_fam where userid = ? and  cnumber = " & 21
+		sql = "SELECT * FROM tbl_child_fam where userid = ? and  cnumber = " & 22
 		da = New OleDb.OleDbDataAdapter(sql, con)
 		da.SelectCommand.Parameters.AddWithValue("@userid", m_StrUsersId(22))
 		da.Fill(ds, "childfamily")

@@ -8,6 +8,7 @@ Public Class FamilyTests
         TestDb.FreshDatabase()
         aLang = "Heb"
         licenseStatus = "yeEdit"
+        GetSystemDateFormat()
         msgStr = ""
     End Sub
 
@@ -152,7 +153,7 @@ Public Class FamilyTests
         Assert.AreEqual(CLng(own), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & parents & " AND cnumber=1"))
 
         m_StrFamId = parents
-        FamUserMinEdit = 1
+        FamUserIdEdit = ron : FamUserNumEdit = 1 : FamUserMinEdit = 1
         f = OpenFamily("DelLinkFamily")
         TestDb.Invoke(f, "BtnRemoveLinkedFamYes_Click_2", f, EventArgs.Empty)
         Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE loadcfamid <> 0"))
@@ -215,7 +216,7 @@ Public Class FamilyTests
         Assert.AreEqual("1", TestDb.Scalar("SELECT str1 FROM tbl_fam WHERE famid=" & id))
         Assert.AreEqual("Dina", UserOf(id, 22, "UserBName"))
         Assert.AreEqual(0L, UserOf(id, 22, "benbat"))
-        Assert.AreEqual("1970", UserOf(id, 22, "strftime('%Y', userDate)"))
+        Assert.AreEqual(1970, CDate(UserOf(id, 22, "userDate")).Year)
     End Sub
 
     <Test>
@@ -270,7 +271,7 @@ Public Class FamilyTests
         Dim id As Integer = AddFamily("Avi", "Dina", "Levi")
         FamUserIdEdit = CInt(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & id & " AND cnumber=21"))
         TestDb.Scalar("UPDATE tbl_user SET userOName='Old2', userMName='Mid2' WHERE userid=" & FamUserIdEdit)
-        u_StrFName = "Avi" : u_StrOName = "Old1" : u_StrMName = "Mid1"
+        u_StrFName = "Avi" : u_StrOName = "Old1" : u_StrMName = "Mid1" : u_StrBurnD = #1/1/1990#
         Dim f As frmFamily = OpenFamily("LinkFamily")
         TestDb.Invoke(f, "CompareTwoUsers")
         TestDb.Invoke(f, "showConflict")
@@ -281,5 +282,65 @@ Public Class FamilyTests
         f.RBtn2user.PerformClick()
         Assert.AreEqual("Mid2", u_StrMName)
         f.Close()
+    End Sub
+    <Test>
+    Public Sub LinkAChildToAnExistingFamilyMergesTheTwoRecords()
+        Dim a As Integer = AddFamily("Avi", "Dina", "Levi", "Ron")
+        Dim b As Integer = AddFamily("Ron", "Yael", "Levi")
+        Dim other As Long = CLng(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=21"))
+        PointAtChild(a, 1)
+        Dim ron As Integer = FamUserIdEdit
+        TestDb.Scalar("UPDATE tbl_user SET userMName='Mid', userInfo3='x' WHERE userid=" & ron)
+        Dim f As frmFamily = OpenFamily("AddFamily")
+        S_StrFamId = b : FormFocusFamily = "LinkFamily" : m_StrChildNum = 0
+        f.ChooseChild()
+        Assert.AreEqual("לאבא Ron", f.lbl2userUp.Text)
+        TestDb.Invoke(f, "BtnRemoveLinkedFamNO_Click1", f, EventArgs.Empty)
+        Assert.AreEqual("", f.RBtn1user.Text)
+        f.RBtn2user.PerformClick()
+        Assert.AreEqual("x", f.RBtn2user.Text)
+        TestDb.Invoke(f, "NextOrSaveConflict")
+        Assert.AreEqual(CLng(ron), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=21"))
+        Assert.AreEqual(CLng(b), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=1"))
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_user WHERE userid=" & other))
+        Assert.AreEqual("Mid", UserOf(b, 21, "userMName"))
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub LinkAFatherToHisParentsFamilyThroughTheCheckedChild()
+        Dim b As Integer = AddFamily("Moshe", "Rut", "Levi", "Avi")
+        Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim child As Long = CLng(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=1"))
+        loadedFamId = a : FamUserNumEdit = 21 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi"
+        FamUserIdEdit = CInt(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"))
+        Dim f As frmFamily = OpenFamily("AddFamily")
+        S_StrFamId = b : FormFocusFamily = "LinkFamily" : m_StrChildNum = 1
+        f.ChooseChild()
+        CType(TestDb.Field(f, "arrChk1"), CheckBox())(1).Checked = True
+        Assert.AreEqual("לילד Avi", f.lbl2userUp.Text)
+        u_StrFName = "Avi" : u_StrMin = 1
+        TestDb.Invoke(f, "NextOrSaveConflict")
+        Assert.AreEqual(child, TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"))
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_user WHERE userid=" & FamUserIdEdit))
+        Assert.AreEqual(CLng(a), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=1"))
+        f.Close()
+    End Sub
+
+    <Test>
+    Public Sub SpecialSettingsSwapTheShowOrderOfTheMothersFamilies()
+        Dim p As Integer = AddFamily("Moshe", "Rut", "Cohen", "Dina")
+        Dim x As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim y As Integer = AddFamily("Beni", "Dina", "Katz")
+        Dim dina As Object = TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & p & " AND cnumber=1")
+        TestDb.Scalar("UPDATE tbl_child_fam SET userid=" & dina & ", var1=CASE famid WHEN " & x & " THEN '1' ELSE '2' END WHERE cnumber=22 AND famid IN (" & x & "," & y & ")")
+        g_StrFamIdsIma(1) = x : g_StrFamIdsIma(2) = y
+        GrosaFamOrderMax = 2 : GrosaFamOrderNum = 1 : GarosFamOrderMax = 0 : GarosFamOrderNum = 0
+        Dim f As frmFamily = EditFamily(x)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.CmbGrosaFamilyShowOrder.Text = "2"
+        Save(f)
+        Assert.AreEqual("2", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=22 AND famid=" & x))
+        Assert.AreEqual("1", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=22 AND famid=" & y))
     End Sub
 End Class
