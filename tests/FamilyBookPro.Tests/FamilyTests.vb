@@ -9,6 +9,8 @@ Public Class FamilyTests
         aLang = "Heb"
         licenseStatus = "yeEdit"
         GetSystemDateFormat()
+        resetEditUser()
+        m_StrParentOneSet = "Non"
         msgStr = ""
     End Sub
 
@@ -342,5 +344,21 @@ Public Class FamilyTests
         Save(f)
         Assert.AreEqual("2", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=22 AND famid=" & x))
         Assert.AreEqual("1", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=22 AND famid=" & y))
+    End Sub
+
+    <Test>
+    Public Sub NameBoxesTakeLettersOnlySetTheJoiningWordAndMoveOnWithEnter()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        Dim digit As New KeyPressEventArgs("7"c)
+        TestDb.Invoke(f.txtFamilyName, "OnKeyPress", digit)
+        Assert.AreEqual(ChrW(0), digit.KeyChar)
+        TestDb.Invoke(f.txtFatherName, "OnKeyPress", New KeyPressEventArgs("a"c))
+        Assert.IsTrue(f.RBtnAnd.Checked)
+        f.txtMotherName.Text = "123"
+        TestDb.Invoke(f.txtMotherName, "OnValidating", New System.ComponentModel.CancelEventArgs())
+        Assert.AreEqual("", f.txtMotherName.Text)
+        TestDb.Invoke(f.txtMotherName, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+        Assert.AreSame(f.txtFamilyName, f.ActiveControl)
+        f.Close()
     End Sub
 End Class
