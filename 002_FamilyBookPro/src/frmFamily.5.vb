@@ -330,7 +330,7 @@ Partial Public Class frmFamily
 
         ' A parent is re-added only when the family was single-parent and the box is now cleared.
         ' The father goes to slot 21 and the mother to slot 22.
-        If m_StrParentOneSet = "Mother" And chkOneFather.Checked = False Then
+        If m_StrParentOneSet = "Mother" And chkOneMother.Checked = False Then
             u_StrFName = txtFatherName.Text
             If txtFatherDate.Text <> "  /  /" Then
                 u_StrBurnD = txtFatherDate.Text
@@ -351,7 +351,7 @@ Partial Public Class frmFamily
             m_StrParentOneSet = "Non"
             m_StrAbaName = txtFatherName.Text
             UpdateFamilyInfo()
-        ElseIf m_StrParentOneSet = "Father" And chkOneMother.Checked = False Then
+        ElseIf m_StrParentOneSet = "Father" And chkOneFather.Checked = False Then
             u_StrFName = txtMotherName.Text
             If txtMotherDate.Text <> "  /  /" Then
                 u_StrBurnD = txtMotherDate.Text

@@ -222,6 +222,20 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub SpecialSettingsKeepASingleParentFamilySingle()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtFamilyName.Text = "Levi" : f.chkOneFather.Checked = True
+        Save(f)
+        Dim id As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        f = EditFamily(id)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.ChkSecoundMerried.Checked = True
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE famid=" & id))
+        Assert.AreEqual("Avi", UserOf(id, 21, "UserBName"))
+    End Sub
+
+    <Test>
     Public Sub ShowOrderListsOfferEveryFamilyOfEachParent()
         GarosFamOrderMax = 3 : GarosFamOrderNum = 2
         GrosaFamOrderMax = 3 : GrosaFamOrderNum = 1
