@@ -70,6 +70,19 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub AddFirstFamilyStoresWeddingAndBirthDates()
+        Dim f As frmFamily = OpenFamily("AddFirstFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtWedDate.Text = "10/03/1990"
+        f.ListBox1.Text = "1"
+        Names(f)(1).Text = "Ron"
+        CType(TestDb.Field(f, "arrTxtDate"), MaskedTextBox())(1).Text = "00/00/1995"
+        Save(f)
+        Assert.AreEqual(#3/10/1990#, CDate(TestDb.Scalar("SELECT WedDate FROM tbl_fam")))
+        Assert.AreEqual(1995, CDate(UserOf(1, 1, "userDate")).Year)
+    End Sub
+
+    <Test>
     Public Sub AddingTheFirstFamilyAgainIsCaughtAsDuplicate()
         AddFamily("Avi", "Dina", "Levi")
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
@@ -375,4 +388,5 @@ Public Class FamilyTests
         Assert.AreSame(f.txtFamilyName, f.ActiveControl)
         f.Close()
     End Sub
+
 End Class
