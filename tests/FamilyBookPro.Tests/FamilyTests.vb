@@ -389,4 +389,24 @@ Public Class FamilyTests
         f.Close()
     End Sub
 
+    <Test>
+    Public Sub AddParentsFamilyToAFatherThroughTheCheckedChild()
+        Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
+        loadedFamId = a : FamUserNumEdit = 21 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi"
+        FamUserDateEdit = "11/11/1111" : FamUserDateEditLong = "0" : m_StrFamName = "Levi"
+        FamUserIdEdit = CInt(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"))
+        Dim f As frmFamily = OpenFamily("AddFamily")
+        f.txtFatherName.Text = "Moshe" : f.txtMotherName.Text = "Rut"
+        f.ListBox1.Text = "2"
+        Names(f)(2).Text = "Gil"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_fam"))
+        CType(TestDb.Field(f, "arrChk1"), CheckBox())(1).Checked = True
+        Save(f)
+        Dim p As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        Assert.AreEqual(TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & p & " AND cnumber=1"))
+        Assert.AreEqual("Gil", UserOf(p, 2, "UserBName"))
+        Assert.AreEqual(CLng(p), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"))
+        f.Close()
+    End Sub
 End Class
