@@ -409,4 +409,21 @@ Public Class FamilyTests
         Assert.AreEqual(CLng(p), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"))
         f.Close()
     End Sub
+
+    <Test>
+    Public Sub AddSecondFamilyToAFather()
+        Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
+        m_StrFamId = a : GetFamilyUsersId()
+        Dim avi As Integer = m_StrUsersId(21)
+        loadedFamId = a : FamUserNumEdit = 23 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi" : FamUserIdEdit = avi
+        FamUserDateEdit = "11/11/1111" : FamUserDateEditLong = "0" : m_StrFamName = "Levi"
+        Dim f As frmFamily = OpenFamily("AddFamily")
+        Assert.AreEqual("Avi", f.txtFatherName.Text)
+        f.txtMotherName.Text = "Gila"
+        Save(f)
+        Dim b As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        Assert.AreNotEqual(a, b)
+        Assert.AreEqual(CLng(avi), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=21"))
+        Assert.AreEqual("Gila", UserOf(b, 22, "UserBName"))
+    End Sub
 End Class
