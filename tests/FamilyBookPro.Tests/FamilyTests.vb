@@ -27,7 +27,8 @@ Public Class FamilyTests
     End Function
 
     ''' <summary>Adds an unlinked family (frmTop's Add Family: "AddOnlyFamily") through frmFamily's
-    ''' save button, children named in order; returns its famid.</summary>
+    ''' save button, mother's maiden name "Maiden" &amp; family, children named in order; returns its
+    ''' famid. Call after TestDb.FreshDatabase(), aLang and resetEditUser(), as Fresh() does.</summary>
     Friend Shared Function AddFamily(ByVal father As String, ByVal mother As String, ByVal family As String, ParamArray children() As String) As Integer
         msgStr = ""
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
