@@ -1,6 +1,7 @@
 #!/usr/bin/env bash
 # Builds FamilyBookPro, FamilyBookStart, the stand-ins in stubs/ and the tests, then runs the tests
-# with NUnit's console runner under Mono inside a virtual X display.
+# with NUnit's console runner under Mono inside a virtual X display. The tests that start the
+# program from its main form run in a process of their own, as the program does.
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build FamilyBook.slnx -nologo -clp:ErrorsOnly
@@ -8,11 +9,15 @@ packages=$(dotnet nuget locals global-packages -l | sed 's/^global-packages: //'
 cd tests/FamilyBookPro.Tests/bin/Debug
 export LANG=he_IL.UTF-8
 status=0
-MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" \
-  mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" FamilyBookPro.Tests.dll \
-  --result=TestResult.xml --labels=Before "$@" || status=$?
-summary=$(grep -o '<test-run [^>]*>' TestResult.xml)
-passed=$(echo "$summary" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')
-failed=$(echo "$summary" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')
+passed=0
+failed=0
+for where in "cat != ProgramStart" "cat == ProgramStart"; do
+  MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" \
+    mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" FamilyBookPro.Tests.dll \
+    --result=TestResult.xml --labels=Before --where "$where" "$@" || status=$?
+  summary=$(grep -o '<test-run [^>]*>' TestResult.xml)
+  passed=$((passed + $(echo "$summary" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')))
+  failed=$((failed + $(echo "$summary" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')))
+done
 echo "$passed passed, $failed failed"
 exit $status

@@ -251,7 +251,7 @@ Partial Public Class frmFamily
        findIfPicExistStr = FBIconPath & "\" & "FB_Save.png"
        findIfPicExist()
        ' Image.FromFile keeps the file open as long as the image is in use.
-       BtnConflictNext.BackgroundImage = Image.FromFile(findIfPicExistStr)
+       BtnConflictNext.BackgroundImage = Image.FromFile(findIfPicExistStr.Replace("\", IO.Path.DirectorySeparatorChar))
        RBtn1user.Visible = False
        RBtn2user.Visible = False
        BtnConflictNext.Enabled = True

@@ -1,7 +1,8 @@
 Imports FamilyBookPro
 
-<TestFixture, Apartment(Threading.ApartmentState.STA)>
+<TestFixture, Category("ProgramStart"), Apartment(Threading.ApartmentState.STA)>
 Public Class FormsTests
+    Inherits ProgramTests
 
     ''' <summary>
     ''' Every form of both programs is made and shown on a started program's database, so a
@@ -9,8 +10,8 @@ Public Class FormsTests
     ''' </summary>
     <Test>
     Public Sub EveryFormOfBothProgramsOpens()
-        Dim top As frmTop = StartupTests.StartProgram()
-        StartupTests.CloseDialogs()
+        Dim top As frmTop = StartProgram()
+        CloseDialogs()
         Dim failed As New List(Of String)
         For Each program As Type In {GetType(frmTop), GetType(FamilyBookStart.Form1)}
             For Each formType As Type In program.Assembly.GetTypes()

@@ -1,8 +1,9 @@
 Imports FamilyBookPro
 
 ''' <summary>The programs the code starts, reached through the launcher stand-in beside the exe.</summary>
-<TestFixture, Apartment(Threading.ApartmentState.STA)>
+<TestFixture, Category("ProgramStart"), Apartment(Threading.ApartmentState.STA)>
 Public Class StartedProgramsTests
+    Inherits ProgramTests
 
     Private Function Started() As String
         Dim file As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "started.txt")
@@ -21,7 +22,7 @@ Public Class StartedProgramsTests
 
     <Test>
     Public Sub CalendarStartsWithTheArgumentsTheCodeBuilds()
-        Dim top As frmTop = StartupTests.StartProgram()
+        Dim top As frmTop = StartProgram()
         ' Started from its own folder, as the README's start command does.
         AppPath = TestContext.CurrentContext.TestDirectory
         Environment.CurrentDirectory = AppPath
@@ -30,15 +31,14 @@ Public Class StartedProgramsTests
     End Sub
 
     <Test>
-    Public Sub ShowFolderOpensTheFileManagerOnTheMediaFolder()
-        StartupTests.StartProgram()
+    Public Sub MusicFolderOpensInTheFileManager()
+        StartProgram()
         Environment.CurrentDirectory = TestContext.CurrentContext.TestDirectory
-        Using f As New FrmFileSet
+        Using f As New frmSettings
             f.Show()
-            f.BtnPic.PerformClick()
-            TestDb.Invoke(f, "BtnShowFolder_Click_1", f, EventArgs.Empty)
+            f.BtnMusicFolderShow.PerformClick()
         End Using
         ' Mono reads a backslash in the argument line as an escape, so the folder arrives without it.
-        Assert.AreEqual("explorer.exe " & FBPicFolderLocation.Replace("\", ""), Started())
+        Assert.AreEqual("explorer.exe " & FBMp3FolderLocation.Replace("\", ""), Started())
     End Sub
 End Class

@@ -80,7 +80,7 @@ Public Class MainWindowTests
         CurrentFullHeberewDateNumber = HebrewDayNumber(DateD) : StartFullHeberewDateNumber = HebrewDayNumber("01")
         EndFullHeberewDateNumber = HebrewDayNumber(CStr(Date.DaysInMonth(CInt(DateY), CInt(DateM))))
         GetApplicationInfo()
-        If music <> "" Then File.WriteAllText(Path.Combine(FBMp3FolderLocation.Replace("\", "/"), music), "") : MP3Start = music
+        If music <> "" Then File.WriteAllText(Path.Combine(FBMp3FolderLocation.Replace("\", "/"), music), "") : MP3Start = music : playMusic = True
         aLang = "Eng" : lblAppStr = "FamilyBookPro" : licenseStatus = "yeEdit" : UserLicense = "" : DBWrite = True : loadedFamId = 0 : PasswordIsSet = True : adminPassword = ""
         TwoFamilies()
         Dim f As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop

@@ -1,57 +1,8 @@
 Imports FamilyBookPro
 
-<TestFixture, Apartment(Threading.ApartmentState.STA)>
+<TestFixture, Category("ProgramStart"), Apartment(Threading.ApartmentState.STA)>
 Public Class StartupTests
-
-    ''' <summary>
-    ''' Starts the program as My.Application does (its main form frmFirst) from a folder holding a
-    ''' fresh FBFiles and FamilyBookConfig.ini, answers the first-run language dialog with a click,
-    ''' and returns the main window once it shows.
-    ''' </summary>
-    Friend Shared Function StartProgram() As frmTop
-        If closer IsNot Nothing Then closer.Dispose()
-        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
-            f.Dispose()
-        Next
-        Dim fbFiles As String = TestDb.FreshDatabase()
-        Dim folder As String = Path.GetDirectoryName(fbFiles)
-        File.WriteAllText(Path.Combine(folder, "FamilyBookConfig.ini"), "[Default]" & vbLf & "FBFileLocation=" & fbFiles & vbLf)
-        Environment.CurrentDirectory = folder
-        aLang = ""
-        Dim answer As New Timer With {.Interval = 300}
-        AddHandler answer.Tick, Sub()
-                                    For Each f As Form In Application.OpenForms
-                                        If TypeOf f Is frmFirstLang AndAlso f.Visible Then DirectCast(f, frmFirstLang).BtnLangEng.PerformClick() : Exit For
-                                    Next
-                                End Sub
-        answer.Start()
-        Global.FamilyBookPro.My.MyProject.Forms.frmFirst.Show()
-        Dim until As Date = Now.AddSeconds(60)
-        Do While Now < until
-            Application.DoEvents()
-            For Each f As Form In Application.OpenForms
-                If TypeOf f Is frmTop AndAlso f.Visible Then answer.Stop() : Return DirectCast(f, frmTop)
-            Next
-            Threading.Thread.Sleep(20)
-        Loop
-        answer.Stop()
-        Return Nothing
-    End Function
-
-    Private Shared closer As Timer
-
-    ''' <summary>Closes each modal dialog the program opens while running, and returns their types.</summary>
-    Friend Shared Function CloseDialogs() As List(Of Type)
-        Dim shown As New List(Of Type)
-        closer = New Timer With {.Interval = 300}
-        AddHandler closer.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If f.Modal Then shown.Add(f.GetType()) : f.Close() : Exit For
-                               Next
-                           End Sub
-        closer.Start()
-        Return shown
-    End Function
+    Inherits ProgramTests
 
     <TestCase("he-IL"), TestCase("en-US")>
     Public Sub FirstStartAsksTheLanguageAndOpensTheLogin(ByVal culture As String)

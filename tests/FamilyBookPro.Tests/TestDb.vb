@@ -1,6 +1,8 @@
 Imports System.Reflection
 Imports FamilyBookPro
 
+<Assembly: FreshForms>
+
 ''' <summary>
 ''' What the tests share: a fresh copy of the built database in a temporary folder, with the
 ''' program's paths and connection pointed at it as frmFirst's LoadPaths and Loader set them, and
@@ -20,6 +22,8 @@ Friend Module TestDb
             IO.File.Copy(file, target & file.Substring(source.Length))
         Next
         If con.State = ConnectionState.Open Then con.Close()
+        ' The loader's modes, as a new start of the program has them, whatever an earlier test left.
+        FormFocusLoader = "None" : FormFocusAddPics = "" : FormFocus20PicsShow = ""
         AppPath = TestContext.CurrentContext.TestDirectory
         FBFileLocation = target
         Invoke(New frmFirst, "setAllPath")
@@ -52,3 +56,44 @@ Friend Module TestDb
         Return target.GetType().GetField(name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(target)
     End Function
 End Module
+
+''' <summary>
+''' Before each fixture the program's windows are closed, its default form instances (My.Forms)
+''' dropped and its modules' globals set back as a new start of the program has them, so each
+''' fixture meets the program as a new start makes it.
+''' </summary>
+<AttributeUsage(AttributeTargets.Assembly)>
+Public Class FreshFormsAttribute
+    Inherits Attribute
+    Implements ITestAction
+
+    Private Shared lastFixture As Type
+
+    Public ReadOnly Property Targets As ActionTargets Implements ITestAction.Targets
+        Get
+            Return ActionTargets.Test
+        End Get
+    End Property
+
+    Public Sub BeforeTest(ByVal test As NUnit.Framework.Interfaces.ITest) Implements ITestAction.BeforeTest
+        If test.TypeInfo.Type Is lastFixture Then Exit Sub
+        lastFixture = test.TypeInfo.Type
+        For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
+            f.Dispose()
+        Next
+        Dim forms As Object = Global.FamilyBookPro.My.MyProject.Forms
+        For Each p As PropertyInfo In forms.GetType().GetProperties()
+            If p.PropertyType.IsSubclassOf(GetType(Form)) Then p.SetValue(forms, Nothing)
+        Next
+        For Each t As Type In GetType(varaiables).Assembly.GetTypes()
+            If Not t.IsDefined(GetType(Microsoft.VisualBasic.CompilerServices.StandardModuleAttribute), False) Then Continue For
+            For Each f As FieldInfo In t.GetFields(BindingFlags.Static Or BindingFlags.Public Or BindingFlags.NonPublic)
+                If Not f.IsLiteral AndAlso Not f.IsInitOnly Then f.SetValue(Nothing, Nothing)
+            Next
+            If t.TypeInitializer IsNot Nothing Then t.TypeInitializer.Invoke(Nothing, Nothing)
+        Next
+    End Sub
+
+    Public Sub AfterTest(ByVal test As NUnit.Framework.Interfaces.ITest) Implements ITestAction.AfterTest
+    End Sub
+End Class
