@@ -11,10 +11,13 @@ export LANG=he_IL.UTF-8
 status=0
 passed=0
 failed=0
-for where in "cat != ProgramStart" "cat == ProgramStart"; do
+# A test selection (--where "class == FamilyBookPro.Tests.StartupTests") replaces the two runs.
+runs=("cat != ProgramStart" "cat == ProgramStart")
+[ "${1:-}" = "--where" ] && runs=("$2")
+for run in "${runs[@]}"; do
   MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" \
     mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" FamilyBookPro.Tests.dll \
-    --result=TestResult.xml --labels=Before --where "$where" "$@" || status=$?
+    --result=TestResult.xml --labels=Before --where "$run" || status=$?
   summary=$(grep -o '<test-run [^>]*>' TestResult.xml)
   passed=$((passed + $(echo "$summary" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')))
   failed=$((failed + $(echo "$summary" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')))

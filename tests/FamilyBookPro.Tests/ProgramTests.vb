@@ -11,8 +11,9 @@ Public MustInherit Class ProgramTests
     ''' fresh FBFiles and FamilyBookConfig.ini, answers the first-run language dialog with a click,
     ''' and returns the main window once it shows.
     ''' </summary>
-    Friend Shared Function StartProgram() As frmTop
-        Dim fbFiles As String = TestDb.FreshDatabase()
+    Friend Shared Function StartProgram(Optional ByVal fbFiles As String = Nothing) As frmTop
+        If fbFiles Is Nothing Then fbFiles = TestDb.FreshDatabase()
+        languageAsked = False
         Dim folder As String = Path.GetDirectoryName(fbFiles)
         File.WriteAllText(Path.Combine(folder, "FamilyBookConfig.ini"), "[Default]" & vbLf & "FBFileLocation=" & fbFiles & vbLf)
         Environment.CurrentDirectory = folder
@@ -20,7 +21,7 @@ Public MustInherit Class ProgramTests
         Dim answer As New Timer With {.Interval = 300}
         AddHandler answer.Tick, Sub()
                                     For Each f As Form In Application.OpenForms
-                                        If TypeOf f Is frmFirstLang Then TestDb.Invoke(f, "BtnLangEng_Click", f, EventArgs.Empty) : Exit For
+                                        If TypeOf f Is frmFirstLang Then languageAsked = True : TestDb.Invoke(f, "BtnLangEng_Click", f, EventArgs.Empty) : Exit For
                                     Next
                                 End Sub
         answer.Start()
@@ -38,6 +39,9 @@ Public MustInherit Class ProgramTests
     End Function
 
     Private Shared closer As Timer
+
+    ''' <summary>Whether the last start asked for the language.</summary>
+    Friend Shared languageAsked As Boolean
 
     ''' <summary>Stops closing dialogs and closes the program's windows, so the next test starts clean.</summary>
     <TearDown>

@@ -30,6 +30,30 @@ Public Class StartupTests
     End Sub
 
     <Test>
+    Public Sub SecondStartGoesToTheLoginAndThenTheStartFamily()
+        Dim top As frmTop = StartProgram()
+        Assert.IsTrue(languageAsked)
+        CloseDialogs()
+        top.txtPassword.Text = "abc1"
+        top.BtnPassword.PerformClick()
+        StopClosingDialogs()
+        aLang = "Eng" : resetEditUser()
+        Dim levi As Integer = FamilyTests.AddFamily("David", "Sara", "Levi", "Dan")
+        ' The start family as frmSettings' Save stores it.
+        StartFamId = levi : StartFamName = "Levi"
+        UpdateApplicationInfo()
+        StopClosingDialogs()
+
+        top = StartProgram(FBFileLocation)
+        Assert.IsFalse(languageAsked)
+        CloseDialogs()
+        top.txtPassword.Text = "abc1"
+        top.BtnPassword.PerformClick()
+        Assert.AreEqual(levi, loadedFamId)
+        Assert.AreEqual("Dan", top.Controls.Find("Btn1", True)(0).Text)
+    End Sub
+
+    <Test>
     Public Sub IniFileWritesAndReadsBackItsOwnFile()
         Dim folder As String = Path.GetDirectoryName(TestDb.FreshDatabase())
         Dim ini As New IniFile(Path.Combine(folder, "FamilyBookConfig.ini"))
