@@ -516,10 +516,12 @@ Partial Public Class frmTop
 
     Private Sub lLblEmail_LinkClicked_2(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lLblEmail.LinkClicked
         ' Hands the mailto link to the system's default mail handler.
+        On Error Resume Next
         Process.Start("Mailto:support@mail.example")
     End Sub
 
     Private Sub lLblWedSite_LinkClicked_2(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lLblWedSite.LinkClicked
+        On Error Resume Next
         Process.Start("http://www.site.example")
     End Sub
 

@@ -254,9 +254,11 @@ Partial Public Class frmTop
 #End Region
 #Region "Link Buttons"
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel2.LinkClicked
+        On Error Resume Next
         System.Diagnostics.Process.Start("Mailto:contact@heritage-notes.example")
     End Sub
     Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+        On Error Resume Next
         System.Diagnostics.Process.Start("http://heritage-notes.example")
     End Sub
 #End Region

@@ -244,6 +244,41 @@ Public Class MainWindowTests
     End Sub
 
     <Test>
+    Public Sub AboutLinksToMailAndSiteLeaveTheProgramRunning()
+        top = OpenMain() : Login()
+        For Each link As String In {"LinkLabel2_LinkClicked", "LinkLabel1_LinkClicked", "lLblEmail_LinkClicked_2", "lLblWedSite_LinkClicked_2"}
+            Assert.DoesNotThrow(Sub() Invoke(top, link, top, New LinkLabelLinkClickedEventArgs(Nothing)), link)
+        Next
+    End Sub
+
+    ''' <summary>The second click on End and closing the window run End, so each runs in a child test run (EndInChildRun).</summary>
+    <TestCase("BtnEnd"), TestCase("Close")>
+    Public Sub EndOnSecondClickAndClosingTheWindowStopTheProgram(ByVal how As String)
+        Dim mark As String = Path.Combine(Path.GetTempPath(), "fb-end-" & how & ".txt")
+        File.Delete(mark)
+        Dim console As String = Path.Combine(Path.GetDirectoryName(Environment.GetCommandLineArgs()(0)), "..", "..", "nunit3-console.exe")
+        Dim child As New ProcessStartInfo("mono", """" & console & """ """ & GetType(MainWindowTests).Assembly.Location & """ --where ""method == EndInChildRun"" --noresult")
+        child.UseShellExecute = False
+        child.RedirectStandardOutput = True
+        child.EnvironmentVariables("FB_END") = how & "|" & mark
+        Using p As Process = Process.Start(child)
+            p.StandardOutput.ReadToEnd()
+            p.WaitForExit()
+        End Using
+        Assert.AreEqual("open", File.ReadAllText(mark))
+    End Sub
+
+    <Test, Explicit("runs inside EndOnSecondClickAndClosingTheWindowStopTheProgram's child test run")>
+    Public Sub EndInChildRun()
+        Dim args() As String = Environment.GetEnvironmentVariable("FB_END").Split("|"c)
+        top = OpenMain() : Login()
+        If args(0) = "BtnEnd" Then Invoke(top, "BtnEnd_Click_2", top, EventArgs.Empty)
+        File.WriteAllText(args(1), "open")
+        If args(0) = "BtnEnd" Then Invoke(top, "BtnEnd_Click_2", top, EventArgs.Empty) Else top.Close()
+        File.AppendAllText(args(1), " still")
+    End Sub
+
+    <Test>
     Public Sub ColourChoiceRecoloursTheCardPanel()
         top = OpenMain() : Login()
         top.ColorDialog1.Color = Color.Orange
