@@ -112,6 +112,8 @@ Partial Public Class frmTop
             BtnUndoMap.Enabled = True
         End If
 
+        ' MoveAll below then only records the selected boxes where the release leaves them.
+        Ex = e.X : Ey = e.Y
         ' Copies every box's scratch slot into the current step, not only the released box, so
         ' each step holds a full snapshot of the range.
         For i = tlpFamUp To tlpFamDown

@@ -121,4 +121,78 @@ Public Class MapTests
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
         Assert.AreEqual("Hide", File.ReadAllLines(MapFile("two"))(2).Split(";"c)(14))
     End Sub
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (ByVal display As IntPtr, ByVal keysym As IntPtr) As Byte
+    Private Declare Function XSetInputFocus Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal revert As Integer, ByVal time As IntPtr) As Integer
+    Private Declare Function XFlush Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
+    Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (ByVal display As IntPtr, ByVal keycode As UInteger, ByVal down As Boolean, ByVal delay As IntPtr) As Integer
+
+    ''' <summary>Holds or lets go of the left Ctrl key on the X display, as a user does, with the main window focused.</summary>
+    Private Sub CtrlKey(ByVal down As Boolean)
+        Dim d As IntPtr = XOpenDisplay(IntPtr.Zero)
+        XSetInputFocus(d, top.Handle, 1, IntPtr.Zero)
+        XTestFakeKeyEvent(d, XKeysymToKeycode(d, New IntPtr(&HFFE3)), down, IntPtr.Zero)
+        XFlush(d)
+        For i As Integer = 1 To 20
+            Application.DoEvents() : Threading.Thread.Sleep(20)
+        Next
+    End Sub
+
+    <Test>
+    Public Sub CtrlClickSelectsCardsThatMoveTogetherUntilTheSelectionIsCancelled()
+        MapOfThree()
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        Dim x() As Integer = {0, cards(1).Left, cards(2).Left, cards(3).Left}
+        CtrlKey(True)
+        Try
+            Assert.IsTrue(My.Computer.Keyboard.CtrlKeyDown)
+            For Each k As Integer In {1, 2}
+                Invoke(top, "tlpFamMouseDown", cards(k), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+                Invoke(top, "tlpFamMouseUp", cards(k), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+            Next
+        Finally
+            CtrlKey(False)
+        End Try
+        Assert.AreEqual({Color.AliceBlue, Color.AliceBlue}, {cards(1).BackColor, cards(2).BackColor})
+        Assert.AreEqual({x(1), x(2)}, {cards(1).Left, cards(2).Left})
+        Invoke(top, "tlpFamMouseDown", cards(2), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Invoke(top, "tlpFamMouseMove", cards(2), New MouseEventArgs(MouseButtons.Left, 0, 50, 20, 0))
+        Invoke(top, "tlpFamMouseUp", cards(2), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Assert.AreEqual({x(1) + 30, x(2) + 30, x(3)}, {cards(1).Left, cards(2).Left, cards(3).Left})
+        Invoke(top, "BtnMultiSelectCancel_Click", top, EventArgs.Empty)
+        Assert.IsFalse(top.BtnMultiSelectCancel.Enabled)
+        Invoke(top, "tlpFamMouseDown", cards(2), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Invoke(top, "tlpFamMouseMove", cards(2), New MouseEventArgs(MouseButtons.Left, 0, 50, 20, 0))
+        Invoke(top, "tlpFamMouseUp", cards(2), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Assert.AreEqual({x(1) + 30, x(2) + 60}, {cards(1).Left, cards(2).Left})
+    End Sub
+
+    <Test>
+    Public Sub SaveAsAsksForANameThenSavesAndColoursChangeFromMenuAndButton()
+        MapOfThree()
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        top.ColorDialog1.Color = Color.Orange
+        Invoke(top, "tlpFamMouseMove", cards(2), New MouseEventArgs(MouseButtons.None, 0, 20, 20, 0))
+        Invoke(top, "tlpFamMouseDown", cards(2), New MouseEventArgs(MouseButtons.Right, 1, 20, 20, 0))
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               For Each f As Form In Application.OpenForms
+                                   If f IsNot top AndAlso f.Modal Then f.DialogResult = DialogResult.OK : Exit For
+                               Next
+                           End Sub
+        t.Start()
+        cards(2).ContextMenu.MenuItems(1).PerformClick()
+        Assert.AreEqual(Color.Orange.ToArgb(), cards(2).BackColor.ToArgb())
+        top.txtMapName.Text = ""
+        Invoke(top, "BtnSaveAsMap_Click_1", top, EventArgs.Empty)
+        Assert.IsTrue(top.txtMapName.Visible)
+        top.txtMapName.Text = "other"
+        Invoke(top, "BtnSaveAsMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("other", top.lblMapName.Text)
+        Assert.AreEqual(CStr(Color.Orange.ToArgb()), File.ReadAllLines(MapFile("other"))(1).Split(";"c)(12))
+        top.ColorDialog1.Color = Color.Green
+        MainWindowTests.AcceptingDialog(top, "BtnChangeColorMap_Click_1")
+        Assert.AreEqual(Color.Green.ToArgb(), cards(3).BackColor.ToArgb())
+    End Sub
 End Class
