@@ -182,10 +182,9 @@ Partial Public Class FrmUserInf
 
                 Dim EndFamilyWedDateText As String = Mid(u_StrEend, 7, 4)
 
-                ' Both values are read as dd/mm/yyyy, so the year is the four characters from
-                ' position 7. The strings are converted implicitly. For example, a wedding on
-                ' "11/11/1960" and an end date of "05/03/2000" give 40. Day and month are ignored.
-                FamilyWedYears = Mid(u_StrEend, 7, 4) - Mid(FamilyWedDate, 7, 4)
+                ' Years only: a wedding on 11/11/1960 and an end date of 05/03/2000 give 40. Day
+                ' and month are ignored.
+                FamilyWedYears = Year(u_StrEend) - Year(FamilyWedDate)
             End If
 
             updateParentDie()
