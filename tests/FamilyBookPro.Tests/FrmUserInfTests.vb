@@ -191,15 +191,20 @@ Public Class FrmUserInfTests
     End Sub
 
     <Test>
-    Public Sub DeathOfAChildWithoutAFamilyLeavesFamiliesAlone()
+    Public Sub DeathWithoutEndDateGivesAParentsFamilyOneYearAndLeavesOthersAlone()
         OpenCard()
+        OnPerson("BtnAddInf21", Sub(f)
+                                    f.ChkDie.Checked = True
+                                    Save(f)
+                                End Sub)
+        Assert.AreEqual("1", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE famid = 1"))
         MainWindowTests.Exec("DELETE FROM tbl_child_fam WHERE famid = 2")
         OnPerson("BtnAddInf1", Sub(f)
                                    f.ChkDie.Checked = True
                                    Save(f)
                                End Sub)
-        Assert.AreEqual("1", User(3, "var4"))
-        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_fam WHERE var2 <> '0'"))
+        Assert.AreEqual({"1", "1"}, {User(1, "var4"), User(3, "var4")})
+        Assert.AreEqual("0", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE famid = 2"))
     End Sub
 
     <Test>
