@@ -134,6 +134,7 @@ Public Class FrmUserInfTests
         OnPerson("BtnAddInf1", Sub(f)
                                    f.BtnEndInfo.PerformClick()
                                    Assert.IsTrue(f.TPnlEnd.Visible, "end panel")
+                                   Assert.IsFalse(f.BtnConvertEndGtoH.Enabled, "nothing to convert")
                                    f.lblEndDate.Text = "05/03/2010"
                                    Invoke(f, "lblEndDate_Validating", f.lblEndDate, New ComponentModel.CancelEventArgs)
                                    f.BtnConvertEndGtoH.PerformClick()
