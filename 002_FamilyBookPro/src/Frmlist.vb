@@ -301,7 +301,7 @@ Public Class Frmlist
             '11
             .Columns(11).Name = "weddate"
             If aLang = "Eng" Then .Columns(11).HeaderText = "weddate"
-            .Columns(11).DataPropertyName = "weddate"
+            .Columns(11).DataPropertyName = "WedDate"
             .Columns(11).Visible = False
 
             '12
@@ -443,7 +443,7 @@ Public Class Frmlist
             '10
             n = 10
             .Columns(n).Name = "BirthDate"
-            .Columns(n).DataPropertyName = "userdate"
+            .Columns(n).DataPropertyName = "userDate"
             .Columns(n).Visible = False
 
             '11

@@ -10,6 +10,10 @@ Namespace OleDb
         Friend ReadOnly Inner As New SqliteConnection()
         Private text As String = ""
 
+        Shared Sub New()
+            SqliteFunction.RegisterFunction(GetType(JetText))
+        End Sub
+
         ''' <summary>
         ''' "Provider=…;Data Source=C:\x\FamilyBookDataBase.mdb; Jet OLEDB:Database Password=…;"
         ''' opens C:/x/FamilyBookDataBase.mdb. The password is not used.
@@ -176,7 +180,8 @@ Namespace OleDb
         ''' <summary>
         ''' "SELECT TOP 1 * FROM t ORDER BY id DESC" becomes "SELECT * FROM t ORDER BY id DESC LIMIT 1",
         ''' "DELETE * FROM" becomes "DELETE FROM", and "a &amp; ' ' &amp; b" becomes
-        ''' "ifnull(a,'') || ifnull(' ','') || ifnull(b,'')", since Jet's &amp; reads NULL as ''.
+        ''' "ifnull(jettext(a),'') || ifnull(jettext(' '),'') || ifnull(jettext(b),'')", since Jet's &amp;
+        ''' reads NULL as '' and a date as its text in the system's short-date format.
         ''' </summary>
         Function ToSqlite(ByVal sql As String) As String
             Dim top As Match = Regex.Match(sql, "^\s*SELECT\s+TOP\s+(\d+)\s+", RegexOptions.IgnoreCase)
@@ -188,10 +193,22 @@ Namespace OleDb
         Private Function Concatenation(ByVal chain As Match) As String
             Dim parts As New List(Of String)
             For Each operand As Match In Regex.Matches(chain.Value, "'[^']*'|\w+")
-                parts.Add("ifnull(" & operand.Value & ",'')")
+                parts.Add("ifnull(jettext(" & operand.Value & "),'')")
             Next
             Return String.Join(" || ", parts)
         End Function
     End Module
+
+    ''' <summary>A stored date ("1980-03-15 00:00:00") as Jet's &amp; gives it: "15/03/1980" under he-IL.</summary>
+    <SqliteFunction(Name:="jettext", Arguments:=1, FuncType:=FunctionType.Scalar)>
+    Friend Class JetText
+        Inherits SqliteFunction
+
+        Public Overrides Function Invoke(ByVal args() As Object) As Object
+            Dim d As Date
+            If Not Date.TryParseExact(TryCast(args(0), String), "yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture, Globalization.DateTimeStyles.None, d) Then Return args(0)
+            Return If(d.TimeOfDay.Ticks = 0, d.ToShortDateString(), d.ToString())
+        End Function
+    End Class
 
 End Namespace

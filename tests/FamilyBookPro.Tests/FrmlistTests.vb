@@ -101,6 +101,28 @@ Public Class FrmlistTests
         f.Close()
     End Sub
 
+    ' Jet's & gives a date as the system's short date, so the dates are typed as the list shows them.
+    <Test>
+    Public Sub SearchByWeddingOrBirthDateAsTheSystemWritesDates()
+        Insert("UPDATE tbl_fam SET WedDate = ? WHERE famid = ?", New Date(1975, 3, 16), cohen)
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Dim f As Frmlist = Open("ShowFamilyList")
+        TestDb.Invoke(f, "dtg_ColumnHeaderMouseDoubleClick1", f.dtg, New DataGridViewCellMouseEventArgs(5, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+        Try
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("he-IL")
+            Assert.AreEqual(levi & "," & levin, Find(f, "15/03"))
+            Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+            Assert.AreEqual(CStr(cohen), Find(f, "3/16/1975"))
+            f.Close()
+            f = Open("ShowUsersList")
+            TestDb.Invoke(f, "dtg_ColumnHeaderMouseDoubleClick1", f.dtg, New DataGridViewCellMouseEventArgs(7, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
+            Assert.AreEqual(CStr(dan), Find(f, "5/1/1990 Dan"))
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        f.Close()
+    End Sub
+
     <Test>
     Public Sub RelativeSearchOpensTheFamilyTheyAppearIn()
         Dim f As Frmlist = Open("ShowUsersList")
