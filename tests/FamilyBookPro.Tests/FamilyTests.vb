@@ -427,4 +427,42 @@ Public Class FamilyTests
         Assert.AreEqual(CLng(avi), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=21"))
         Assert.AreEqual("Gila", UserOf(b, 22, "UserBName"))
     End Sub
+    ''' <summary>Clicks the family's row in Frmlist, through its grid handler, once frmFamily's list shows.</summary>
+    Private Shared Sub PickFamilyWhenListShows(ByVal famid As Integer)
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim l As Frmlist = Application.OpenForms.OfType(Of Frmlist)().FirstOrDefault()
+                               If l Is Nothing OrElse Not l.Visible Then Exit Sub
+                               t.Stop()
+                               For Each r As DataGridViewRow In l.dtg.Rows
+                                   If CInt(r.Cells(0).Value) = famid Then TestDb.Invoke(l, "dtg_CellClick1", l.dtg, New DataGridViewCellEventArgs(1, r.Index)) : Exit For
+                               Next
+                               If Not l.IsDisposed Then l.Close()
+                           End Sub
+        t.Start()
+    End Sub
+
+    <Test>
+    Public Sub LinkThroughTheFamilyListMergesTheRecordsAndSaves()
+        Dim a As Integer = AddFamily("Avi", "Dina", "Levi", "Ron")
+        Dim b As Integer = AddFamily("Ron", "Yael", "Levi")
+        PointAtChild(a, 1)
+        Dim ron As Integer = FamUserIdEdit
+        WReso = Screen.PrimaryScreen.Bounds.Right : HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100
+        FormFocusFamily = "AddFamily"
+        Dim f As frmFamily = Global.FamilyBookPro.My.MyProject.Forms.frmFamily
+        f.Show()
+        PickFamilyWhenListShows(b)
+        TestDb.Invoke(f, "BtnExistFam_Click", f, EventArgs.Empty)
+        Assert.AreEqual("לאבא Ron", f.lbl2userUp.Text)
+        TestDb.Invoke(f, "BtnRemoveLinkedFamNO_Click1", f, EventArgs.Empty)
+        For i As Integer = 1 To 30
+            If f.IsDisposed OrElse Not f.Visible Then Exit For
+            If f.RBtn1user.Visible Then f.RBtn1user.PerformClick() Else TestDb.Invoke(f, "BtnConflictNext_Click1", f, EventArgs.Empty)
+        Next
+        Assert.IsTrue(f.IsDisposed OrElse Not f.Visible)
+        Assert.AreEqual(CLng(ron), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=21"))
+        Assert.AreEqual(CLng(b), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=1"))
+        Assert.AreEqual(b, loadedFamId)
+    End Sub
 End Class
