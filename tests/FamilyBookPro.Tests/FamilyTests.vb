@@ -465,4 +465,26 @@ Public Class FamilyTests
         Assert.AreEqual(CLng(b), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=1"))
         Assert.AreEqual(b, loadedFamId)
     End Sub
+    <Test>
+    Public Sub RemoveTheLinkOfTheFathersSecondFamilyGivesEachFamilyItsOwnFather()
+        Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
+        m_StrFamId = a : GetFamilyUsersId()
+        Dim avi As Integer = m_StrUsersId(21)
+        loadedFamId = a : FamUserNumEdit = 23 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi" : FamUserIdEdit = avi
+        FamUserDateEdit = "11/11/1111" : FamUserDateEditLong = "0" : m_StrFamName = "Levi"
+        Dim f As frmFamily = OpenFamily("AddFamily")
+        f.txtMotherName.Text = "Gila"
+        Save(f)
+        Dim b As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        ' Family a's card, then its slot-23 "Remove Link" button as frmtopa.vb:31-60 sets it.
+        loadedFamId = a : m_StrFamId = a : loadFamilyInfo() : GetFamilyUsersId()
+        m_StrFamId = m_StrUsersLoadFamId(23) : loadFamilyInfo()
+        FamUserIdEdit = m_StrUsersId(23) : FamUserNumEdit = 23 : FamUserMinEdit = m_StrUsersMin(23)
+        f = OpenFamily("DelLinkFamily")
+        TestDb.Invoke(f, "BtnRemoveLinkedFamYes_Click_2", f, EventArgs.Empty)
+        Assert.AreEqual("-1", TestDb.Scalar("SELECT abaGaros FROM tbl_fam WHERE famid=" & a).ToString())
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE loadcfamid <> 0"))
+        Assert.AreEqual("Avi", UserOf(a, 21, "UserBName"))
+        Assert.AreNotEqual(UserOf(a, 21, "userid"), UserOf(b, 21, "userid"))
+    End Sub
 End Class
