@@ -427,6 +427,7 @@ Public Class FamilyTests
         Assert.AreEqual(CLng(avi), TestDb.Scalar("SELECT userid FROM tbl_child_fam WHERE famid=" & b & " AND cnumber=21"))
         Assert.AreEqual("Gila", UserOf(b, 22, "UserBName"))
     End Sub
+
     ''' <summary>Clicks the family's row in Frmlist, through its grid handler, once frmFamily's list shows.</summary>
     Private Shared Sub PickFamilyWhenListShows(ByVal famid As Integer)
         Dim t As New Timer With {.Interval = 300}
@@ -465,6 +466,7 @@ Public Class FamilyTests
         Assert.AreEqual(CLng(b), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=1"))
         Assert.AreEqual(b, loadedFamId)
     End Sub
+
     <Test>
     Public Sub RemoveTheLinkOfTheFathersSecondFamilyGivesEachFamilyItsOwnFather()
         Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
