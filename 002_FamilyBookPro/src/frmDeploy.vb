@@ -110,7 +110,7 @@ Public Class frmDeploy
 
         If findIfFileExistBoolean Then
 
-            PictureBox1.ImageLocation = findIfFileExistStr
+            PictureBox1.ImageLocation = findIfFileExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
         Else
             If aLang = "Heb" Then msgStr = "תמונת דף הבית לא נמצאה"
             If aLang = "Eng" Then msgStr = "Home Page Picture Is Missing"

@@ -82,7 +82,7 @@ Public Class frmHomePageSettings
         findIfFileExistStr = FBFileLocation & "\FBData\" & picStart
         findIfFileExist()
         If findIfFileExistBoolean = True Then
-            PictureBox1.ImageLocation = findIfFileExistStr
+            PictureBox1.ImageLocation = findIfFileExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
         Else
             If aLang = "Heb" Then
                 msgStr = "תמונת דף כניסה לא נמצאה"

@@ -50,7 +50,7 @@ Partial Public Class frmTop
             ' findIfFileExistBoolean, so set the path first.
             findIfFileExist()
             If findIfFileExistBoolean = True Then
-                PicHomePage.ImageLocation = findIfFileExistStr
+                PicHomePage.ImageLocation = findIfFileExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
             Else
                 If aLang = "Heb" Then msgStr = "תמונת דף כניסה לא נמצאה"
                 If aLang = "Eng" Then msgStr = "Start Page Picture Is Missing"
@@ -76,7 +76,7 @@ Partial Public Class frmTop
             findIfFileExistStr = FBFileLocation + "\" + "FBData" + "\" + picStartDeploy
             findIfFileExist()
             If findIfFileExistBoolean = True Then
-                PicHomePage.ImageLocation = findIfFileExistStr
+                PicHomePage.ImageLocation = findIfFileExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
             Else
                 If aLang = "Heb" Then msgStr = "תמונת דף כניסה לא נמצאה"
                 If aLang = "Eng" Then msgStr = "Start Page Picture Is Missing"

@@ -502,7 +502,8 @@ EndHigh24:
             ' The FBPrintScreen folder is not created here. If it is missing, Save throws and the
             ' Catch below shows the message.
             PrintScreenLoc = AppPath + "\" + "FBPrintScreen" + "\" + PrintScreenPic
-            picSi.Save(PrintScreenLoc)
+            ' Bitmap.Save does not map "\" to the system's separator as the file calls do under Mono.
+            picSi.Save(PrintScreenLoc.Replace("\", IO.Path.DirectorySeparatorChar))
 
             ' Opens the saved file full screen in the Windows picture viewer.
             System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & PrintScreenLoc)

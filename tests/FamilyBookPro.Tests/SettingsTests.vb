@@ -161,4 +161,52 @@ Public Class SettingsTests
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         Assert.AreEqual("False", Sys("CopyPicBackup", "var1"))
     End Sub
+    ''' <summary>Saves the form with a new picture picked (as its Choose button sets it), closing the loader if it stays open.</summary>
+    Private Function SaveWithPicture(ByVal f As Form, ByVal w As Integer, ByVal h As Integer) As String
+        Dim src As String = Path.Combine(Path.GetDirectoryName(FBFileLocation), "start.jpg")
+        Using b As New Bitmap(w, h)
+            b.Save(src, Imaging.ImageFormat.Jpeg)
+        End Using
+        f.GetType().GetField("picStartfile", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, src)
+        f.GetType().GetField("picChanhed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, True)
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
+        t.Start()
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        t.Stop()
+        Return src
+    End Function
+
+    ' Job 2: the picked home-page picture is saved by the loader as a 1024x768 JPEG in FBData, its
+    ' name stored, and the login screen shows it.
+    <Test>
+    Public Sub HomePagePictureIsSavedInFBDataAndShownAtLogin()
+        Dim f As New frmHomePageSettings
+        TestDb.Invoke(f, "frmHomePageSettings_Load", f, EventArgs.Empty)
+        SaveWithPicture(f, 40, 30)
+        Assert.AreEqual("FB-HomePage-start.jpg", Sys("PicStart", "var1"))
+        Dim saved As String = Path.Combine(FBFileLocation, "FBData", "FB-HomePage-start.jpg")
+        Using img As Image = Image.FromFile(saved)
+            Assert.AreEqual(New Size(1024, 768), img.Size)
+        End Using
+        NextStart()
+        lblAppStr = "FamilyBookPro"
+        Dim top As New frmTop
+        top.PicHomePage.WaitOnLoad = True
+        TestDb.Invoke(top, "ShowAppInfo")
+        Assert.AreEqual(New Size(1024, 768), top.PicHomePage.Image.Size)
+        top.Dispose()
+    End Sub
+
+    ' Job 3: the handed-out copy's picture is saved in FBData under its own name and kept in column 3.
+    <Test>
+    Public Sub DeployPictureIsSavedInFBDataAndKeptInColumnThree()
+        Dim f As New frmDeploy
+        TestDb.Invoke(f, "frmDeploy_Load", f, EventArgs.Empty)
+        SaveWithPicture(f, 30, 40)
+        Assert.AreEqual("FB-DeployHomePage-start.jpg", Sys("PicStart", "var2"))
+        Using img As Image = Image.FromFile(Path.Combine(FBFileLocation, "FBData", "FB-DeployHomePage-start.jpg"))
+            Assert.AreEqual(New Size(768, 1024), img.Size)
+        End Using
+    End Sub
 End Class
