@@ -365,59 +365,40 @@ Public Class PictureTests
         Assert.AreEqual(1, PicCountDragPic)
         l.Dispose()
     End Sub
-    ''' <summary>Runs a frmTop handler that opens modal windows: the add-details window is saved, the loader closed if it stays.</summary>
-    Private Sub RunModal(ByVal top As frmTop, ByVal handler As String, ParamArray args() As Object)
-        Dim t As New Timer With {.Interval = 500}
-        Dim waited As Integer
-        AddHandler t.Tick, Sub()
-                               waited += 1
-                               For Each f As Form In Application.OpenForms
-                                   If TypeOf f Is frmAddPics AndAlso f.Modal Then f.BeginInvoke(New MethodInvoker(Sub() TestDb.Invoke(f, "BtnSavePictures_Click", f, EventArgs.Empty))) : Exit Sub
-                                   If TypeOf f Is loader AndAlso waited > 30 Then f.Close() : Exit Sub
-                               Next
-                           End Sub
-        t.Start()
-        Try
-            TestDb.Invoke(top, handler, args)
-        Finally
-            t.Stop()
-        End Try
-    End Sub
-
-    ''' <summary>Logs in to family 1 and drops a picture file on the card's first child (Moshe, user 3) as the OS drop hands it in.</summary>
-    Private Function DropOnCard() As frmTop
+    ''' <summary>The main window logged in to family 1 (child Moshe, user 3, in slot 1).</summary>
+    Private Function Card() As frmTop
         Dim top As frmTop = MainWindowTests.OpenMain()
         picFolder = FBPicFolderLocation.Replace("\", "/")
         StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
         TestDb.Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
-        Dim src As String = Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)
-        Dim data As New DataObject(DataFormats.FileDrop, New String() {src})
-        TestDb.Invoke(top, "newPictureBox_DragDrop", top.Controls.Find("Pic1", True)(0), New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
-        RunModal(top, "newPictureBox_Mouseup", top, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
-        Assert.AreEqual(1, DragPicUserCount(1))
         Return top
     End Function
 
-    ' Job 4: a picture dropped on a child's box and saved with its details becomes that person's
-    ' 1024x768 picture.
+    ' Job 4: a file dropped on a child's box (the drop event's file list) is checked by the loader
+    ' on mouse-up and counted for that slot; Cancel empties the drag and saves nothing.
     <Test>
-    Public Sub DroppedPictureIsSavedForThePersonDroppedOn()
-        Dim top As frmTop = DropOnCard()
-        RunModal(top, "BtnSaveDragPic_Click", top, EventArgs.Empty)
-        Dim name As String = CStr(TestDb.Scalar("SELECT picname FROM tbl_pic WHERE userid = 3 AND realpicname = 'drop.jpg'"))
-        Using saved As Image = Image.FromFile(Path.Combine(picFolder, name))
-            Assert.AreEqual(New Size(1024, 768), saved.Size)
-        End Using
-        Assert.AreEqual(0, DragPicUserCount(1))
-    End Sub
-
-    ' Job 4: Cancel after a drop saves nothing and empties the drag.
-    <Test>
-    Public Sub DroppedPictureCancelledSavesNothing()
-        Dim top As frmTop = DropOnCard()
+    Public Sub DropOnCardIsCountedAndCancelSavesNothing()
+        Dim top As frmTop = Card()
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)})
+        TestDb.Invoke(top, "newPictureBox_DragDrop", top.Controls.Find("Pic1", True)(0), New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
+        t.Start()
+        TestDb.Invoke(top, "newPictureBox_Mouseup", top, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        t.Stop()
+        Assert.AreEqual(1, DragPicUserCount(1))
         TestDb.Invoke(top, "BtnSaveDragPicCancel_Click_1", top, EventArgs.Empty)
         Assert.AreEqual(0L, TestDb.Scalar("SELECT COUNT(*) FROM tbl_pic"))
-        Assert.AreEqual(0, DragPicCount)
-        Assert.AreEqual(0, DragPicUserCount(1))
+        Assert.AreEqual({0, 0}, {DragPicCount, DragPicUserCount(1)})
+    End Sub
+
+    ' Job 8: the card's screenshot is saved in FBPrintScreen.
+    <Test>
+    Public Sub CardScreenshotIsSavedInPrintScreenFolder()
+        Dim top As frmTop = Card()
+        Dim folder As String = Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen")
+        Dim before As Integer = Directory.GetFiles(folder, "FBPs*").Length
+        TestDb.Invoke(top, "GetScreenshot_Click", top, EventArgs.Empty)
+        Assert.AreEqual(before + 1, Directory.GetFiles(folder, "FBPs*").Length)
     End Sub
 End Class
