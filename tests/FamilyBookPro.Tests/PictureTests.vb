@@ -401,4 +401,18 @@ Public Class PictureTests
         TestDb.Invoke(top, "GetScreenshot_Click", top, EventArgs.Empty)
         Assert.AreEqual(before + 1, Directory.GetFiles(folder, "FBPs*").Length)
     End Sub
+    ' Job 6: each press of Change Pictures shows a person's next picture on the card, wrapping
+    ' after the last.
+    <Test>
+    Public Sub ChangePicturesCyclesAPersonsPictures()
+        Dim top As frmTop = Card()
+        Jpeg("m1.jpg") : Jpeg("m2.jpg")
+        AddPic("m1.jpg", 3, 0, 0) : AddPic("m2.jpg", 3, 0, 0)
+        Dim shown As New List(Of String)
+        For k As Integer = 1 To 3
+            TestDb.Invoke(top, "BtnChangePic_Click", top, EventArgs.Empty)
+            shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
+        Next
+        Assert.AreEqual({"m1.jpg", "m2.jpg", "m1.jpg"}, shown.ToArray())
+    End Sub
 End Class
