@@ -341,6 +341,7 @@ Public Class PictureTests
     <Test>
     Public Sub LoaderChecksDroppedFilesOnItsWorker()
         Dim dropFolder As String = Path.GetDirectoryName(picFolder)
+        ReDim PicStr(1) ' as a drop hands in a new list
         PicStr(0) = Jpeg("drop.jpg", dropFolder, 6, 8)
         PicStr(1) = Path.Combine(dropFolder, "note.txt")
         File.WriteAllText(PicStr(1), "x")
