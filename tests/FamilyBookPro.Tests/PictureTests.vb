@@ -367,9 +367,10 @@ Public Class PictureTests
         l.Dispose()
     End Sub
     ''' <summary>The main window logged in to family 1 (child Moshe, user 3, in slot 1).</summary>
-    Private Function Card() As frmTop
+    Private Function Card(Optional ByVal davidsPic As String = Nothing) As frmTop
         Dim top As frmTop = MainWindowTests.OpenMain()
         picFolder = FBPicFolderLocation.Replace("\", "/")
+        If davidsPic IsNot Nothing Then AddPic(Path.GetFileName(Jpeg(davidsPic)), 1, 0, 0, 1)
         StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
         TestDb.Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
         Return top
@@ -415,5 +416,18 @@ Public Class PictureTests
             shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
         Next
         Assert.AreEqual({"m1.jpg", "m2.jpg", "m1.jpg"}, shown.ToArray())
+    End Sub
+    ' Job 7: Copy Pictures on the card copies each person's default picture into a new folder in
+    ' FBPrintScreen named by the family.
+    <Test>
+    Public Sub CardPicturesAreCopiedIntoPrintScreenFolder()
+        Dim top As frmTop = Card("david.jpg")
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
+        t.Start()
+        TestDb.Invoke(top, "Button2_Click", top, EventArgs.Empty)
+        t.Stop()
+        Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*david.jpg", SearchOption.AllDirectories)
+        Assert.IsTrue(Array.Exists(made, Function(p) File.GetLastWriteTime(p) > Date.Now.AddMinutes(-1) AndAlso p.Contains("Cohen")))
     End Sub
 End Class
