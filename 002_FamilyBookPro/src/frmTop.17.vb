@@ -749,6 +749,8 @@ Partial Public Class frmTop
 
         findIfPicExistStr = FBPicFolderLocation & "\" & p_strfamilyPicName(iPicFamVideo)
         findIfPicExist()
+        ' Image loading does not map "\" to the system's separator as the file calls do under Mono.
+        findIfPicExistStr = findIfPicExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
 
         ' Uses whatever path findIfPicExist leaves in findIfPicExistStr.
         PicPicFam.ImageLocation = findIfPicExistStr

@@ -430,4 +430,22 @@ Public Class PictureTests
         Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*david.jpg", SearchOption.AllDirectories)
         Assert.IsTrue(Array.Exists(made, Function(p) File.GetLastWriteTime(p) > Date.Now.AddMinutes(-1) AndAlso p.Contains("Cohen")))
     End Sub
+    ' Job 6: the family slideshow on the card lists the family's pictures and each tick loads the
+    ' next picture, back to the first after the last.
+    <Test>
+    Public Sub FamilySlideshowStepsThroughTheFamilysPictures()
+        Dim top As frmTop = Card()
+        Jpeg("f1.jpg", Nothing, 8, 6) : Jpeg("f2.jpg", Nothing, 6, 8)
+        AddPic("f1.jpg", 0, 1, 0) : AddPic("f2.jpg", 0, 1, 0)
+        loadFamilyPictures()
+        top.PicPicFam.WaitOnLoad = True
+        TestDb.Invoke(top, "BtnPicFam_Click", top, EventArgs.Empty)
+        Assert.AreEqual(2, top.LstPicFam.Items.Count)
+        Dim shown As New List(Of String)
+        For k As Integer = 1 To 3
+            TestDb.Invoke(top, "tmrFamilyPic_Tick", top, EventArgs.Empty)
+            shown.Add(top.LstPicFam.Text & ":" & top.PicPicFam.Image.Width)
+        Next
+        Assert.AreEqual({"1", "2", "1"}, shown.ConvertAll(Function(x) x.Split(":"c)(0)).ToArray())
+    End Sub
 End Class
