@@ -341,6 +341,7 @@ Public Class PictureTests
     <Test>
     Public Sub LoaderChecksDroppedFilesOnItsWorker()
         Dim dropFolder As String = Path.GetDirectoryName(picFolder)
+        ReDim PicStr(1) ' as a drop hands in a new list
         PicStr(0) = Jpeg("drop.jpg", dropFolder, 6, 8)
         PicStr(1) = Path.Combine(dropFolder, "note.txt")
         File.WriteAllText(PicStr(1), "x")
@@ -364,5 +365,87 @@ Public Class PictureTests
         Assert.AreEqual("H", DragPicUserSize(1, 1))
         Assert.AreEqual(1, PicCountDragPic)
         l.Dispose()
+    End Sub
+    ''' <summary>The main window logged in to family 1 (child Moshe, user 3, in slot 1).</summary>
+    Private Function Card(Optional ByVal davidsPic As String = Nothing) As frmTop
+        Dim top As frmTop = MainWindowTests.OpenMain()
+        picFolder = FBPicFolderLocation.Replace("\", "/")
+        If davidsPic IsNot Nothing Then AddPic(Path.GetFileName(Jpeg(davidsPic)), 1, 0, 0, 1)
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        TestDb.Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        Return top
+    End Function
+
+    ' Job 4: a file dropped on a child's box (the drop event's file list) is checked by the loader
+    ' on mouse-up and counted for that slot; Cancel empties the drag and saves nothing.
+    <Test>
+    Public Sub DropOnCardIsCountedAndCancelSavesNothing()
+        Dim top As frmTop = Card()
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)})
+        TestDb.Invoke(top, "newPictureBox_DragDrop", top.Controls.Find("Pic1", True)(0), New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
+        t.Start()
+        TestDb.Invoke(top, "newPictureBox_Mouseup", top, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
+        t.Stop()
+        Assert.AreEqual(1, DragPicUserCount(1))
+        TestDb.Invoke(top, "BtnSaveDragPicCancel_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT COUNT(*) FROM tbl_pic"))
+        Assert.AreEqual({0, 0}, {DragPicCount, DragPicUserCount(1)})
+    End Sub
+
+    ' Job 8: the card's screenshot is saved in FBPrintScreen.
+    <Test>
+    Public Sub CardScreenshotIsSavedInPrintScreenFolder()
+        Dim top As frmTop = Card()
+        Dim folder As String = Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen")
+        Dim before As Integer = Directory.GetFiles(folder, "FBPs*").Length
+        TestDb.Invoke(top, "GetScreenshot_Click", top, EventArgs.Empty)
+        Assert.AreEqual(before + 1, Directory.GetFiles(folder, "FBPs*").Length)
+    End Sub
+    ' Job 6: each press of Change Pictures shows a person's next picture on the card, wrapping
+    ' after the last.
+    <Test>
+    Public Sub ChangePicturesCyclesAPersonsPictures()
+        Dim top As frmTop = Card()
+        Jpeg("m1.jpg") : Jpeg("m2.jpg")
+        AddPic("m1.jpg", 3, 0, 0) : AddPic("m2.jpg", 3, 0, 0)
+        Dim shown As New List(Of String)
+        For k As Integer = 1 To 3
+            TestDb.Invoke(top, "BtnChangePic_Click", top, EventArgs.Empty)
+            shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
+        Next
+        Assert.AreEqual({"m1.jpg", "m2.jpg", "m1.jpg"}, shown.ToArray())
+    End Sub
+    ' Job 7: Copy Pictures on the card copies each person's default picture into a new folder in
+    ' FBPrintScreen named by the family.
+    <Test>
+    Public Sub CardPicturesAreCopiedIntoPrintScreenFolder()
+        Dim top As frmTop = Card("david.jpg")
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
+        t.Start()
+        TestDb.Invoke(top, "Button2_Click", top, EventArgs.Empty)
+        t.Stop()
+        Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*david.jpg", SearchOption.AllDirectories)
+        Assert.IsTrue(Array.Exists(made, Function(p) File.GetLastWriteTime(p) > Date.Now.AddMinutes(-1) AndAlso p.Contains("Cohen")))
+    End Sub
+    ' Job 6: the family slideshow on the card lists the family's pictures and each tick loads the
+    ' next picture, back to the first after the last.
+    <Test>
+    Public Sub FamilySlideshowStepsThroughTheFamilysPictures()
+        Dim top As frmTop = Card()
+        Jpeg("f1.jpg", Nothing, 8, 6) : Jpeg("f2.jpg", Nothing, 6, 8)
+        AddPic("f1.jpg", 0, 1, 0) : AddPic("f2.jpg", 0, 1, 0)
+        loadFamilyPictures()
+        top.PicPicFam.WaitOnLoad = True
+        TestDb.Invoke(top, "BtnPicFam_Click", top, EventArgs.Empty)
+        Assert.AreEqual(2, top.LstPicFam.Items.Count)
+        Dim shown As New List(Of String)
+        For k As Integer = 1 To 3
+            TestDb.Invoke(top, "tmrFamilyPic_Tick", top, EventArgs.Empty)
+            shown.Add(top.LstPicFam.Text & ":" & top.PicPicFam.Image.Width)
+        Next
+        Assert.AreEqual({"1", "2", "1"}, shown.ConvertAll(Function(x) x.Split(":"c)(0)).ToArray())
     End Sub
 End Class
