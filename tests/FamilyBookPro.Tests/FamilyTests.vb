@@ -411,14 +411,19 @@ Public Class FamilyTests
         f.Close()
     End Sub
 
+    ''' <summary>Opens frmFamily for a second family of family a's father, as his slot-23 add button does.</summary>
+    Private Shared Function OpenSecondFamilyOfFather(ByVal a As Integer) As frmFamily
+        m_StrFamId = a : GetFamilyUsersId()
+        loadedFamId = a : FamUserNumEdit = 23 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi" : FamUserIdEdit = m_StrUsersId(21)
+        FamUserDateEdit = "11/11/1111" : FamUserDateEditLong = "0" : m_StrFamName = "Levi"
+        Return OpenFamily("AddFamily")
+    End Function
+
     <Test>
     Public Sub AddSecondFamilyToAFather()
         Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
-        m_StrFamId = a : GetFamilyUsersId()
-        Dim avi As Integer = m_StrUsersId(21)
-        loadedFamId = a : FamUserNumEdit = 23 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi" : FamUserIdEdit = avi
-        FamUserDateEdit = "11/11/1111" : FamUserDateEditLong = "0" : m_StrFamName = "Levi"
-        Dim f As frmFamily = OpenFamily("AddFamily")
+        Dim f As frmFamily = OpenSecondFamilyOfFather(a)
+        Dim avi As Integer = FamUserIdEdit
         Assert.AreEqual("Avi", f.txtFatherName.Text)
         f.txtMotherName.Text = "Gila"
         Save(f)
@@ -470,11 +475,7 @@ Public Class FamilyTests
     <Test>
     Public Sub RemoveTheLinkOfTheFathersSecondFamilyGivesEachFamilyItsOwnFather()
         Dim a As Integer = AddFamily("Avi", "Dina", "Levi")
-        m_StrFamId = a : GetFamilyUsersId()
-        Dim avi As Integer = m_StrUsersId(21)
-        loadedFamId = a : FamUserNumEdit = 23 : FamUserMinEdit = 1 : FamUserNameEdit = "Avi" : FamUserIdEdit = avi
-        FamUserDateEdit = "11/11/1111" : FamUserDateEditLong = "0" : m_StrFamName = "Levi"
-        Dim f As frmFamily = OpenFamily("AddFamily")
+        Dim f As frmFamily = OpenSecondFamilyOfFather(a)
         f.txtMotherName.Text = "Gila"
         Save(f)
         Dim b As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
