@@ -1,7 +1,8 @@
 #!/usr/bin/env bash
 # Builds FamilyBookPro, FamilyBookStart, the stand-ins in stubs/ and the tests, then runs the tests
 # with NUnit's console runner under Mono inside a virtual X display. The tests that start the
-# program from its main form run in a process of their own, as the program does.
+# program from its main form run in a process of their own, as the program does. Each run stays
+# in the console's process (--inprocess): under Mono an agent process can end before it reports.
 set -euo pipefail
 cd "$(dirname "$0")"
 dotnet build FamilyBook.slnx -nologo -clp:ErrorsOnly
@@ -17,7 +18,7 @@ runs=("cat != ProgramStart" "cat == ProgramStart")
 for run in "${runs[@]}"; do
   MONO_IOMAP=all xvfb-run -a -s "-screen 0 1600x1000x24" \
     mono "$packages/nunit.consolerunner/3.16.3/tools/nunit3-console.exe" FamilyBookPro.Tests.dll \
-    --result=TestResult.xml --labels=Before --where "$run" || status=$?
+    --inprocess --result=TestResult.xml --labels=Before --where "$run" || status=$?
   summary=$(grep -o '<test-run [^>]*>' TestResult.xml)
   passed=$((passed + $(echo "$summary" | grep -o ' passed="[0-9]*"' | grep -o '[0-9]*')))
   failed=$((failed + $(echo "$summary" | grep -o ' failed="[0-9]*"' | grep -o '[0-9]*')))

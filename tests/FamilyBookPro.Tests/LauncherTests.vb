@@ -69,7 +69,7 @@ Public Class LauncherTests
     Private Function Click(ByVal button As String, ByVal program As String) As String
         File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo ""$0|$*"" >> ""$(dirname ""$0"")/started.txt""" & vbLf)
         Process.Start("chmod", "+x """ & program & """").WaitForExit()
-        Dim console As String = Path.Combine(Path.GetDirectoryName(Environment.GetCommandLineArgs()(0)), "..", "..", "nunit3-console.exe")
+        Dim console As String = Environment.GetCommandLineArgs()(0) ' the console runs the tests in its own process
         Dim child As New ProcessStartInfo("mono", """" & console & """ """ & GetType(LauncherTests).Assembly.Location & """ --where ""method == ClickInChildRun"" --noresult")
         child.UseShellExecute = False
         child.RedirectStandardOutput = True

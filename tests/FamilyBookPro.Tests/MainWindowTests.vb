@@ -256,7 +256,7 @@ Public Class MainWindowTests
     Public Sub EndOnSecondClickAndClosingTheWindowStopTheProgram(ByVal how As String)
         Dim mark As String = Path.Combine(Path.GetTempPath(), "fb-end-" & how & ".txt")
         File.Delete(mark)
-        Dim console As String = Path.Combine(Path.GetDirectoryName(Environment.GetCommandLineArgs()(0)), "..", "..", "nunit3-console.exe")
+        Dim console As String = Environment.GetCommandLineArgs()(0) ' the console runs the tests in its own process
         Dim child As New ProcessStartInfo("mono", """" & console & """ """ & GetType(MainWindowTests).Assembly.Location & """ --where ""method == EndInChildRun"" --noresult")
         child.UseShellExecute = False
         child.RedirectStandardOutput = True
