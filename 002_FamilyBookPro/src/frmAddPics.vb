@@ -130,7 +130,7 @@ Public Class frmAddPics
     Private Sub BtnHomeClose()
 
         frmTop.TmrActionEnable()
-        Me.Dispose()
+        ' The window that showed this dialog disposes it once ShowDialog returns.
         Me.Close()
 
         ' msgStr is set only for "Heb" and "Eng". Any other language value leaves it unchanged.

@@ -442,6 +442,7 @@ Partial Public Class frmEditPic
                     .RightToLeft = Windows.Forms.RightToLeft.No
                 End If
                 .ShowDialog()
+                .Dispose()
             End With
         End If
         Application.DoEvents()

@@ -449,6 +449,7 @@ SkipBtnSeq:
 
             End If
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub
