@@ -434,11 +434,12 @@ L2:
 
 
             ' Rows whose file is missing from the album folder are counted in j and taken off the
-            ' total; the pictures found are stored without gaps.
+            ' total; the pictures found are stored without gaps from 1, as the slideshow list
+            ' numbers them.
             If System.IO.File.Exists(strPicFullPath) = True Then
-                p_strfamilyPicName(i - j) = ds.Tables("pictures").Rows(i).Item(1).ToString
-                p_strfamilyPicSize(i - j) = ds.Tables("pictures").Rows(i).Item(3).ToString
-                p_strfamilyPicTitle(i - j) = ds.Tables("pictures").Rows(i).Item(8).ToString
+                p_strfamilyPicName(i - j + 1) = ds.Tables("pictures").Rows(i).Item(1).ToString
+                p_strfamilyPicSize(i - j + 1) = ds.Tables("pictures").Rows(i).Item(3).ToString
+                p_strfamilyPicTitle(i - j + 1) = ds.Tables("pictures").Rows(i).Item(8).ToString
 
             Else
                 j = j + 1
@@ -490,7 +491,7 @@ L2:
                             strPicFullPath = FBPicFolderLocation & "\" & ds.Tables("pictures").Rows(i).Item(1).ToString
 
                             If System.IO.File.Exists(strPicFullPath) = True Then
-                                p_StrFamilyPicturesMax_CurrentUser = p_StrFamilyPicturesMax + i - j
+                                p_StrFamilyPicturesMax_CurrentUser = p_StrFamilyPicturesMax + i - j + 1
                                 p_strfamilyPicName(p_StrFamilyPicturesMax_CurrentUser) = ds.Tables("pictures").Rows(i).Item(1).ToString
                                 p_strfamilyPicSize(p_StrFamilyPicturesMax_CurrentUser) = ds.Tables("pictures").Rows(i).Item(3).ToString
                                 p_strfamilyPicTitle(p_StrFamilyPicturesMax_CurrentUser) = ds.Tables("pictures").Rows(i).Item(8).ToString
@@ -537,7 +538,7 @@ L2:
                 strPicFullPath = FBPicFolderLocation & "\" & ds.Tables("pictures").Rows(i).Item(1).ToString
 
                 If System.IO.File.Exists(strPicFullPath) = True Then
-                    p_StrFamilyPicturesMax_CurrentZog = p_StrFamilyPicturesMax + i - j
+                    p_StrFamilyPicturesMax_CurrentZog = p_StrFamilyPicturesMax + i - j + 1
 
                     p_strfamilyPicName(p_StrFamilyPicturesMax_CurrentZog) = ds.Tables("pictures").Rows(i).Item(1).ToString
                     p_strfamilyPicSize(p_StrFamilyPicturesMax_CurrentZog) = ds.Tables("pictures").Rows(i).Item(3).ToString

@@ -117,7 +117,7 @@ Public Class PictureTests
         SeedFamily()
         loadFamilyPictures()
         Assert.AreEqual(3, p_StrFamilyPicturesMax)
-        Assert.AreEqual({"a.jpg", "b.jpg", "d.jpg"}, {p_strfamilyPicName(0), p_strfamilyPicName(1), p_strfamilyPicName(2)})
+        Assert.AreEqual({"a.jpg", "b.jpg", "d.jpg"}, {p_strfamilyPicName(1), p_strfamilyPicName(2), p_strfamilyPicName(3)})
     End Sub
 
     ' A couple's default picture keeps its subject numbers.
@@ -380,6 +380,15 @@ Public Class PictureTests
     ' on mouse-up and counted for that slot; Cancel empties the drag and saves nothing.
     <Test>
     Public Sub DropOnCardIsCountedAndCancelSavesNothing()
+        Dim top As frmTop = DropOnChild()
+        Assert.AreEqual(1, DragPicUserCount(1))
+        TestDb.Invoke(top, "BtnSaveDragPicCancel_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT COUNT(*) FROM tbl_pic"))
+        Assert.AreEqual({0, 0}, {DragPicCount, DragPicUserCount(1)})
+    End Sub
+
+    ''' <summary>The card with a picture dropped on the first child's box and checked on mouse-up.</summary>
+    Private Function DropOnChild() As frmTop
         Dim top As frmTop = Card()
         Dim data As New DataObject(DataFormats.FileDrop, New String() {Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)})
         TestDb.Invoke(top, "newPictureBox_DragDrop", top.Controls.Find("Pic1", True)(0), New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
@@ -388,10 +397,55 @@ Public Class PictureTests
         t.Start()
         TestDb.Invoke(top, "newPictureBox_Mouseup", top, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))
         t.Stop()
-        Assert.AreEqual(1, DragPicUserCount(1))
-        TestDb.Invoke(top, "BtnSaveDragPicCancel_Click_1", top, EventArgs.Empty)
-        Assert.AreEqual(0L, TestDb.Scalar("SELECT COUNT(*) FROM tbl_pic"))
-        Assert.AreEqual({0, 0}, {DragPicCount, DragPicUserCount(1)})
+        Return top
+    End Function
+
+    ''' <summary>Once frmAddPics shows (modal), saves its details with this title.</summary>
+    Private Function SaveDetailsWhenAsked(ByVal title As String) As Timer
+        Dim t As New Timer With {.Interval = 500}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms
+                                   If TypeOf f Is frmAddPics AndAlso f.Visible Then
+                                       t.Stop()
+                                       CType(f, frmAddPics).txtTitle.Text = title
+                                       TestDb.Invoke(f, "BtnSavePictures_Click", f, EventArgs.Empty)
+                                       Exit For
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Return t
+    End Function
+
+    ' Job 4: Save after the drop asks the details in frmAddPics, whose Save returns to the card,
+    ' and the loader stores the child's picture.
+    <Test>
+    Public Sub DropOnCardThenSaveStoresThePicture()
+        Dim top As frmTop = DropOnChild()
+        Dim t As Timer = SaveDetailsWhenAsked("Dropped")
+        TestDb.Invoke(top, "BtnSaveDragPic_Click", top, EventArgs.Empty)
+        t.Stop()
+        Assert.AreEqual("Dropped", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE userid = 3 AND realpicname = 'drop.jpg'"))
+    End Sub
+
+    ' Job 3: Add Pictures in the editor takes the chosen files through frmAddPics and the loader
+    ' into the person's pictures.
+    <Test>
+    Public Sub EditorAddsChosenFilesToThePerson()
+        FamUserIdEdit = 5 : FamUserNumEdit = 1 : m_StrUsersId(1) = 5 : EditPicForm = "User"
+        DragPicCount = 0
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.OpnFiles.FileName = Jpeg("new.jpg", Path.GetDirectoryName(picFolder), 40, 30)
+            f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load") ' as the file dialog's OK leaves it
+            Dim t As Timer = SaveDetailsWhenAsked("Added")
+            TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
+            t.Stop()
+            Assert.AreEqual("Added", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE userid = 5 AND realpicname = 'new.jpg'"))
+        Finally
+            f.Dispose()
+        End Try
     End Sub
 
     ' Job 8: the card's screenshot is saved in FBPrintScreen.
@@ -431,7 +485,7 @@ Public Class PictureTests
         Assert.IsTrue(Array.Exists(made, Function(p) File.GetLastWriteTime(p) > Date.Now.AddMinutes(-1) AndAlso p.Contains("Cohen")))
     End Sub
     ' Job 6: the family slideshow on the card lists the family's pictures and each tick loads the
-    ' next picture, back to the first after the last.
+    ' next picture, from the first, back to the first after the last.
     <Test>
     Public Sub FamilySlideshowStepsThroughTheFamilysPictures()
         Dim top As frmTop = Card()
@@ -446,6 +500,6 @@ Public Class PictureTests
             TestDb.Invoke(top, "tmrFamilyPic_Tick", top, EventArgs.Empty)
             shown.Add(top.LstPicFam.Text & ":" & top.PicPicFam.Image.Width)
         Next
-        Assert.AreEqual({"1", "2", "1"}, shown.ConvertAll(Function(x) x.Split(":"c)(0)).ToArray())
+        Assert.AreEqual({"1:8", "2:6", "1:8"}, shown.ToArray())
     End Sub
 End Class
