@@ -282,6 +282,26 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 7: the gallery's Copy All (shrunk) copies each of the person's pictures into a new
+    ' folder in FBPrintScreen.
+    <Test>
+    Public Sub GalleryCopiesAllPicturesIntoPrintScreenFolder()
+        Jpeg("a.jpg") : Jpeg("b.jpg")
+        AddPic("a.jpg", 5, 0, 0) : AddPic("b.jpg", 5, 0, 0)
+        FamUserIdEdit = 5
+        FormFocus20PicsShow = "ShowUserPic"
+        famUserStr20Pics = "Gallery" & Guid.NewGuid().ToString("N")
+        Dim f As New frm20Pics
+        Try
+            f.Show()
+            TestDb.Invoke(f, "BtnCopyAllPicsShrink_Click", f, EventArgs.Empty)
+            Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*.jpg", SearchOption.AllDirectories)
+            Assert.AreEqual(2, Array.FindAll(made, Function(p) p.Contains(famUserStr20Pics)).Length)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Job 7: copying originals out of FBPicturesCopy counts no error for a copied picture.
     <Test>
     Public Sub CopyOriginalsCountsNoErrorForCopiedPicture()

@@ -66,4 +66,30 @@ Public Class StartupTests
         Assert.AreEqual("", ini.ReadValue("Default", "FBPicExploreLocation"))
         Assert.IsFalse(File.Exists(IniPathNew))
     End Sub
+
+    ''' <summary>With the data folder moved, the manual search refuses a folder without it, then takes the
+    ''' folder that holds it (the folder dialog's answer), writes it into the ini beside the program and
+    ''' restarts the program.</summary>
+    <Test>
+    Public Sub ManualSearchFindsTheMovedDataFolderAndRestarts()
+        Dim folder As String = Path.GetDirectoryName(TestDb.FreshDatabase())
+        Dim ini As String = Path.Combine(App_Path(), "FamilyBookConfig.ini")
+        Dim kept As String = File.ReadAllText(ini)
+        WhatMiss = "FBFiles" : lblAppStr = "FamilyBookPro" : aLangTemp = "Eng"
+        Dim search As New frmFirsSearch
+        Dim chosen As Reflection.FieldInfo = search.GetType().GetField("SelectedPath", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            search.Show()
+            chosen.SetValue(search, Path.Combine(folder, "Old"))
+            TestDb.Invoke(search, "FindPath")
+            StringAssert.StartsWith("Application folder was not found", search.lblError.Text)
+            chosen.SetValue(search, folder)
+            Dim restart As Exception = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() TestDb.Invoke(search, "FindPath")).InnerException
+            Assert.AreEqual("Restart", restart.TargetSite.Name) ' a test run has no program to start again
+            Assert.AreEqual(folder & "\FBFiles", New IniFile(ini).ReadValue("Default", "FBFileLocation"))
+        Finally
+            search.Dispose()
+            File.WriteAllText(ini, kept)
+        End Try
+    End Sub
 End Class
