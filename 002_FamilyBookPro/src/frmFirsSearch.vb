@@ -84,9 +84,9 @@ Public Class frmFirsSearch
                 NumOfSlash = 0
                 NumOfSlashTemp = 0
                 [iS] = 0
-                'Get the number of slashes (\) in the path.
+                'Get the number of folder separators (\ on Windows) in the path.
                 For iK = 1 To Len(CurrentPath)
-                    If Mid(CurrentPath, iK, 1) = "\" Then
+                    If Mid(CurrentPath, iK, 1) = IO.Path.DirectorySeparatorChar Then
                         NumOfSlash = NumOfSlash + 1
                     End If
                 Next
@@ -94,7 +94,7 @@ Public Class frmFirsSearch
                 'Get the Last word after the last backslash
 
                 For iJ = 1 To Len(CurrentPath)
-                    If Mid(CurrentPath, iJ, 1) = "\" Then
+                    If Mid(CurrentPath, iJ, 1) = IO.Path.DirectorySeparatorChar Then
                         NumOfSlashTemp = NumOfSlashTemp + 1
                         If NumOfSlashTemp = NumOfSlash Then
                             ' iS trails iJ by one, so iS + 2 is the character after the last
@@ -311,14 +311,14 @@ Public Class frmFirsSearch
 
                 '' Get the numbers of slash in the search string
                 For iK = 1 To Len(CurrentPath)
-                    If Mid(CurrentPath, iK, 1) = "\" Then
+                    If Mid(CurrentPath, iK, 1) = IO.Path.DirectorySeparatorChar Then
                         NumOfSlash = NumOfSlash + 1
                     End If
                 Next
 
                 '' Get the last word after the last backslash
                 For iJ = 1 To Len(CurrentPath)
-                    If Mid(CurrentPath, iJ, 1) = "\" Then
+                    If Mid(CurrentPath, iJ, 1) = IO.Path.DirectorySeparatorChar Then
                         NumOfSlashTemp = NumOfSlashTemp + 1
                         If NumOfSlashTemp = NumOfSlash Then
                             ' This uses the same last-segment rule: "D:\Books\FBFiles" gives

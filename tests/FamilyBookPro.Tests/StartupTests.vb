@@ -68,10 +68,11 @@ Public Class StartupTests
     End Sub
 
     ''' <summary>With the data folder moved, the manual search refuses a folder without it, then takes the
-    ''' folder that holds it (the folder dialog's answer), writes it into the ini beside the program and
-    ''' restarts the program.</summary>
+    ''' folder that holds it (the folder dialog's answer), and the auto search lists the FBFiles folder
+    ''' for the user to pick; each writes the found folder into the ini beside the program and restarts
+    ''' the program.</summary>
     <Test>
-    Public Sub ManualSearchFindsTheMovedDataFolderAndRestarts()
+    Public Sub ManualAndAutoSearchFindTheMovedDataFolderAndRestart()
         Dim folder As String = Path.GetDirectoryName(TestDb.FreshDatabase())
         Dim ini As String = Path.Combine(App_Path(), "FamilyBookConfig.ini")
         Dim kept As String = File.ReadAllText(ini)
@@ -87,6 +88,10 @@ Public Class StartupTests
             Dim restart As Exception = Assert.Throws(Of Reflection.TargetInvocationException)(Sub() TestDb.Invoke(search, "FindPath")).InnerException
             Assert.AreEqual("Restart", restart.TargetSite.Name) ' a test run has no program to start again
             Assert.AreEqual(folder & "\FBFiles", New IniFile(ini).ReadValue("Default", "FBFileLocation"))
+            search.DirSearch(folder)
+            CollectionAssert.Contains(search.ListBox1.Items, Path.Combine(folder, "FBFiles"))
+            Assert.Throws(Of NotSupportedException)(Sub() search.ListBox1.SelectedIndex = 0)
+            Assert.AreEqual(Path.Combine(folder, "FBFiles"), New IniFile(ini).ReadValue("Default", "FBFileLocation"))
         Finally
             search.Dispose()
             File.WriteAllText(ini, kept)
