@@ -435,17 +435,12 @@ Public Class FamilyTests
 
     ''' <summary>Clicks the family's row in Frmlist, through its grid handler, once frmFamily's list shows.</summary>
     Private Shared Sub PickFamilyWhenListShows(ByVal famid As Integer)
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               Dim l As Frmlist = Application.OpenForms.OfType(Of Frmlist)().FirstOrDefault()
-                               If l Is Nothing OrElse Not l.Visible Then Exit Sub
-                               t.Stop()
-                               For Each r As DataGridViewRow In l.dtg.Rows
-                                   If CInt(r.Cells(0).Value) = famid Then TestDb.Invoke(l, "dtg_CellClick1", l.dtg, New DataGridViewCellEventArgs(1, r.Index)) : Exit For
-                               Next
-                               If Not l.IsDisposed Then l.Close()
-                           End Sub
-        t.Start()
+        TestDb.WhenShown(Of Frmlist)(Sub(l)
+                                         For Each r As DataGridViewRow In l.dtg.Rows
+                                             If CInt(r.Cells(0).Value) = famid Then TestDb.Invoke(l, "dtg_CellClick1", l.dtg, New DataGridViewCellEventArgs(1, r.Index)) : Exit For
+                                         Next
+                                         If Not l.IsDisposed Then l.Close()
+                                     End Sub)
     End Sub
 
     <Test>

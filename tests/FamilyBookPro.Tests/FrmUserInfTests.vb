@@ -20,26 +20,21 @@ Public Class FrmUserInfTests
         StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
         Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
         ' No Hebrew dates yet, as frmFamily's save leaves a new person.
-        MainWindowTests.Exec("UPDATE tbl_user SET userBurndateHeb = '', userEdateHeb = ''")
+        Exec("UPDATE tbl_user SET userBurndateHeb = '', userEdateHeb = ''")
     End Sub
 
     ''' <summary>Clicks a person button of the card; while the details form shows (modal) runs act
     ''' on it, then closes it as its Home button does unless act did.</summary>
     Private Sub OnPerson(ByVal button As String, ByVal act As Action(Of FrmUserInf))
         Dim failure As Exception = Nothing
-        Dim t As New Windows.Forms.Timer With {.Interval = 200}
-        AddHandler t.Tick, Sub()
-                               Dim f As FrmUserInf = Application.OpenForms.OfType(Of FrmUserInf).FirstOrDefault(Function(x) x.Visible)
-                               If f Is Nothing Then Exit Sub
-                               t.Stop()
-                               Try
-                                   act(f)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               If Not f.IsDisposed Then Invoke(f, "CloseUserInf")
-                           End Sub
-        t.Start()
+        Dim t As Windows.Forms.Timer = WhenShown(Of FrmUserInf)(Sub(f)
+                                                                    Try
+                                                                        act(f)
+                                                                    Catch ex As Exception
+                                                                        failure = ex
+                                                                    End Try
+                                                                    If Not f.IsDisposed Then Invoke(f, "CloseUserInf")
+                                                                End Sub)
         Try
             Dim handler As String = If(button.StartsWith("BtnShowInf"), "HandleDynamicButtonInfClick", "HandleDynamicButtonAddInfClick")
             Invoke(top, handler, top.Controls.Find(button, True)(0), EventArgs.Empty)
@@ -61,7 +56,7 @@ Public Class FrmUserInfTests
     <Test>
     Public Sub ViewShowsEachPersonsOwnDetailsReadOnly()
         OpenCard()
-        MainWindowTests.Exec("UPDATE tbl_user SET userMName = 'Ben', useraba = 'Avraham', userBurndateHeb = 'ה'' באדר תש""י', str1 = 'Haifa', str2 = '04-1234567', str3 = 'd@c.il', userInfo1 = 'one', userInfo2 = 'two', userInfo3 = 'three' WHERE userid = 1")
+        Exec("UPDATE tbl_user SET userMName = 'Ben', useraba = 'Avraham', userBurndateHeb = 'ה'' באדר תש""י', str1 = 'Haifa', str2 = '04-1234567', str3 = 'd@c.il', userInfo1 = 'one', userInfo2 = 'two', userInfo3 = 'three' WHERE userid = 1")
         OnPerson("BtnShowInf21", Sub(f)
                                      Assert.AreEqual({"David", "Ben", "Cohen", "Avraham", "05/03/1950", "ה' באדר תש""י", "Haifa", "04-1234567", "d@c.il"},
                                                      {f.lblFName.Text, f.lblMName.Text, f.LblFamilyName.Text, f.LblFatherName.Text, f.lblDate.Text, f.lblDateHeb.Text, f.lblAddress.Text, f.lblPhone.Text, f.lblEmail.Text})
@@ -158,7 +153,7 @@ Public Class FrmUserInfTests
 
     ''' <summary>Moshe dies: he is marked dead, and his own family (2, wed 1998) gets its marriage length.</summary>
     Private Sub MosheDies(ByVal endDate As String)
-        MainWindowTests.Exec("UPDATE tbl_fam SET WedDate = ? WHERE famid = 2", #8/15/1998#)
+        Exec("UPDATE tbl_fam SET WedDate = ? WHERE famid = 2", #8/15/1998#)
         OnPerson("BtnAddInf1", Sub(f)
                                    f.BtnEndInfo.PerformClick()
                                    f.ChkDie.Checked = True
@@ -199,7 +194,7 @@ Public Class FrmUserInfTests
                                     Save(f)
                                 End Sub)
         Assert.AreEqual("1", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE famid = 1"))
-        MainWindowTests.Exec("DELETE FROM tbl_child_fam WHERE famid = 2")
+        Exec("DELETE FROM tbl_child_fam WHERE famid = 2")
         OnPerson("BtnAddInf1", Sub(f)
                                    f.ChkDie.Checked = True
                                    Save(f)
@@ -211,7 +206,7 @@ Public Class FrmUserInfTests
     <Test>
     Public Sub HomeClosesAndReloadsTheCardOnlyAfterASave()
         OpenCard()
-        MainWindowTests.Exec("UPDATE tbl_user SET UserBName = 'Dudu' WHERE userid = 1")
+        Exec("UPDATE tbl_user SET UserBName = 'Dudu' WHERE userid = 1")
         OnPerson("BtnAddInf21", Sub(f) Invoke(f, "BtnHome_Click", f, EventArgs.Empty))
         Assert.AreEqual("David", top.Controls.Find("Btn21", True)(0).Text)
         OnPerson("BtnAddInf21", Sub(f)

@@ -27,7 +27,7 @@ Public Class FrmlistTests
 
     ' A family row as SaveFamilyInfo writes it, with its parents in slots 21 and 22.
     Private Function AddFamily(ByVal name As String, ByVal father As String, ByVal mother As String, ByVal oldName As String, ByVal children As Integer) As Integer
-        Dim id As Integer = Insert("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, FamilyOldName, WedDate, ChildNum, abaid, imaid, abaGaros, imaGrosa, ShowBothFam, str1, str2, str3, str4, var1, var2, var3, var4) VALUES (?, ?, ?, ?, ?, ?, '0', '0', 0, 0, 0, '', '0', '', '', '1', '0', '9', '9')",
+        Dim id As Integer = Exec("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, FamilyOldName, WedDate, ChildNum, abaid, imaid, abaGaros, imaGrosa, ShowBothFam, str1, str2, str3, str4, var1, var2, var3, var4) VALUES (?, ?, ?, ?, ?, ?, '0', '0', 0, 0, 0, '', '0', '', '', '1', '0', '9', '9')",
                                    name, father, mother, oldName, New Date(1980, 3, 15), children)
         AddPerson(father, name, id, 21, 0)
         AddPerson(mother, oldName, id, 22, 0)
@@ -37,24 +37,10 @@ Public Class FrmlistTests
     ' A person as SaveUsersAddNewFamilyInfo writes one, and their place as SaveFamilyUsersId does.
     Private Function AddPerson(ByVal first As String, ByVal family As String, ByVal famId As Integer, ByVal slot As Integer, ByVal ownFamily As Integer) As Integer
         Dim none As New Date(1111, 11, 11)
-        Dim id As Integer = Insert("INSERT INTO tbl_user (UserBName, userMName, userOName, userBFam, userOFam, userima, useraba, userDate, userBritD, userbarD, userEdate, userEdateHeb, benbat, userBurndateHeb, userInfo1, str1, str2, str3, str4, var1, var2, var3, var4, userInfo2, userInfo3) VALUES (?, '', '', ?, '', '', '', ?, ?, ?, ?, '', ?, '', '', '', '', '', '000000000000000000', '0', '0', '9999', '0', '', '')",
+        Dim id As Integer = Exec("INSERT INTO tbl_user (UserBName, userMName, userOName, userBFam, userOFam, userima, useraba, userDate, userBritD, userbarD, userEdate, userEdateHeb, benbat, userBurndateHeb, userInfo1, str1, str2, str3, str4, var1, var2, var3, var4, userInfo2, userInfo3) VALUES (?, '', '', ?, '', '', '', ?, ?, ?, ?, '', ?, '', '', '', '', '', '000000000000000000', '0', '0', '9999', '0', '', '')",
                                    first, family, New Date(1990, 5, 1), none, none, none, If(slot = 22, 0, 1))
-        Insert("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid, str1, str2, str3, str4, var1, var2, var3, var4) VALUES (?, ?, ?, ?, '', '', '', '', '0', '0', '0', '0')", famId, id, slot, ownFamily)
+        Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid, str1, str2, str3, str4, var1, var2, var3, var4) VALUES (?, ?, ?, ?, '', '', '', '', '0', '0', '0', '0')", famId, id, slot, ownFamily)
         Return id
-    End Function
-
-    Private Function Insert(ByVal sqlText As String, ParamArray values() As Object) As Integer
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(FBFileLocation, "FamilyBookDataBase.mdb"))
-            c.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sqlText, c)
-                For Each v As Object In values
-                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-                cmd.CommandText = "SELECT last_insert_rowid()"
-                Return CInt(cmd.ExecuteScalar())
-            End Using
-        End Using
     End Function
 
     ' Opens the list as frmListShow does, without the modal wait.
@@ -104,7 +90,7 @@ Public Class FrmlistTests
     ' Jet's & gives a date as the system's short date, so the dates are typed as the list shows them.
     <Test>
     Public Sub SearchByWeddingOrBirthDateAsTheSystemWritesDates()
-        Insert("UPDATE tbl_fam SET WedDate = ? WHERE famid = ?", New Date(1975, 3, 16), cohen)
+        Exec("UPDATE tbl_fam SET WedDate = ? WHERE famid = ?", New Date(1975, 3, 16), cohen)
         Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
         Dim f As Frmlist = Open("ShowFamilyList")
         TestDb.Invoke(f, "dtg_ColumnHeaderMouseDoubleClick1", f.dtg, New DataGridViewCellMouseEventArgs(5, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0)))
@@ -134,13 +120,9 @@ Public Class FrmlistTests
     ' Closes the modal frmTree that a tree pick opens, before its timer starts drawing, keeping the
     ' names it shows.
     Private Sub CloseTreeWhenShown()
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               For Each form As Form In Application.OpenForms
-                                   If TypeOf form Is frmTree Then t.Stop() : treeInfo = DirectCast(form, frmTree).LblInfo.Text : DirectCast(form, frmTree).Timer1.Enabled = False : form.Close() : Exit For
-                               Next
-                           End Sub
-        t.Start()
+        WhenShown(Of frmTree)(Sub(tree)
+                                  treeInfo = tree.LblInfo.Text : tree.Timer1.Enabled = False : tree.Close()
+                              End Sub)
     End Sub
 
     <Test>
@@ -176,10 +158,10 @@ Public Class FrmlistTests
         Click(f, cohen)
         StringAssert.StartsWith("No Kids", f.lblExplain.Text)
         FamUserNumEdit = 1 : FamUserMinEdit = 1
-        Insert("UPDATE tbl_child_fam SET loadcfamid = ? WHERE famid = ? AND cnumber = 21", cohen, levin)
+        Exec("UPDATE tbl_child_fam SET loadcfamid = ? WHERE famid = ? AND cnumber = 21", cohen, levin)
         Click(f, levin)
         StringAssert.StartsWith("The Father", f.lblExplain.Text)
-        Insert("UPDATE tbl_child_fam SET loadcfamid = 0 WHERE famid = ?", levin)
+        Exec("UPDATE tbl_child_fam SET loadcfamid = 0 WHERE famid = ?", levin)
         Click(f, levin)
         Assert.AreEqual(levin, S_StrFamId)
         Assert.IsTrue(f.IsDisposed)
@@ -191,8 +173,8 @@ Public Class FrmlistTests
         m_StrFamId = levi : loadedFamId = levi
         GetFamilyUsersId()
         For Each id As Integer In {levi, cohen}
-            Insert("INSERT INTO tbl_fam_info (faminfo, famid) VALUES ('story', ?)", id)
-            Insert("INSERT INTO tbl_vid (VidTitle, famid) VALUES ('film', ?)", id)
+            Exec("INSERT INTO tbl_fam_info (faminfo, famid) VALUES ('story', ?)", id)
+            Exec("INSERT INTO tbl_vid (VidTitle, famid) VALUES ('film', ?)", id)
         Next
         Dim f As Frmlist = Open("DeleteFamily")
         Click(f, cohen)
@@ -206,7 +188,7 @@ Public Class FrmlistTests
 
     <Test>
     Public Sub DeleteIsRefusedWhileAChildHasAFamilyOfTheirOwn()
-        Insert("UPDATE tbl_child_fam SET loadcfamid = ? WHERE userid = ?", levin, dan)
+        Exec("UPDATE tbl_child_fam SET loadcfamid = ? WHERE userid = ?", levin, dan)
         Dim f As Frmlist = Open("DeleteFamily")
         Click(f, levi)
         Assert.IsTrue(GolbalStrMessageSet)

@@ -5,19 +5,6 @@ Public Class MainWindowTests
 
     Private top As frmTop
 
-    ''' <summary>Runs SQL with parameters on the test database.</summary>
-    Friend Shared Sub Exec(ByVal sqlText As String, ParamArray values() As Object)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(FBFileLocation, "FamilyBookDataBase.mdb"))
-            c.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sqlText, c)
-                For Each v As Object In values
-                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     Friend Shared Sub AddPerson(ByVal id As Integer, ByVal name As String, ByVal fam As String, ByVal born As Date, ByVal son As Integer)
         Exec("INSERT INTO tbl_user VALUES (?,?,'','',?,'','','',?,?,?,?,'0',?,'0','','','','','0','0','0','0','0','','')",
              id, name, fam, born, #11/11/1111#, #11/11/1111#, #11/11/1111#, son)

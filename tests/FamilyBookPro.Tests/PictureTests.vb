@@ -34,6 +34,22 @@ Public Class PictureTests
         Return p
     End Function
 
+    ''' <summary>A folder of the program's, beside its exe.</summary>
+    Private Function AppFolder(ByVal name As String) As String
+        Return Path.Combine(appPath.Replace("\", "/"), name)
+    End Function
+
+    ''' <summary>A new loader, shown (modal) until its work closes it, or 15 seconds.</summary>
+    Private Function ShownLoader() As loader
+        Dim l As New loader
+        Dim t As New Timer With {.Interval = 15000}
+        AddHandler t.Tick, Sub() l.Close()
+        t.Start()
+        l.ShowDialog()
+        t.Stop()
+        Return l
+    End Function
+
     Private Function AddPic(ByVal name As String, ByVal userid As Integer, ByVal famid As Integer, ByVal zogid As Integer, Optional ByVal def As Integer = 0, Optional ByVal cat As Integer = 0, Optional ByVal dsize As String = "8") As Integer
         Return CInt(TestDb.Scalar("INSERT INTO tbl_pic (picname, picsize, famid, userid, ZogId, defPic, pictitle, picdescribe, picdate, picperiod, userage, str1, var1, var2, var3) VALUES ('" &
             name & "', 'L', " & famid & ", " & userid & ", " & zogid & ", " & def & ", 't', 'd', '1990-12-25 00:00:00', 'youth', '7', '" & dsize & "', " & cat & ", 0, 0); SELECT last_insert_rowid()"))
@@ -166,7 +182,7 @@ Public Class PictureTests
         AddPic("a.jpg", 5, 0, 0, 1)
         FamUserIdEdit = 5
         FormFocus20PicsShow = "ShowUserPic"
-        Dim folder As String = Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen")
+        Dim folder As String = AppFolder("FBPrintScreen")
         Dim before As Integer = Directory.GetFiles(folder, "FBPs*").Length
         Dim f As New frm20Pics
         Try
@@ -295,7 +311,7 @@ Public Class PictureTests
         Try
             f.Show()
             TestDb.Invoke(f, "BtnCopyAllPicsShrink_Click", f, EventArgs.Empty)
-            Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*.jpg", SearchOption.AllDirectories)
+            Dim made() As String = Directory.GetFiles(AppFolder("FBPrintScreen"), "*.jpg", SearchOption.AllDirectories)
             Assert.AreEqual(2, Array.FindAll(made, Function(p) p.Contains(famUserStr20Pics)).Length)
         Finally
             f.Dispose()
@@ -305,7 +321,7 @@ Public Class PictureTests
     ' Job 7: copying originals out of FBPicturesCopy counts no error for a copied picture.
     <Test>
     Public Sub CopyOriginalsCountsNoErrorForCopiedPicture()
-        Dim copyFolder As String = Path.Combine(appPath.Replace("\", "/"), "FBPicturesCopy")
+        Dim copyFolder As String = AppFolder("FBPicturesCopy")
         Directory.CreateDirectory(copyFolder)
         Jpeg("orig.jpg", copyFolder)
         UserPicNameCopy(1) = "orig.jpg"
@@ -322,7 +338,7 @@ Public Class PictureTests
         Catch ex As Exception
             ' explorer.exe, started at the end, may be missing here.
         End Try
-        Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*orig.jpg", SearchOption.AllDirectories)
+        Dim made() As String = Directory.GetFiles(AppFolder("FBPrintScreen"), "*orig.jpg", SearchOption.AllDirectories)
         Assert.IsTrue(Array.Exists(made, Function(p) p.Contains(famUserStr20Pics)))
         Assert.AreEqual(0, picFileError)
         l.Dispose()
@@ -342,18 +358,13 @@ Public Class PictureTests
         FormFocusAddPics = "SavefrmTopAddPicsParameters"
         FormFocusLoader = "None"
         FormFocus20PicsShow = ""
-        Dim l As New loader
-        Dim t As New Timer With {.Interval = 15000}
-        AddHandler t.Tick, Sub() l.Close()
-        t.Start()
-        l.ShowDialog()
-        t.Stop()
+        Dim l As loader = ShownLoader()
         l.Dispose()
         Dim name As String = CStr(TestDb.Scalar("SELECT picname FROM tbl_pic WHERE famid = 3 AND picsize = 'L' AND realpicname = 'drop.jpg'"))
         Using saved As Image = Image.FromFile(Path.Combine(picFolder, name))
             Assert.AreEqual(New Size(1024, 768), saved.Size)
         End Using
-        Assert.IsTrue(File.Exists(Path.Combine(appPath.Replace("\", "/"), "FBPicturesCopy", name)))
+        Assert.IsTrue(File.Exists(Path.Combine(AppFolder("FBPicturesCopy"), name)))
         Assert.AreEqual("All the Pictures Saved", msgStr)
     End Sub
 
@@ -375,12 +386,7 @@ Public Class PictureTests
         FormFocus20PicsShow = ""
         FormFocusAddPics = ""
         FormFocusLoader = "DragPic"
-        Dim l As New loader
-        Dim t As New Timer With {.Interval = 15000}
-        AddHandler t.Tick, Sub() l.Close()
-        t.Start()
-        l.ShowDialog()
-        t.Stop()
+        Dim l As loader = ShownLoader()
         Assert.AreEqual(PicStr(0), DragPicUserStr(1, 1))
         Assert.AreEqual("H", DragPicUserSize(1, 1))
         Assert.AreEqual(1, PicCountDragPic)
@@ -422,19 +428,10 @@ Public Class PictureTests
 
     ''' <summary>Once frmAddPics shows (modal), saves its details with this title.</summary>
     Private Function SaveDetailsWhenAsked(ByVal title As String) As Timer
-        Dim t As New Timer With {.Interval = 500}
-        AddHandler t.Tick, Sub()
-                               For Each f As Form In Application.OpenForms
-                                   If TypeOf f Is frmAddPics AndAlso f.Visible Then
-                                       t.Stop()
-                                       CType(f, frmAddPics).txtTitle.Text = title
-                                       TestDb.Invoke(f, "BtnSavePictures_Click", f, EventArgs.Empty)
-                                       Exit For
-                                   End If
-                               Next
-                           End Sub
-        t.Start()
-        Return t
+        Return TestDb.WhenShown(Of frmAddPics)(Sub(f)
+                                                   f.txtTitle.Text = title
+                                                   TestDb.Invoke(f, "BtnSavePictures_Click", f, EventArgs.Empty)
+                                               End Sub)
     End Function
 
     ' Job 4: Save after the drop asks the details in frmAddPics, whose Save returns to the card,
@@ -472,7 +469,7 @@ Public Class PictureTests
     <Test>
     Public Sub CardScreenshotIsSavedInPrintScreenFolder()
         Dim top As frmTop = Card()
-        Dim folder As String = Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen")
+        Dim folder As String = AppFolder("FBPrintScreen")
         Dim before As Integer = Directory.GetFiles(folder, "FBPs*").Length
         TestDb.Invoke(top, "GetScreenshot_Click", top, EventArgs.Empty)
         Assert.AreEqual(before + 1, Directory.GetFiles(folder, "FBPs*").Length)
@@ -501,7 +498,7 @@ Public Class PictureTests
         t.Start()
         TestDb.Invoke(top, "Button2_Click", top, EventArgs.Empty)
         t.Stop()
-        Dim made() As String = Directory.GetFiles(Path.Combine(appPath.Replace("\", "/"), "FBPrintScreen"), "*david.jpg", SearchOption.AllDirectories)
+        Dim made() As String = Directory.GetFiles(AppFolder("FBPrintScreen"), "*david.jpg", SearchOption.AllDirectories)
         Assert.IsTrue(Array.Exists(made, Function(p) File.GetLastWriteTime(p) > Date.Now.AddMinutes(-1) AndAlso p.Contains("Cohen")))
     End Sub
     ' Job 6: the family slideshow on the card lists the family's pictures and each tick loads the

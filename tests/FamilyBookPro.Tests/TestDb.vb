@@ -42,6 +42,35 @@ Friend Module TestDb
         End Using
     End Function
 
+    ''' <summary>Runs SQL with parameters on the test database and returns the id of the row it inserted.</summary>
+    Friend Function Exec(ByVal sqlText As String, ParamArray values() As Object) As Integer
+        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(FBFileLocation, "FamilyBookDataBase.mdb"))
+            c.Open()
+            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sqlText, c)
+                For Each v As Object In values
+                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
+                Next
+                cmd.ExecuteNonQuery()
+                cmd.CommandText = "SELECT last_insert_rowid()"
+                Return CInt(cmd.ExecuteScalar())
+            End Using
+        End Using
+    End Function
+
+    ''' <summary>Once a window of type T shows (a modal one, opened by the call after this), runs act on it;
+    ''' returns the watch, to stop when that call is back.</summary>
+    Friend Function WhenShown(Of T As Form)(ByVal act As Action(Of T)) As Timer
+        Dim watch As New Timer With {.Interval = 300}
+        AddHandler watch.Tick, Sub()
+                                   Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
+                                   If f Is Nothing Then Exit Sub
+                                   watch.Stop()
+                                   act(f)
+                               End Sub
+        watch.Start()
+        Return watch
+    End Function
+
     ''' <summary>Calls a member of a form or module by name, private ones included.</summary>
     Friend Function Invoke(ByVal target As Object, ByVal name As String, ParamArray args() As Object) As Object
         Dim t As Type = If(TypeOf target Is Type, DirectCast(target, Type), target.GetType())

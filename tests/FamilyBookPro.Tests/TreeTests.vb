@@ -41,18 +41,6 @@ Public Class TreeTests
              father, mother, children)
     End Sub
 
-    Private Shared Sub Exec(ByVal sqlText As String, ParamArray values() As Object)
-        Using c As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & Path.Combine(FBFileLocation, "FamilyBookDataBase.mdb"))
-            c.Open()
-            Using cmd As New Mono.Data.Sqlite.SqliteCommand(sqlText, c)
-                For Each v As Object In values
-                    cmd.Parameters.Add(New Mono.Data.Sqlite.SqliteParameter With {.Value = v})
-                Next
-                cmd.ExecuteNonQuery()
-            End Using
-        End Using
-    End Sub
-
     ''' <summary>The newest presentation, as text, picture folders left out.</summary>
     Private Shared Function LastSlides() As String
         Dim newest As String = Nothing, number As Integer = 0
