@@ -21,10 +21,10 @@ Public Class frmDeploy
         MaxRows = ds.Tables("sys").Rows.Count
 
         For i = 0 To MaxRows - 1
-            ' For each known key, column 2 is copied into column 3. Rows with other keys are left
-            ' as they are.
-            If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "TitleTop" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(2)
-            If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "Title" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(2)
+            ' For each known key, column 2 (column 4 for the English titles) is copied into column
+            ' 3. Rows with other keys are left as they are.
+            If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "TitleTop" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(If(aLang = "Heb", 2, 4))
+            If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "Title" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(If(aLang = "Heb", 2, 4))
             If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "PicStart" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(2)
             If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "UserDeploy" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(2)
             If ds.Tables("sys").Rows.Item(i).Item(1).ToString = "CreditTop" Then ds.Tables("sys").Rows.Item(i).Item(3) = ds.Tables("sys").Rows.Item(i).Item(2)

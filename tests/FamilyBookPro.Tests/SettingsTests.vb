@@ -135,6 +135,22 @@ Public Class SettingsTests
     End Sub
 
     <Test>
+    Public Sub DeployStartsFromTheHomePageTitlesOfTheLanguageInUse()
+        For Each lang As String In {"Eng", "Heb"}
+            aLang = lang
+            TestDb.Scalar("DELETE FROM tbl_sys WHERE sysName = 'UserDeploySet'")
+            Dim home As New frmHomePageSettings
+            TestDb.Invoke(home, "frmHomePageSettings_Load", home, EventArgs.Empty)
+            home.txtWellcome1.Text = lang & " title"
+            TestDb.Invoke(home, "BtnSaveOrEdit_Click", home, EventArgs.Empty)
+            Dim f As New frmDeploy
+            TestDb.Invoke(f, "frmDeploy_Load", f, EventArgs.Empty)
+            Assert.AreEqual(lang & " title", f.txtWellcome1.Text)
+            Assert.AreEqual(lang & " title", Sys("TitleTop", "var2"))
+        Next
+    End Sub
+
+    <Test>
     Public Sub ManageDbDeletesOnlyThePictureRowsWhoseFileIsMissing()
         File.WriteAllText(Path.Combine(FBPicFolderLocation, "here.jpg"), "x")
         TestDb.Scalar("INSERT INTO tbl_pic (picname) VALUES ('here.jpg'), ('gone.jpg')")
