@@ -206,6 +206,8 @@ Public Class frmManageDb
         ToDo = "PicNoLink"
         If aLang = "Heb" Then lblMissingPic.Text = "הצג את התמונות שיש להם קישור, אך חסרים בספריית התמונות"
         If aLang = "Eng" Then lblMissingPic.Text = "Write the Pictures that have link to a missing file"
+        BtnDelMissingPic.Visible = True
+        lblMissingPic.Visible = True
     End Sub
 
     Private Sub btnVidNoLink_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVidNoLink.Click

@@ -153,14 +153,15 @@ Public Class SettingsTests
     <Test>
     Public Sub ManageDbDeletesOnlyThePictureRowsWhoseFileIsMissing()
         File.WriteAllText(Path.Combine(FBPicFolderLocation, "here.jpg"), "x")
-        TestDb.Scalar("INSERT INTO tbl_pic (picname) VALUES ('here.jpg'), ('gone.jpg')")
+        TestDb.Scalar("INSERT INTO tbl_pic (picname) VALUES ('gone.jpg'), ('here.jpg'), ('lost.jpg')")
         Dim f As New frmManageDb
-        TestDb.Invoke(f, "frmManageDb_Load", f, EventArgs.Empty)
-        TestDb.Invoke(f, "btnPicNoLink_Click", f, EventArgs.Empty)
-        TestDb.Invoke(f, "BtnDelMissingPic_Click", f, EventArgs.Empty)
-        Assert.AreEqual(1, f.LstMissingPic.Items.Count)
-        TestDb.Invoke(f, "BtnDel_Click", f, EventArgs.Empty)
+        f.Show()
+        f.btnPicNoLink.PerformClick()
+        f.BtnDelMissingPic.PerformClick()
+        Assert.AreEqual({"gone.jpg", "lost.jpg"}, f.LstMissingPic.Items)
+        f.BtnDel.PerformClick()
         Assert.AreEqual("here.jpg", TestDb.Scalar("SELECT group_concat(picname) FROM tbl_pic"))
+        f.Dispose()
     End Sub
 
     <Test>
