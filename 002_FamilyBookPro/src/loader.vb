@@ -628,13 +628,14 @@ Public Class loader
 
 
     ''' <summary>
-    ''' CloseR stops loader_Disposed from running this again. Resetting FormFocusLoader and
-    ''' picFileError lets the next run start clean, and the row positions in the drag loop rely on
-    ''' picFileError being 0.
+    ''' CloseR stops loader_Disposed from running this again. Resetting FormFocusLoader, the
+    ''' start-picture modes of FormFocusAddPics and picFileError lets the next run start clean, and
+    ''' the row positions in the drag loop rely on picFileError being 0.
     ''' </summary>
     Private Sub CloseLoader()
         CloseR = True
         FormFocusLoader = "None"
+        If FormFocusAddPics = "SavefrmTopAddPicHomePage" Or FormFocusAddPics = "SavefrmTopAddPicDeploy" Then FormFocusAddPics = "None"
         picFileError = 0
         Me.Close()
     End Sub

@@ -226,4 +226,25 @@ Public Class SettingsTests
             Assert.AreEqual(New Size(768, 1024), img.Size)
         End Using
     End Sub
+
+    ' After a start-picture save, Manage Files counts the folders and its loader closes.
+    <Test>
+    Public Sub ManageFilesOpensAndClosesAfterAStartPictureSave()
+        For Each start As Form In {New frmHomePageSettings, New frmDeploy}
+            TestDb.Invoke(start, start.GetType().Name & "_Load", start, EventArgs.Empty)
+            SaveWithPicture(start, 40, 30)
+            Dim hung As Boolean
+            Dim t As New Timer With {.Interval = 15000}
+            AddHandler t.Tick, Sub()
+                                   hung = True
+                                   FamilyBookPro.My.MyProject.Forms.loader.Close()
+                               End Sub
+            t.Start()
+            Dim files As New FrmFileSet
+            TestDb.Invoke(files, "FrmFileSet_Load", files, EventArgs.Empty)
+            t.Stop()
+            files.Dispose()
+            Assert.IsFalse(hung, start.GetType().Name)
+        Next
+    End Sub
 End Class
