@@ -124,8 +124,8 @@ Public Class FrmFileSet
             BtnHome.Text = "Home"
             BtnSave.Text = "Save"
             lblFBFileSizeTxt.Text = "FBFile Folder Size"
-            lblCSizeTxt.Text = "Free Space"
-            lblCTotleTxt.Text = "Out of"
+            lblCSizeTxt.Text = "Disk Size"
+            lblCTotleTxt.Text = "Free Space"
             BtnShowPicCopyFolder.Text = "Show Copied Pic Folder"
             If Shower = "Pic" Then
                 BtnShowFolder.Text = "Show Pic Folder"
@@ -174,7 +174,7 @@ Public Class FrmFileSet
                     Ssize = Ssize & "G"
                     hSsize = hSsize & "G"
                     ' lblCSize gets the total size and lblCTotle gets the free space, which
-                    ' matches the Hebrew captions.
+                    ' matches the captions.
                     lblCSize.Text = hSsize
                     lblCTotle.Text = Ssize
                 Else
@@ -274,8 +274,8 @@ Public Class FrmFileSet
         End If
         If aLang = "Eng" Then
             lblFBFileSizeTxt.Text = "FBFile Folder Size"
-            lblCSizeTxt.Text = "Free Space"
-            lblCTotleTxt.Text = "Out of"
+            lblCSizeTxt.Text = "Disk Size"
+            lblCTotleTxt.Text = "Free Space"
             If Shower = "Pic" Then
                 BtnShowFolder.Text = "Show Pic Folder"
                 LblShowFolder.Text = "Folder of the Application Pictures"

@@ -173,6 +173,8 @@ Public Class SettingsTests
         StringAssert.Contains("There is 1 Pictures", f.LblFilesCount.Text)
         StringAssert.EndsWith(": 3M", f.lblFolderSize.Text)
         StringAssert.EndsWith("G", f.lblCSize.Text)
+        ' lblCSize holds the disk's total size and lblCTotle its free space.
+        Assert.AreEqual({"Disk Size", "Free Space"}, {f.lblCSizeTxt.Text, f.lblCTotleTxt.Text})
         f.chkCopyPicBackup.Checked = False
         TestDb.Invoke(f, "chkCopyPicBackup_Click", f, EventArgs.Empty)
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
