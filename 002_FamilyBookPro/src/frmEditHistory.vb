@@ -189,6 +189,7 @@ Public Class frmEditHistory
             sql = "SELECT * FROM tbl_fam_info where famid = " & loadedFamId
             da = New OleDb.OleDbDataAdapter(sql, con)
             da.Fill(ds, "history")
+            ds.Tables("history").DefaultView.Sort = "[order]"
             EditHisMax = ds.Tables("history").Rows.Count
             '---------------------------------------------------------------------
 
@@ -246,9 +247,7 @@ Public Class frmEditHistory
         CountText()
         lblTxtCount.Text = ContTxtNum
 
-        ' Set from the row position, not the order cell. They agree while the grid is sorted by
-        ' order and orders run 1..n, e.g. row 2 holds order 3.
-        ComboBox1.Text = CStr(iHis + 1)
+        ComboBox1.Text = lblHisNum.Text
         TlpHisInfo.Visible = True
     End Sub
     Private Sub ShowHis()

@@ -38,7 +38,7 @@ Public Class MediaTests
     End Sub
 
     <Test>
-    Public Sub HistoryEditInsertsMovesAndShowsParagraphsInOrder()
+    Public Sub HistoryEditInsertsMovesEditsAndShowsParagraphsInOrder()
         TestDb.Scalar("INSERT INTO tbl_fam_info (faminfo, famid, [order]) VALUES ('B of family 2', 2, 1)")
         loadFamilyHistory() ' as frmTop's family load does; it leaves the table the edit grid binds to
         Dim f As New frmEditHistory
@@ -48,18 +48,23 @@ Public Class MediaTests
         AddParagraph(f, "C", 0)
         AddParagraph(f, "X", 2)
         Assert.AreEqual("A,X,B,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
+        Assert.AreEqual("1,2,3,4", String.Join(",", From r As DataGridViewRow In f.dtg.Rows Select r.Cells(1).Value))
         MoveParagraph(f, 0, 3)
         Assert.AreEqual("X,B,A,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
         Assert.AreEqual("1,2,3,4", Column("SELECT [order] AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
         f.txtFind.Text = "B"
         Assert.AreEqual(1, ds.Tables("history").Rows.Count)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(2, 0)) ' B, number 2, alone in the found rows
+        f.TxtHis.Text = "Bb"
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         f.Close()
+        Assert.AreEqual("X,Bb,A,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
 
         ' Show mode: frmTop's history card shows the loaded family's paragraphs by their order.
         h_StrHistoryText(4) = "left from another family"
         loadFamilyHistory()
         Assert.AreEqual(5, h_StrHistoryMax)
-        Assert.AreEqual("X,B,A,C,", String.Join(",", h_StrHistoryText, 0, 5))
+        Assert.AreEqual("X,Bb,A,C,", String.Join(",", h_StrHistoryText, 0, 5))
         Dim top As frmTop = FamilyBookPro.My.MyProject.Forms.frmTop
         SetField(top, "Status", "Show")
         TestDb.Invoke(top, "BtnHistory_Click_2", top, EventArgs.Empty)
@@ -67,7 +72,7 @@ Public Class MediaTests
             TestDb.Invoke(top, "Timer1_Tick", top, EventArgs.Empty)
         Next
         top.Timer1.Enabled = False
-        Assert.AreEqual("XBAC", top.TxtHis.Text.Replace(Environment.NewLine, ""))
+        Assert.AreEqual("XBbAC", top.TxtHis.Text.Replace(Environment.NewLine, ""))
     End Sub
 
     <Test>
