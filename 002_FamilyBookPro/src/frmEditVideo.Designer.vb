@@ -371,9 +371,9 @@ Partial Class frmEditVideo
         Me.TlpTimimg.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.0!))
         Me.TlpTimimg.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 20.0!))
         Me.TlpTimimg.Controls.Add(Me.lblStart, 0, 0)
-        Me.TlpTimimg.Controls.Add(Me.txtEnd, 0, 1)
+        Me.TlpTimimg.Controls.Add(Me.txtStart, 0, 1)
         Me.TlpTimimg.Controls.Add(Me.LblEnd, 1, 0)
-        Me.TlpTimimg.Controls.Add(Me.txtStart, 1, 1)
+        Me.TlpTimimg.Controls.Add(Me.txtEnd, 1, 1)
         Me.TlpTimimg.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TlpTimimg.Location = New System.Drawing.Point(5, 74)
         Me.TlpTimimg.Name = "TlpTimimg"

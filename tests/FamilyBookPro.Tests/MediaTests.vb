@@ -100,7 +100,9 @@ Public Class MediaTests
         TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
         f.TxtVidTitle.Text = "Wedding"
         f.TxtVidPeriod.Text = "1990"
-        f.txtStart.Text = "5"
+        Dim under = Function(label As Control) f.TlpTimimg.GetControlFromPosition(f.TlpTimimg.GetColumn(label), 1)
+        under(f.lblStart).Text = "5" ' typed under Start and End, as the user sees them
+        under(f.LblEnd).Text = "20"
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         TestDb.Invoke(f, "BtnEditVid_Click", f, EventArgs.Empty)
         TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
@@ -113,10 +115,10 @@ Public Class MediaTests
         Assert.AreEqual(6, f.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition, 0.01)
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         f.Close()
-        Assert.AreEqual("Wedding|1990|1|5|0", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
+        Assert.AreEqual("Wedding|1990|1|5|20", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
 
-        ' Show mode, the link's times as frmEditVideo's defaults (0, 0): the clip plays, the album
-        ' music pauses while it plays and comes back when the clip stops at an end time set later.
+        ' Show mode, the clip played from 0: it plays, the album music pauses while it plays and
+        ' comes back when the clip stops at an end time set later.
         loadFamilyVideo()
         v_StrVideoStartTime(1) = 0
         Dim music As frmMp3 = FamilyBookPro.My.MyProject.Forms.frmMp3
