@@ -586,6 +586,7 @@ Partial Public Class frmTop
         frmVideo.TopLevel = False
 
         PnlBigVid.Controls.Add(frmVideo)
+        frmVideo.Show()
 
         PnlBigVid.Visible = True
         findIfFileExistStr = FBVidFolderLocation & "\" & v_StrVideoFileName(ivid)

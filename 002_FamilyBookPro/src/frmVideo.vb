@@ -3,6 +3,8 @@ Public Class frmVideo
     ''' The timer runs every 1000 ms for as long as the form lives, checking each clip's end time.
     ''' </summary>
     Private Sub frmVideo_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Mono raises Load again whenever a panel around this form recreates its handle.
+        If lstVid.Items.Count > 0 Then Exit Sub
         setLang()
         TlpVid.Dock = DockStyle.Fill
         LoadNum()

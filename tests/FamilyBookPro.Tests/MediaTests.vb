@@ -149,6 +149,29 @@ Public Class MediaTests
     End Sub
 
     <Test>
+    Public Sub VideoShowListsEachClipOnceAndBigViewShowsThePlayerAndItsWayBack()
+        Dim top As frmTop = MainWindowTests.OpenMain()
+        For Each clip As String In {"a.mp4", "b.mp4"}
+            TestDb.Exec("INSERT INTO tbl_vid (VidTitle, VidFile, famid, var1, var2) VALUES (?, ?, 1, '5', '20')", clip, clip)
+            File.WriteAllText(Path.Combine(FBVidFolderLocation.Replace("\", "/"), clip), "")
+        Next
+        StartFamId = 1 : SetSize = "Full"
+        TestDb.Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        TestDb.Invoke(top, "BtnVideo_Click_1", top, EventArgs.Empty)
+        Dim v As frmVideo = FamilyBookPro.My.MyProject.Forms.frmVideo
+        Assert.AreEqual({1, 2}, v.lstVid.Items)
+        v.lstVid.SelectedIndex = 0
+        Assert.AreEqual(5, v.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition, 0.5)
+        TestDb.Invoke(top, "BtnVidBig_Click_1", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlBigVid.Contains(v.AxWindowsMediaPlayer1) And v.AxWindowsMediaPlayer1.Visible And v.BtnVideoClose.Visible)
+        TestDb.Invoke(v, "BtnVideoClose_Click_1", v, EventArgs.Empty)
+        Assert.IsTrue(top.TlpVideo.Contains(v) And v.Visible And Not top.PnlBigVid.Visible And top.TabControl1.Enabled)
+        Assert.AreEqual({1, 2}, v.lstVid.Items)
+        Assert.AreEqual("a.mp4", top.lblVid.Text)
+        top.Dispose()
+    End Sub
+
+    <Test>
     Public Sub MusicPlaysTheSoundFilesInTurnFromTheStartTrack()
         For Each name As String In {"a.mp3", "b.mp3", "notes.txt"}
             File.WriteAllText(Path.Combine(FBMp3FolderLocation, name), "")
