@@ -38,7 +38,7 @@ Public Class MediaTests
     End Sub
 
     <Test>
-    Public Sub HistoryEditInsertsMovesAndShowsParagraphsInOrder()
+    Public Sub HistoryEditInsertsMovesEditsAndShowsParagraphsInOrder()
         TestDb.Scalar("INSERT INTO tbl_fam_info (faminfo, famid, [order]) VALUES ('B of family 2', 2, 1)")
         loadFamilyHistory() ' as frmTop's family load does; it leaves the table the edit grid binds to
         Dim f As New frmEditHistory
@@ -48,18 +48,23 @@ Public Class MediaTests
         AddParagraph(f, "C", 0)
         AddParagraph(f, "X", 2)
         Assert.AreEqual("A,X,B,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
+        Assert.AreEqual("1,2,3,4", String.Join(",", From r As DataGridViewRow In f.dtg.Rows Select r.Cells(1).Value))
         MoveParagraph(f, 0, 3)
         Assert.AreEqual("X,B,A,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
         Assert.AreEqual("1,2,3,4", Column("SELECT [order] AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
         f.txtFind.Text = "B"
         Assert.AreEqual(1, ds.Tables("history").Rows.Count)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(2, 0)) ' B, number 2, alone in the found rows
+        f.TxtHis.Text = "Bb"
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         f.Close()
+        Assert.AreEqual("X,Bb,A,C", Column("SELECT faminfo AS x FROM tbl_fam_info WHERE famid = 1 ORDER BY [order]"))
 
         ' Show mode: frmTop's history card shows the loaded family's paragraphs by their order.
         h_StrHistoryText(4) = "left from another family"
         loadFamilyHistory()
         Assert.AreEqual(5, h_StrHistoryMax)
-        Assert.AreEqual("X,B,A,C,", String.Join(",", h_StrHistoryText, 0, 5))
+        Assert.AreEqual("X,Bb,A,C,", String.Join(",", h_StrHistoryText, 0, 5))
         Dim top As frmTop = FamilyBookPro.My.MyProject.Forms.frmTop
         SetField(top, "Status", "Show")
         TestDb.Invoke(top, "BtnHistory_Click_2", top, EventArgs.Empty)
@@ -67,7 +72,7 @@ Public Class MediaTests
             TestDb.Invoke(top, "Timer1_Tick", top, EventArgs.Empty)
         Next
         top.Timer1.Enabled = False
-        Assert.AreEqual("XBAC", top.TxtHis.Text.Replace(Environment.NewLine, ""))
+        Assert.AreEqual("XBbAC", top.TxtHis.Text.Replace(Environment.NewLine, ""))
     End Sub
 
     <Test>
@@ -95,7 +100,9 @@ Public Class MediaTests
         TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
         f.TxtVidTitle.Text = "Wedding"
         f.TxtVidPeriod.Text = "1990"
-        f.txtStart.Text = "5"
+        Dim under = Function(label As Control) f.TlpTimimg.GetControlFromPosition(f.TlpTimimg.GetColumn(label), 1)
+        under(f.lblStart).Text = "5" ' typed under Start and End, as the user sees them
+        under(f.LblEnd).Text = "20"
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         TestDb.Invoke(f, "BtnEditVid_Click", f, EventArgs.Empty)
         TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
@@ -108,10 +115,10 @@ Public Class MediaTests
         Assert.AreEqual(6, f.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition, 0.01)
         TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
         f.Close()
-        Assert.AreEqual("Wedding|1990|1|5|0", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
+        Assert.AreEqual("Wedding|1990|1|5|20", TestDb.Scalar("SELECT VidTitle || '|' || VidYear || '|' || famid || '|' || var1 || '|' || var2 FROM tbl_vid"))
 
-        ' Show mode, the link's times as frmEditVideo's defaults (0, 0): the clip plays, the album
-        ' music pauses while it plays and comes back when the clip stops at an end time set later.
+        ' Show mode, the clip played from 0: it plays, the album music pauses while it plays and
+        ' comes back when the clip stops at an end time set later.
         loadFamilyVideo()
         v_StrVideoStartTime(1) = 0
         Dim music As frmMp3 = FamilyBookPro.My.MyProject.Forms.frmMp3
@@ -139,6 +146,29 @@ Public Class MediaTests
         TestDb.Invoke(top, "BtnVideoClose_Click_1", top, EventArgs.Empty)
         Assert.AreEqual("", player.URL)
         Assert.IsFalse(top.PnlVid.Visible)
+    End Sub
+
+    <Test>
+    Public Sub VideoShowListsEachClipOnceAndBigViewShowsThePlayerAndItsWayBack()
+        Dim top As frmTop = MainWindowTests.OpenMain()
+        For Each clip As String In {"a.mp4", "b.mp4"}
+            TestDb.Exec("INSERT INTO tbl_vid (VidTitle, VidFile, famid, var1, var2) VALUES (?, ?, 1, '5', '20')", clip, clip)
+            File.WriteAllText(Path.Combine(FBVidFolderLocation.Replace("\", "/"), clip), "")
+        Next
+        StartFamId = 1 : SetSize = "Full"
+        TestDb.Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        TestDb.Invoke(top, "BtnVideo_Click_1", top, EventArgs.Empty)
+        Dim v As frmVideo = FamilyBookPro.My.MyProject.Forms.frmVideo
+        Assert.AreEqual({1, 2}, v.lstVid.Items)
+        v.lstVid.SelectedIndex = 0
+        Assert.AreEqual(5, v.AxWindowsMediaPlayer1.Ctlcontrols.currentPosition, 0.5)
+        TestDb.Invoke(top, "BtnVidBig_Click_1", top, EventArgs.Empty)
+        Assert.IsTrue(top.PnlBigVid.Contains(v.AxWindowsMediaPlayer1) And v.AxWindowsMediaPlayer1.Visible And v.BtnVideoClose.Visible)
+        TestDb.Invoke(v, "BtnVideoClose_Click_1", v, EventArgs.Empty)
+        Assert.IsTrue(top.TlpVideo.Contains(v) And v.Visible And Not top.PnlBigVid.Visible And top.TabControl1.Enabled)
+        Assert.AreEqual({1, 2}, v.lstVid.Items)
+        Assert.AreEqual("a.mp4", top.lblVid.Text)
+        top.Dispose()
     End Sub
 
     <Test>
