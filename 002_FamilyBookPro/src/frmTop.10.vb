@@ -114,18 +114,18 @@ Partial Public Class frmTop
 
         ' MoveAll below then only records the selected boxes where the release leaves them.
         Ex = e.X : Ey = e.Y
-        ' Copies every box's scratch slot into the current step, not only the released box, so
-        ' each step holds a full snapshot of the range.
+        ' Records every box's place and size and its scratch colour into the current step, not
+        ' only the released box, so each step holds a full snapshot of the range.
         For i = tlpFamUp To tlpFamDown
             iCntl = i
-            tlpFamRemLocationL(iCntl, MapChangeNum) = tlpFamRemLocationL(iCntl, 1000)
-            tlpFamRemLocationT(iCntl, MapChangeNum) = tlpFamRemLocationT(iCntl, 1000)
-            tlpFamRemLocationW(iCntl, MapChangeNum) = tlpFamRemLocationW(iCntl, 1000)
-            tlpFamRemLocationH(iCntl, MapChangeNum) = tlpFamRemLocationH(iCntl, 1000)
+            tlpFamRemLocationL(iCntl, MapChangeNum) = tlpFam(iCntl).Left
+            tlpFamRemLocationT(iCntl, MapChangeNum) = tlpFam(iCntl).Top
+            tlpFamRemLocationW(iCntl, MapChangeNum) = tlpFam(iCntl).Width
+            tlpFamRemLocationH(iCntl, MapChangeNum) = tlpFam(iCntl).Height
             tlpFamColor(iCntl, MapChangeNum) = tlpFamColor(iCntl, 1000)
             If SizeMove = "move" Then
                 If multiSelect = False Then
-                    TblPnLMove.Location = New Point(tlpFamRemLocationL(o, MapChangeNum), tlpFamRemLocationT(o, MapChangeNum))
+                    TblPnLMove.Location = New Point(tlpFamRemLocationL(o, 1000), tlpFamRemLocationT(o, 1000))
                 Else
                     MoveAll()
                 End If

@@ -66,18 +66,28 @@ Public Class MapTests
         Assert.IsFalse(top.PnlSet.Controls.ContainsKey("tlpFam1"))
     End Sub
     <Test>
-    Public Sub MovedCardReturnsOnUndoAndMovesAgainOnRedo()
+    Public Sub MovedCardReturnsOnUndoAndRedoThenSaveNewAndOpenKeepEveryCardInPlace()
         MapOfThree()
-        Dim card As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())(2)
-        Dim x0 As Integer = card.Left
-        Invoke(top, "tlpFamMouseDown", card, New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
-        Invoke(top, "tlpFamMouseMove", card, New MouseEventArgs(MouseButtons.Left, 0, 70, 20, 0))
-        Invoke(top, "tlpFamMouseUp", card, New MouseEventArgs(MouseButtons.Left, 1, 70, 20, 0))
-        Assert.AreEqual(x0 + 50, card.Left)
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        Invoke(top, "BtnValueMinus_Click", top, EventArgs.Empty)
+        Dim x0 As Integer = cards(2).Left
+        Invoke(top, "tlpFamMouseDown", cards(2), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Invoke(top, "tlpFamMouseMove", cards(2), New MouseEventArgs(MouseButtons.Left, 0, 70, 20, 0))
+        Invoke(top, "tlpFamMouseUp", cards(2), New MouseEventArgs(MouseButtons.Left, 1, 70, 20, 0))
+        Assert.AreEqual(x0 + 50, cards(2).Left)
+        Dim moved() As Rectangle = {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds}
         Invoke(top, "BtnUndoMap_Click", top, EventArgs.Empty)
-        Assert.AreEqual(x0, card.Left)
+        Assert.AreEqual(x0, cards(2).Left)
         Invoke(top, "BtnRedoMap_Click", top, EventArgs.Empty)
-        Assert.AreEqual(x0 + 50, card.Left)
+        Assert.AreEqual(moved, {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds})
+        top.txtMapName.Text = "three"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Invoke(top, "BtnNewMap_Click", top, EventArgs.Empty)
+        OpenMap(MapFile("three"))
+        cards = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        Assert.AreEqual(moved, {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds})
+        Assert.AreEqual(moved.Select(Function(r) r.X & ";" & r.Y & ";" & r.Width & ";" & r.Height),
+                        File.ReadAllLines(MapFile("three")).Select(Function(l) String.Join(";", l.Split(";"c), 5, 4)))
     End Sub
     <Test>
     Public Sub MalformedMapFileStopsTheOpen()
