@@ -282,6 +282,8 @@ L0:
             SetDorDownOrUp = "LoadSeq"
             tlpFamNum = 0
             With OpenFileMap
+                ' A file name left by an earlier open would start the dialog in its folder.
+                .FileName = ""
                 .InitialDirectory = varaiables.FBDataSeqFolderLocation
                 .Filter = "Seq Files(*.seq)|*.seq"
                 .Title = "Select Seq Files"
@@ -326,10 +328,10 @@ L0:
                     tlpFamRemLocationW(n, 1000) = MapSplictStr(8)
                     tlpFamRemLocationH(n, 1000) = MapSplictStr(9)
 
-                    ' Seq files store field 10 as the scale itself, and the trackbar gets ten
-                    ' times that. A field of 1.5 sets trckbarValue to 1.5 and the trackbar to 15.
-                    trckbarValue = MapSplictStr(10)
-                    TrackBar2.Value = trckbarValue * 10
+                    ' Field 10 is the trackbar value, as in map files; the scale is that value
+                    ' divided by 100.
+                    TrackBar2.Value = MapSplictStr(10)
+                    trckbarValue = CDbl(MapSplictStr(10)) / 100
 
                     tlpFamUp = MapSplictStr(11)
                     tlpFamDown = MapSplictStr(12)
@@ -348,7 +350,7 @@ L0:
                     varaiables.loadedFamId = tlpFamId(n)
                     varaiables.LoadOrRefresh = "Load"
 
-                    tlpFamNum += 1
+                    tlpFamNum = n
 
                     loadFamily()
 L1:
@@ -359,7 +361,7 @@ L1:
             End Try
             loadSeq = False
             SeqStatus = "show"
-            trackNewValMap()
+            trackNewValSeq()
             Application.DoEvents()
 
         End If

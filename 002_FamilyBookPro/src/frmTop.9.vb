@@ -234,12 +234,18 @@ Partial Public Class frmTop
 
             End If
 
+            If SetDorDownOrUp = "LoadSeq" Then
+                tlpFam(tlpFamNum) = New TableLayoutPanel
+                tlpFamP(tlpFamNum) = tlpFamNum
+            End If
+
             ' Dnum always ends as the size of the index range, whatever the removals above did to
             ' it. For example, tlpFamUp 99 and tlpFamDown 101 give 3.
             Dnum = tlpFamDown - tlpFamUp + 1
 
             Call CopyAllFamilyInfo()
 
+            tlpFamId(tlpFamNum) = varaiables.loadedFamId
             tlpFam(tlpFamNum).Tag = tlpFamNum
             ' Cards are found again by this "tlpFam" & index name, in the mouse handler and in
             ' RemoveByKey, so the format must not change.
@@ -583,8 +589,8 @@ Partial Public Class frmTop
         btnShowEdit()
         ShowControlButtons()
 
-        ' Seq and Map views reapply the zoom afterwards unless a map is being loaded.
-        If (varaiables.SetSize = "Map" Or varaiables.SetSize = "Seq") And loadMap = False Then
+        ' Seq and Map views reapply the zoom afterwards unless a map or seq is being loaded.
+        If (varaiables.SetSize = "Map" Or varaiables.SetSize = "Seq") And loadMap = False And loadSeq = False Then
             Call trackNewVal()
         End If
 

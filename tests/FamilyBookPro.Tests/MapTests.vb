@@ -131,6 +131,48 @@ Public Class MapTests
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
         Assert.AreEqual("Hide", File.ReadAllLines(MapFile("two"))(2).Split(";"c)(14))
     End Sub
+    <Test>
+    Public Sub SeqOfThreeFamiliesSavedAndReopenedFromTheSeqFolderShowsThemInTheirPlaces()
+        top = MainWindowTests.OpenMain()
+        MainWindowTests.AddPerson(5, "Avraham", "Cohen", #1/1/1920#, 1)
+        MainWindowTests.AddPerson(6, "Rivka", "Cohen", #1/1/1922#, 0)
+        MainWindowTests.AddFamily(3, "Cohen", "Avraham", "Rivka", #1/1/1945#, 1, 0)
+        MainWindowTests.Place(3, 5, 21, 3) : MainWindowTests.Place(3, 6, 22, 3) : MainWindowTests.Place(3, 1, 1, 1)
+        Exec("UPDATE tbl_child_fam SET loadcfamid = 3 WHERE famid = 1 AND cnumber = 21")
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        top.cmbView.SelectedIndex = 2
+        CType(top.Controls.Find("Btn21,100", True)(0), Button).PerformClick()
+        CType(top.Controls.Find("Btn1,100", True)(0), Button).PerformClick()
+        Dim shown = Function() Enumerable.Range(99, 3).Select(Function(k) top.Controls.Find("Btn21," & k, True)(0).Text & " " &
+                                                           CType(Field(top, "tlpFam"), TableLayoutPanel())(k).Bounds.ToString()).ToArray()
+        Dim before() As String = shown()
+        StringAssert.StartsWith("Avraham", before(0))
+        top.txtMapName.Text = "three"
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Dim seq As String = FBDataSeqFolderLocation.Replace("\", "/") & "/three.seq"
+        Assert.AreEqual({"3", "1", "2"}, File.ReadAllLines(seq).Select(Function(l) l.Split(";"c)(1)))
+        ' As after a new start, no card is built but the shown family's.
+        SetField("tlpFam", New TableLayoutPanel(1000) {})
+        top.cmbView.SelectedIndex = 0 : top.cmbView.SelectedIndex = 2
+        ' An earlier map open leaves its file name in the dialog.
+        top.OpenFileMap.FileName = MapFile("three")
+        Dim lookIn As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot top AndAlso f.Modal)
+                               If d Is Nothing Then Exit Sub
+                               t.Stop()
+                               lookIn = d.Controls.Cast(Of Control).First(Function(c) c.GetType().Name = "DirComboBox").Text
+                               d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = seq
+                               d.BeginInvoke(New MethodInvoker(AddressOf d.AcceptButton.PerformClick))
+                           End Sub
+        t.Start()
+        Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("Seq", lookIn)
+        Assert.AreEqual(before, shown())
+    End Sub
+
     Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
     Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (ByVal display As IntPtr, ByVal keysym As IntPtr) As Byte
     Private Declare Function XSetInputFocus Lib "libX11.so.6" (ByVal display As IntPtr, ByVal window As IntPtr, ByVal revert As Integer, ByVal time As IntPtr) As Integer
