@@ -12,19 +12,22 @@ Partial Public Class frmFamily
 
         TlPnlParents.Dock = DockStyle.Fill
 
-        ' PnlEditOptions, PnlMin and PnlRemoveLink all go into the same cell (1,1) of TlpTop and
-        ' overlap there, so each mode must set their Visible flags to choose the one the user
+        ' PnlEditOptions, PnlMin and PnlRemoveLink all go in front into PnlTop, below the top bar,
+        ' and overlap there, so each mode must set their Visible flags to choose the one the user
         ' sees.
-        TlpTop.Controls.Add(PnlEditOptions, 1, 1)
+        PnlTop.Controls.Add(PnlEditOptions)
         PnlEditOptions.Dock = DockStyle.Fill
+        PnlEditOptions.BringToFront()
 
-        TlpTop.Controls.Add(PnlMin, 1, 1)
+        PnlTop.Controls.Add(PnlMin)
         PnlMin.Dock = DockStyle.Fill
+        PnlMin.BringToFront()
 
         TlpMin.Dock = DockStyle.Fill
 
-        TlpTop.Controls.Add(PnlRemoveLink, 1, 1)
+        PnlTop.Controls.Add(PnlRemoveLink)
         PnlRemoveLink.Dock = DockStyle.Fill
+        PnlRemoveLink.BringToFront()
 
         Me.Height = hSize
         Me.Top = tSize

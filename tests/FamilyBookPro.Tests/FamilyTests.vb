@@ -110,6 +110,35 @@ Public Class FamilyTests
         Assert.AreEqual("Moti", UserOf(second, 21, "UserBName"))
     End Sub
 
+    ''' <summary>The control a click at the middle of c reaches: the deepest visible control there.</summary>
+    Private Shared Function ClickReaches(ByVal c As Control) As Control
+        Dim target As Point = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
+        Dim hit As Control = Nothing
+        Dim inner As Control = c.FindForm()
+        Do Until inner Is Nothing
+            hit = inner
+            inner = hit.GetChildAtPoint(hit.PointToClient(target), GetChildAtPointSkip.Invisible)
+        Loop
+        Return hit
+    End Function
+
+    <Test>
+    Public Sub EditOptionsAndTheSexChoiceCanBeClicked()
+        WReso = Screen.PrimaryScreen.Bounds.Right : HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100 : FrmSize()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi", "Noa")
+        Dim f As frmFamily = EditFamily(id)
+        For Each c As Control In {f.BtnEditFam, f.BtnChangeChildNum, f.BtnEditChildInf, f.BtnChangeChildOrder, f.BtnSpecialOptions, f.BtnHome}
+            Assert.AreSame(c, ClickReaches(c), c.Name)
+        Next
+        f.Close()
+        PointAtChild(id, 2)
+        f = OpenFamily("AddFamilyMin")
+        For Each c As Control In {f.lblSetMIn, f.RBtnMale, f.RBtnFeMale, f.BtnHome}
+            Assert.AreSame(c, ClickReaches(c), c.Name)
+        Next
+        f.Close()
+    End Sub
+
     <Test>
     Public Sub EditFamilyOfferLoadsTheHebrewDateLabels()
         Dim f As frmFamily = EditFamily(AddFamily("Avi", "Dina", "Levi"))
