@@ -422,6 +422,9 @@ Partial Public Class frmFamily
         Else
             m_StrImaGrosa = 0
         End If
+        ' The flags may still hold the family shown before this form opened.
+        ShowGarosChild = ChkShowGarosChilds.Checked
+        ShowGrosaChild = ChkShowGrosaChilds.Checked
         ' This only clears the other parent's fields on the form. No user or link row is deleted
         ' here.
         If chkOneFather.Checked = True Then

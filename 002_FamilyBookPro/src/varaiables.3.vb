@@ -238,7 +238,11 @@ Partial Module varaiables
         ' This stores the same "0"/"1" language flag that column 16 is read as elsewhere.
         If m_strLang = " ו" Then AddrowFam.Item("var1") = "0" Else AddrowFam.Item("var1") = "1"
         AddrowFam.Item("abaid") = "0"
+        ' Column 8 takes the children shown as UpdateFamilyInfo writes it: 1 garos, 2 grosa, 3 both.
         AddrowFam.Item("imaid") = "0"
+        If ShowGarosChild = True Then AddrowFam.Item("imaid") = "1"
+        If ShowGrosaChild = True Then AddrowFam.Item("imaid") = "2"
+        If ShowGarosChild = True And ShowGrosaChild = True Then AddrowFam.Item("imaid") = "3"
         AddrowFam.Item("str1") = m_strParentDivorce
         AddrowFam.Item("str3") = m_strParentDivorceDate
         AddrowFam.Item("str4") = ""

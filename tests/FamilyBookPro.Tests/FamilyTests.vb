@@ -265,6 +265,19 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub SpecialSettingsOfANewFamilyStoreTheChildrenShown()
+        ShowGrosaChild = True ' as the family shown before may leave it
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        TestDb.Invoke(f, "BtnMoreSettings_Click_2", f, EventArgs.Empty)
+        f.ChkSecoundMerried.Checked = True
+        f.chkFather.Checked = True
+        f.ChkShowGarosChilds.Checked = True
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT imaid FROM tbl_fam"))
+    End Sub
+
+    <Test>
     Public Sub SpecialSettingsKeepASingleParentFamilySingle()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
         f.txtFatherName.Text = "Avi" : f.txtFamilyName.Text = "Levi" : f.chkOneFather.Checked = True
