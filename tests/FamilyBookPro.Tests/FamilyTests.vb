@@ -110,6 +110,35 @@ Public Class FamilyTests
         Assert.AreEqual("Moti", UserOf(second, 21, "UserBName"))
     End Sub
 
+    ''' <summary>The control a click at the middle of c reaches: the deepest visible control there.</summary>
+    Private Shared Function ClickReaches(ByVal c As Control) As Control
+        Dim target As Point = c.PointToScreen(New Point(c.Width \ 2, c.Height \ 2))
+        Dim hit As Control = Nothing
+        Dim inner As Control = c.FindForm()
+        Do Until inner Is Nothing
+            hit = inner
+            inner = hit.GetChildAtPoint(hit.PointToClient(target), GetChildAtPointSkip.Invisible)
+        Loop
+        Return hit
+    End Function
+
+    <Test>
+    Public Sub EditOptionsAndTheSexChoiceCanBeClicked()
+        WReso = Screen.PrimaryScreen.Bounds.Right : HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100 : FrmSize()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi", "Noa")
+        Dim f As frmFamily = EditFamily(id)
+        For Each c As Control In {f.BtnEditFam, f.BtnChangeChildNum, f.BtnEditChildInf, f.BtnChangeChildOrder, f.BtnSpecialOptions, f.BtnHome}
+            Assert.AreSame(c, ClickReaches(c), c.Name)
+        Next
+        f.Close()
+        PointAtChild(id, 2)
+        f = OpenFamily("AddFamilyMin")
+        For Each c As Control In {f.lblSetMIn, f.RBtnMale, f.RBtnFeMale, f.BtnHome}
+            Assert.AreSame(c, ClickReaches(c), c.Name)
+        Next
+        f.Close()
+    End Sub
+
     <Test>
     Public Sub EditFamilyOfferLoadsTheHebrewDateLabels()
         Dim f As frmFamily = EditFamily(AddFamily("Avi", "Dina", "Levi"))
@@ -233,6 +262,19 @@ Public Class FamilyTests
         Assert.AreEqual("Dina", UserOf(id, 22, "UserBName"))
         Assert.AreEqual(0L, UserOf(id, 22, "benbat"))
         Assert.AreEqual(1970, CDate(UserOf(id, 22, "userDate")).Year)
+    End Sub
+
+    <Test>
+    Public Sub SpecialSettingsOfANewFamilyStoreTheChildrenShown()
+        ShowGrosaChild = True ' as the family shown before may leave it
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        TestDb.Invoke(f, "BtnMoreSettings_Click_2", f, EventArgs.Empty)
+        f.ChkSecoundMerried.Checked = True
+        f.chkFather.Checked = True
+        f.ChkShowGarosChilds.Checked = True
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT imaid FROM tbl_fam"))
     End Sub
 
     <Test>
