@@ -122,6 +122,11 @@ NxtUser:
             If RbtDor1.Checked = True Then setPPs = 5
             If RbtDor2.Checked = True Then setPPs = 15
             If RbtDor3.Checked = True Then setPPs = 20
+            ' One generation of a person with no family of his own shows the family he is a child in.
+            If setPPs = 5 And cahcePsFamid1Under = 0 Then
+                cahcePsFamid1Under = cahcePsFamid1Top : cahcePsFamid1UnderCNum = cahcePsFamid1TopCNum
+                checkAgain()
+            End If
             PPExport()
         End If
         If FormFocusTree = "ShowFamilyTree" Then

@@ -123,6 +123,18 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub APersonMissingAFamilyIsShownInTheOneHeHas()
+        ' One generation of a child without a family of his own shows the family he is a child in.
+        Dim tree As frmTree = PersonTree(1, 6)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yitzhak.jpg left 158 top 285", slides)
+        StringAssert.Contains("Picture Rivka.jpg left 370 top 285", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 386.85 top 21", slides)
+        StringAssert.Contains("Picture Esav.jpg left 176.95 top 21", slides)
+    End Sub
+
+    <Test>
     Public Sub FamilyTreeShowsParentsChildrenSpousesAndGrandchildren()
         pp_StrFamId = 2 : pp_StrFullFamilyName = "Yitzhak and Rivka Cohen"
         Dim tree As frmTree = OpenTree("ShowFamilyTree")
