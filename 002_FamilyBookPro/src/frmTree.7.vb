@@ -365,9 +365,10 @@ iiiic9:
                             End If
                         End If
                     End If
-                    ' The parent in column SearchUserIdParentNumber is skipped. TreeR2L swaps
-                    ' which remaining parent goes to which position.
-                    If (intLoop1 = 21 Or intLoop1 = 22) And intLoop1 = varaiables.SearchUserIdParentNumber Then
+                    ' The parent in column SearchUserIdParentNumber is skipped when he is drawn
+                    ' among his siblings above. TreeR2L swaps which remaining parent goes to which
+                    ' position.
+                    If (intLoop1 = 21 Or intLoop1 = 22) And intLoop1 = varaiables.SearchUserIdParentNumber And varaiables.cahcePsFamid1Top <> 0 Then
                         GoTo ParentPicNext
                     ElseIf varaiables.TreeR2L = True Then
                         varaiables.TreeIXp1 = 21

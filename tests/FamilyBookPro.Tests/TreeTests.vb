@@ -132,6 +132,14 @@ Public Class TreeTests
         StringAssert.Contains("Picture Rivka.jpg left 370 top 285", slides)
         StringAssert.Contains("Picture Yaakov.jpg left 386.85 top 21", slides)
         StringAssert.Contains("Picture Esav.jpg left 176.95 top 21", slides)
+
+        ' Two generations of a parent without parents: he is not among siblings, so he stands by his wife.
+        tree = PersonTree(2, 1)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        slides = LastSlides()
+        StringAssert.Contains("Picture Avraham.jpg left 390 top 23", slides)
+        StringAssert.Contains("Picture Sara.jpg left 490 top 180", slides)
+        StringAssert.Contains("Picture Yitzhak.jpg", slides)
     End Sub
 
     <Test>
