@@ -123,6 +123,26 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub APersonMissingAFamilyIsShownInTheOneHeHas()
+        ' One generation of a child without a family of his own shows the family he is a child in.
+        Dim tree As frmTree = PersonTree(1, 6)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yitzhak.jpg left 158 top 285", slides)
+        StringAssert.Contains("Picture Rivka.jpg left 370 top 285", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 386.85 top 21", slides)
+        StringAssert.Contains("Picture Esav.jpg left 176.95 top 21", slides)
+
+        ' Two generations of a parent without parents: he is not among siblings, so he stands by his wife.
+        tree = PersonTree(2, 1)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        slides = LastSlides()
+        StringAssert.Contains("Picture Avraham.jpg left 390 top 23", slides)
+        StringAssert.Contains("Picture Sara.jpg left 490 top 180", slides)
+        StringAssert.Contains("Picture Yitzhak.jpg", slides)
+    End Sub
+
+    <Test>
     Public Sub FamilyTreeShowsParentsChildrenSpousesAndGrandchildren()
         pp_StrFamId = 2 : pp_StrFullFamilyName = "Yitzhak and Rivka Cohen"
         Dim tree As frmTree = OpenTree("ShowFamilyTree")
