@@ -412,9 +412,9 @@ Partial Public Class frmTop
             If m_StrDSize = "0" Then checkIndexDateEng = ""
             ' For a 10-character string such as 15/03/1980, Mid(7, 4) gives 1980 and Mid(4, 7)
             ' gives 03/1980.
-            If m_StrDSize = "1" Then checkIndexDateEng = Mid(CheckDStr, 7, 4)
-            If m_StrDSize = "2" Then checkIndexDateEng = Mid(CheckDStr, 4, 7)
-            If m_StrDSize = "9" Then checkIndexDateEng = CheckDStr
+            If m_StrDSize = "1" Or m_StrDSize = "4" Then checkIndexDateEng = Mid(CheckDStr, 7, 4)
+            If m_StrDSize = "2" Or m_StrDSize = "6" Then checkIndexDateEng = Mid(CheckDStr, 4, 7)
+            If m_StrDSize = "9" Or m_StrDSize = "8" Then checkIndexDateEng = CheckDStr
             DateFormatIndexSetAny()
             checkIndexDateEng1 = m_StrUsersDateFormat
         End If

@@ -206,6 +206,25 @@ Public Class MainWindowTests
         Assert.AreEqual("מלא", top.cmbView.Items(0))
     End Sub
 
+    ''' <summary>Wedding dates stored as frmFamily saves them: in full (code 8) and as month and year (code 6).</summary>
+    <Test>
+    Public Sub WeddingDateFollowsTheDateFormatOfTheViewTabAndOfSettings()
+        top = OpenMain()
+        Exec("UPDATE tbl_fam SET var4 = CASE famid WHEN 1 THEN '8' ELSE '6' END")
+        Exec("UPDATE tbl_sys SET var1 = 'Eng' WHERE sysName = 'Lang'") : SetaLang = aLang
+        Login()
+        top.CmbDatesShow.SelectedIndex = 1
+        Assert.AreEqual("Merried In: 1973", Field(top, "lblParentDate").Text)
+        Dim settings As New frmSettings
+        settings.Show()
+        settings.RbtnEngFull.Checked = True
+        Invoke(settings, "BtnSave_Click", settings, EventArgs.Empty)
+        Assert.AreEqual("Merried In: 01/06/1973", Field(top, "lblParentDate").Text)
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        top.CmbDatesShow.SelectedIndex = 1
+        Assert.AreEqual("Merried In: 2000", Field(top, "lblParentDate").Text)
+    End Sub
+
     <Test>
     Public Sub MusicMuteButtonPlaysAgainAndVolumeFollowsTheBar()
         top = OpenMain("song.mp3") : Login()
