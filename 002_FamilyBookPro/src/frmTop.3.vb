@@ -225,7 +225,7 @@ Partial Public Class frmTop
         Me.TlpEventControl.Controls.Add(Me.btnMemoryEngEvents, 9, 0)
         Me.TlpEventControl.Controls.Add(Me.btnMemoryHebEvents, 8, 0)
         Me.TlpEventControl.Controls.Add(Me.btnHebEvents, 11, 0)
-        Me.TlpEventControl.Controls.Add(Me.BtnExcel, 5, 0)
+        Me.TlpEventControl.Controls.Add(Me.BtnExcel, 6, 0)
         Me.TlpEventControl.Controls.Add(Me.ChkOnClickGotoFamily, 5, 0)
         Me.TlpEventControl.Controls.Add(Me.btnEngEvents, 12, 0)
         Me.TlpEventControl.Controls.Add(Me.BtnEventNext, 3, 0)

@@ -132,6 +132,8 @@ Public Class MainWindowTests
         Assert.AreEqual(DateM & "/" & DateY, top.LblCurrentEngDate.Text)
         Assert.AreEqual(1, top.dtg.Rows.Count)
         Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
+        Invoke(top, "lblMessage_MouseEnter", top, EventArgs.Empty)
+        Assert.Greater(top.ChkOnClickGotoFamily.Width, 0, "Show Family has room beside Excel")
         top.ChkOnClickGotoFamily.Checked = True
         Invoke(top, "dtg_CellClick", top.dtg, New DataGridViewCellEventArgs(3, 0))
         Assert.AreEqual("Yossi", Ctl("Btn21").Text)
