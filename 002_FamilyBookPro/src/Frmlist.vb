@@ -218,7 +218,7 @@ Public Class Frmlist
             .Columns(1).Name = "FamilyName"
             If aLang = "Heb" Then .Columns(1).HeaderText = "שם המשפחה"
             If aLang = "Eng" Then .Columns(1).HeaderText = "Family Name"
-            .Columns(1).DataPropertyName = "familyname"
+            .Columns(1).DataPropertyName = "FamilyName"
             ' Widths scale with the form against 850. For example, a 1440-pixel form gives 1440 /
             ' 850 × 120 ≈ 203.
             .Columns(1).Width = qh / dtgw * 120
@@ -228,7 +228,7 @@ Public Class Frmlist
             .Columns(2).Name = "FatherName"
             If aLang = "Heb" Then .Columns(2).HeaderText = "שם האב"
             If aLang = "Eng" Then .Columns(2).HeaderText = "Father N"
-            .Columns(2).DataPropertyName = "fathername"
+            .Columns(2).DataPropertyName = "FatherName"
             .Columns(2).Width = qh / dtgw * 120
             .Columns(2).Visible = True
 
@@ -236,7 +236,7 @@ Public Class Frmlist
             .Columns(3).Name = "MotherName"
             If aLang = "Heb" Then .Columns(3).HeaderText = "שם האם"
             If aLang = "Eng" Then .Columns(3).HeaderText = "Mother N"
-            .Columns(3).DataPropertyName = "mothername"
+            .Columns(3).DataPropertyName = "MotherName"
             .Columns(3).Width = qh / dtgw * 120
             .Columns(3).Visible = True
 
@@ -244,7 +244,7 @@ Public Class Frmlist
             .Columns(4).Name = "FamilyOldName"
             If aLang = "Heb" Then .Columns(4).HeaderText = "שם נעורים"
             If aLang = "Eng" Then .Columns(4).HeaderText = "Youth N"
-            .Columns(4).DataPropertyName = "familyoldname"
+            .Columns(4).DataPropertyName = "FamilyOldName"
             .Columns(4).Width = qh / dtgw * 120
             .Columns(4).Visible = True
 
@@ -274,7 +274,7 @@ Public Class Frmlist
             .Columns(7).Name = "ChildNum"
             If aLang = "Heb" Then .Columns(7).HeaderText = "ילדים"
             If aLang = "Eng" Then .Columns(7).HeaderText = "Child"
-            .Columns(7).DataPropertyName = "childnum"
+            .Columns(7).DataPropertyName = "ChildNum"
             .Columns(7).Width = qh / dtgw * 60
             .Columns(7).Visible = True
 
@@ -358,7 +358,7 @@ Public Class Frmlist
             .Columns(n).Name = "PrivateName"
             If aLang = "Heb" Then .Columns(n).HeaderText = "שם פרטי"
             If aLang = "Eng" Then .Columns(n).HeaderText = "First N"
-            .Columns(n).DataPropertyName = "userbname"
+            .Columns(n).DataPropertyName = "UserBName"
             .Columns(n).Width = qh / dtgw * 80
             .Columns(n).Visible = True
 
@@ -367,7 +367,7 @@ Public Class Frmlist
             .Columns(n).Name = "FamilyName"
             If aLang = "Heb" Then .Columns(n).HeaderText = "שם משפחה"
             If aLang = "Eng" Then .Columns(n).HeaderText = "Family N"
-            .Columns(n).DataPropertyName = "userbfam"
+            .Columns(n).DataPropertyName = "userBFam"
             .Columns(n).Width = qh / dtgw * 120
             .Columns(n).Visible = True
 
@@ -376,7 +376,7 @@ Public Class Frmlist
             .Columns(n).Name = "YouthName"
             If aLang = "Heb" Then .Columns(n).HeaderText = "שם נעורים"
             If aLang = "Eng" Then .Columns(n).HeaderText = "Youth N"
-            .Columns(n).DataPropertyName = "userofam"
+            .Columns(n).DataPropertyName = "userOFam"
             .Columns(n).Width = qh / dtgw * 100
             .Columns(n).Visible = True
 
@@ -422,7 +422,7 @@ Public Class Frmlist
             .Columns(n).Name = "HebBirthDate"
             If aLang = "Heb" Then .Columns(n).HeaderText = "ת. לידה עברי"
             If aLang = "Eng" Then .Columns(n).HeaderText = "HebBirthDate"
-            .Columns(n).DataPropertyName = "userburndateheb"
+            .Columns(n).DataPropertyName = "userBurndateHeb"
             .Columns(n).Width = qh / dtgw * 160
             .Columns(n).Visible = True
             ' This branch sets the final width and visibility, overriding the two lines above.
@@ -1618,9 +1618,19 @@ Rt2:
 
     Private Sub dtg_ColumnHeaderMouseClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dtg.ColumnHeaderMouseClick
 
+        ' The grid's own sort has rebuilt the rows, so the display columns are written again.
+        If FormFocusFrmListSet = "ShowFamilyList" Or FormFocusFrmListSet = "ShowFamilyTree" Then shortFamilyDtg()
+        If FormFocusFrmListSet = "ShowUsersList" Or FormFocusFrmListSet = "ShowUsersTree" Then shortUsersDtg()
         txtFind.SelectAll()
         txtFind.Focus()
 
+    End Sub
+
+    ' Mono's grid raises no ColumnHeaderMouseDoubleClick, so a double-click on a header is taken
+    ' from the grid's MouseDoubleClick.
+    Private Sub dtg_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dtg.MouseDoubleClick
+        Dim h As DataGridView.HitTestInfo = dtg.HitTest(e.X, e.Y)
+        If h.Type = DataGridViewHitTestType.ColumnHeader Then dtg_ColumnHeaderMouseDoubleClick1(dtg, New DataGridViewCellMouseEventArgs(h.ColumnIndex, -1, e.X, e.Y, e))
     End Sub
 
     ''' <summary>
@@ -1628,7 +1638,7 @@ Rt2:
     ''' sort, on their hidden raw columns, so order follows the stored value and not the display
     ''' text.
     ''' </summary>
-    Private Sub dtg_ColumnHeaderMouseDoubleClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dtg.ColumnHeaderMouseDoubleClick
+    Private Sub dtg_ColumnHeaderMouseDoubleClick1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
 
         Dim d As DataGridViewColumn = dtg.Columns(e.ColumnIndex)
 

@@ -54,6 +54,10 @@ Public Class FrmlistTests
     ' Types a term and returns the ids in the grid's column 0.
     Private Function Find(ByVal f As Frmlist, ByVal term As String) As String
         f.txtFind.Text = term
+        Return Listed(f)
+    End Function
+
+    Private Function Listed(ByVal f As Frmlist) As String
         Dim ids As New List(Of String)
         For Each r As DataGridViewRow In f.dtg.Rows
             If Not r.IsNewRow Then ids.Add(r.Cells(0).Value.ToString)
@@ -77,6 +81,30 @@ Public Class FrmlistTests
         Assert.AreEqual(levi & "," & levin & "," & cohen, Find(f, ""))
         Click(f, levin)
         Assert.AreEqual(levin, loadedFamId)
+    End Sub
+
+    ' Clicks a column's header as the grid takes it from the mouse, once or twice.
+    Private Sub ClickHeader(ByVal f As Frmlist, ByVal column As Integer, ByVal clicks As Integer)
+        Dim r As Rectangle = f.dtg.GetCellDisplayRectangle(column, -1, False)
+        TestDb.Invoke(f.dtg, If(clicks = 1, "OnMouseClick", "OnMouseDoubleClick"), New MouseEventArgs(MouseButtons.Left, clicks, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0))
+    End Sub
+
+    <Test>
+    Public Sub HeaderClickSortsEachListAndDoubleClickPicksTheSearchColumn()
+        Dim f As Frmlist = Open("ShowFamilyList")
+        ClickHeader(f, 2, 1)
+        Assert.AreEqual(levi & "," & cohen & "," & levin, Listed(f))
+        Assert.AreEqual("15/03/1980", f.dtg(5, 0).Value)
+        ClickHeader(f, 2, 2)
+        Assert.AreEqual(CStr(cohen), Find(f, "Mo"))
+        f.Close()
+        f = Open("ShowUsersList")
+        ClickHeader(f, 2, 1)
+        Assert.AreEqual("Adler", f.dtg(2, 0).Value)
+        Assert.AreEqual("01/05/1990", f.dtg(7, 0).Value)
+        ClickHeader(f, 2, 2)
+        Assert.AreEqual(CStr(dan), Find(f, "Levi Dan"))
+        f.Close()
     End Sub
 
     <Test>
