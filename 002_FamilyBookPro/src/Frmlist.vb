@@ -891,7 +891,7 @@ Next1:
                     txtFind.Text = "Start Writing Family Name Here"
                     lblFind.Text = "Search by Family Name"
                 End If
-                dtg.Columns(4).DefaultCellStyle.BackColor = Color.LightGray
+                dtg.Columns(2).DefaultCellStyle.BackColor = Color.LightGray
 
             End If
 
@@ -904,7 +904,7 @@ Next1:
                     txtFind.Text = "Start Writing Youth Family Name Here"
                     lblFind.Text = "Search by Youth Family Name"
                 End If
-                dtg.Columns(5).DefaultCellStyle.BackColor = Color.LightGray
+                dtg.Columns(3).DefaultCellStyle.BackColor = Color.LightGray
 
             End If
 

@@ -103,6 +103,7 @@ Public Class FrmlistTests
         Assert.AreEqual("Adler", f.dtg(2, 0).Value)
         Assert.AreEqual("01/05/1990", f.dtg(7, 0).Value)
         ClickHeader(f, 2, 2)
+        Assert.AreEqual(Color.LightGray, f.dtg.Columns(2).DefaultCellStyle.BackColor)
         Assert.AreEqual(CStr(dan), Find(f, "Levi Dan"))
         f.Close()
     End Sub
