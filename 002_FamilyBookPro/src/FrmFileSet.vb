@@ -350,7 +350,7 @@ Public Class FrmFileSet
         Dim Explore As Process
         Explore = New Process
         Explore.StartInfo.FileName = "explorer.exe"
-        Explore.StartInfo.Arguments = LocationShow
+        Explore.StartInfo.Arguments = """" & LocationShow.Replace("\", IO.Path.DirectorySeparatorChar) & """"
         Explore.Start()
         If Not Explore.HasExited Then
             ' This blocks the UI thread until the started explorer.exe process exits.
@@ -422,7 +422,7 @@ Public Class FrmFileSet
         Dim Explore As Process
         Explore = New Process
         Explore.StartInfo.FileName = "explorer.exe"
-        Explore.StartInfo.Arguments = AppPath & "\FBPicturesCopy"
+        Explore.StartInfo.Arguments = """" & (AppPath & "\FBPicturesCopy").Replace("\", IO.Path.DirectorySeparatorChar) & """"
         Explore.Start()
         If Not Explore.HasExited Then
             Explore.WaitForExit()

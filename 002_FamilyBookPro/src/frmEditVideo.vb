@@ -907,7 +907,7 @@ myExit:
         ' Setup process start information
         explorer.StartInfo.FileName = "explorer.exe"
 
-        explorer.StartInfo.Arguments = FBVidFolderLocation
+        explorer.StartInfo.Arguments = """" & FBVidFolderLocation.Replace("\", IO.Path.DirectorySeparatorChar) & """"
 
 
         explorer.Start()
