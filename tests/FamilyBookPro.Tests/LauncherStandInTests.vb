@@ -5,7 +5,7 @@ Imports FamilyBookPro
 Public Class StartedProgramsTests
     Inherits ProgramTests
 
-    Private Function Started() As String
+    Friend Shared Function Started() As String
         Dim file As String = Path.Combine(TestContext.CurrentContext.TestDirectory, "started.txt")
         Dim until As Date = Now.AddSeconds(20)
         Do Until IO.File.Exists(file) OrElse Now > until
@@ -38,7 +38,7 @@ Public Class StartedProgramsTests
             f.Show()
             f.BtnMusicFolderShow.PerformClick()
         End Using
-        ' Mono reads a backslash in the argument line as an escape, so the folder arrives without it.
-        Assert.AreEqual("explorer.exe " & FBMp3FolderLocation.Replace("\", ""), Started())
+        ' The folder arrives whole, by the system's separator.
+        Assert.AreEqual("explorer.exe " & FBMp3FolderLocation.Replace("\", "/"), Started())
     End Sub
 End Class

@@ -465,14 +465,17 @@ Public Class PictureTests
         End Try
     End Sub
 
-    ' Job 8: the card's screenshot is saved in FBPrintScreen.
+    ' Job 8: the card's screenshot is saved in FBPrintScreen, and the viewer is given that file.
     <Test>
     Public Sub CardScreenshotIsSavedInPrintScreenFolder()
         Dim top As frmTop = Card()
         Dim folder As String = AppFolder("FBPrintScreen")
         Dim before As Integer = Directory.GetFiles(folder, "FBPs*").Length
+        File.Delete(AppFolder("started.txt"))
         TestDb.Invoke(top, "GetScreenshot_Click", top, EventArgs.Empty)
         Assert.AreEqual(before + 1, Directory.GetFiles(folder, "FBPs*").Length)
+        Dim saved As String = Directory.GetFiles(folder, "FBPs*").OrderBy(Function(p) File.GetLastWriteTime(p)).Last()
+        Assert.AreEqual("rundll32 shimgvw.dll,ImageView_Fullscreen """ & saved & """", StartedProgramsTests.Started())
     End Sub
     ' Job 6: each press of Change Pictures shows a person's next picture on the card, wrapping
     ' after the last.
