@@ -208,7 +208,6 @@ Public Class FrmFileSet
     Private Sub BtnHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnHome.Click
         ' This undoes frmTop.StopAllFrmTopAction from Load.
         frmTop.TmrActionEnable()
-        Me.Dispose()
         Me.Close()
         frmTop.BringToFront()
     End Sub

@@ -1285,6 +1285,7 @@ Next1:
                 If aLang = "Eng" Then .Text = "Built Your Family Tree Settings"
 
                 .ShowDialog()
+                .Dispose()
             End With
 
             CloseList()

@@ -455,7 +455,6 @@ Partial Public Class frm20Pics
             frmTop.loadFamily()
         End If
         frmTop.TmrActionEnable()
-        Me.Dispose()
         Me.Close()
         frmTop.BringToFront()
     End Sub

@@ -214,7 +214,6 @@ Public Class frmEditHistory
             frmTop.loadFamily()
 
         End If
-        Dispose()
         Me.Close()
         frmTop.BringToFront()
     End Sub

@@ -14,7 +14,6 @@ Partial Public Class frmEditPic
         End If
 
         frmTop.TmrActionEnable()
-        Me.Dispose()
         Me.Close()
         frmTop.BringToFront()
     End Sub

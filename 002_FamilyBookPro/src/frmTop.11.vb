@@ -397,6 +397,7 @@ SkipBtnSeq:
                 .RightToLeft = Windows.Forms.RightToLeft.No
             End If
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub frmUserInfShow()
@@ -463,6 +464,7 @@ SkipBtnSeq:
 
             End If
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub
@@ -476,6 +478,7 @@ SkipBtnSeq:
 
             End If
             .ShowDialog()
+            .Dispose()
         End With
 
     End Sub

@@ -597,6 +597,7 @@ LblTryWithK:
                 .RightToLeft = Windows.Forms.RightToLeft.No
             End If
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub BtnManageFiles_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnManageFiles.MouseLeave

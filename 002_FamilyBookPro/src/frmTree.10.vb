@@ -38,7 +38,6 @@ Partial Public Class frmTree
         ' cases.
         setPPs = 0
         frmTop.TmrActionEnable()
-        Me.Dispose()
         Me.Close()
         frmTop.BringToFront()
 

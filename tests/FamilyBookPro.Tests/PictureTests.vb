@@ -465,6 +465,25 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 3: Home in a person's picture editor closes it, the card's Edit Pictures handler disposes
+    ' it once ShowDialog is back, and the main window answers again.
+    <Test>
+    Public Sub EditorHomeGivesTheMainWindowBack()
+        Dim top As frmTop = Card()
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Dim editor As frmEditPic = Nothing
+        Dim t As Timer = TestDb.WhenShown(Of frmEditPic)(Sub(f)
+                                                             editor = f
+                                                             TestDb.Invoke(f, "BtnHome_Click", f, EventArgs.Empty)
+                                                         End Sub)
+        TestDb.Invoke(top, "HandleDynamicButtonAddPicClick", top.Controls.Find("BtnAddPic21", True)(0), EventArgs.Empty)
+        t.Stop()
+        Assert.IsTrue(top.Enabled, "main window answers")
+        Assert.IsTrue(editor.IsDisposed)
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Show", TestDb.Field(top, "Status"))
+    End Sub
+
     ' Job 8: the card's screenshot is saved in FBPrintScreen.
     <Test>
     Public Sub CardScreenshotIsSavedInPrintScreenFolder()
