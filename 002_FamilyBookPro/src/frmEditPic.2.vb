@@ -468,8 +468,9 @@ Partial Public Class frmEditPic
         BtnAddPic.Enabled = True
         LoadPicByWho()
         LblMessage.Text = msgStr
-        ' Reset so the next add fills the slots again from 1.
+        ' Reset so the next add fills the slots again from 1 and no slot keeps this add's count.
         DragPicCount = 0
+        ReDim DragPicUserCount(24)
     End Sub
 
 End Class

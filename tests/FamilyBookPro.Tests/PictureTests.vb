@@ -446,20 +446,28 @@ Public Class PictureTests
     End Sub
 
     ' Job 3: Add Pictures in the editor takes the chosen files through frmAddPics and the loader
-    ' into the person's pictures.
+    ' into the person's pictures; a later add for the family stores only the family's file.
     <Test>
-    Public Sub EditorAddsChosenFilesToThePerson()
-        FamUserIdEdit = 5 : FamUserNumEdit = 1 : m_StrUsersId(1) = 5 : EditPicForm = "User"
+    Public Sub EditorAddsChosenFilesToThePersonThenTheFamily()
+        FamUserIdEdit = 5 : FamUserNumEdit = 1 : m_StrUsersId(1) = 5 : m_StrFamId = 3
         DragPicCount = 0
         Dim f As New frmEditPic
+        Dim guard As New Timer With {.Interval = 15000}
+        AddHandler guard.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
         Try
             f.Show()
-            f.OpnFiles.FileName = Jpeg("new.jpg", Path.GetDirectoryName(picFolder), 40, 30)
-            f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load") ' as the file dialog's OK leaves it
-            Dim t As Timer = SaveDetailsWhenAsked("Added")
-            TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
-            t.Stop()
-            Assert.AreEqual("Added", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE userid = 5 AND realpicname = 'new.jpg'"))
+            guard.Start()
+            For Each target As String In {"User", "Family"}
+                EditPicForm = target
+                f.OpnFiles.FileName = Jpeg(target & ".jpg", Path.GetDirectoryName(picFolder), 40, 30)
+                f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load") ' as the file dialog's OK leaves it
+                Dim t As Timer = SaveDetailsWhenAsked(target)
+                TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
+                t.Stop()
+            Next
+            guard.Stop()
+            Assert.AreEqual("User.jpg", TestDb.Scalar("SELECT group_concat(realpicname) FROM tbl_pic WHERE userid = 5"))
+            Assert.AreEqual("Family.jpg", TestDb.Scalar("SELECT group_concat(realpicname) FROM tbl_pic WHERE famid = 3"))
         Finally
             f.Dispose()
         End Try
