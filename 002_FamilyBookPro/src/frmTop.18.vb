@@ -341,8 +341,6 @@ Partial Public Class frmTop
             NoLicenseMessage()
             Exit Sub
         End If
-        ' DragPicCount is not reset here, so these names are added after any entries already
-        ' collected.
         For i = 1 To 22
             If i > cFamNum And i < 21 Then
             Else

@@ -602,6 +602,8 @@ Public Class loader
                 .Close()
                 .Dispose()
             End With
+            ' The copy list is used up, so the next copy or add counts from 0 again.
+            varaiables.DragPicCount = 0
 
 
         End If

@@ -313,6 +313,7 @@ Public Class PictureTests
             TestDb.Invoke(f, "BtnCopyAllPicsShrink_Click", f, EventArgs.Empty)
             Dim made() As String = Directory.GetFiles(AppFolder("FBPrintScreen"), "*.jpg", SearchOption.AllDirectories)
             Assert.AreEqual(2, Array.FindAll(made, Function(p) p.Contains(famUserStr20Pics)).Length)
+            Assert.AreEqual(0, DragPicCount, "the copy list is used up")
         Finally
             f.Dispose()
         End Try
