@@ -341,8 +341,6 @@ Partial Public Class frmTop
             NoLicenseMessage()
             Exit Sub
         End If
-        ' DragPicCount is not reset here, so these names are added after any entries already
-        ' collected.
         For i = 1 To 22
             If i > cFamNum And i < 21 Then
             Else
@@ -597,6 +595,7 @@ LblTryWithK:
                 .RightToLeft = Windows.Forms.RightToLeft.No
             End If
             .ShowDialog()
+            .Dispose()
         End With
     End Sub
     Private Sub BtnManageFiles_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnManageFiles.MouseLeave

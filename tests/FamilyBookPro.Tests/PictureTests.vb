@@ -313,6 +313,7 @@ Public Class PictureTests
             TestDb.Invoke(f, "BtnCopyAllPicsShrink_Click", f, EventArgs.Empty)
             Dim made() As String = Directory.GetFiles(AppFolder("FBPrintScreen"), "*.jpg", SearchOption.AllDirectories)
             Assert.AreEqual(2, Array.FindAll(made, Function(p) p.Contains(famUserStr20Pics)).Length)
+            Assert.AreEqual(0, DragPicCount, "the copy list is used up")
         Finally
             f.Dispose()
         End Try
@@ -446,23 +447,50 @@ Public Class PictureTests
     End Sub
 
     ' Job 3: Add Pictures in the editor takes the chosen files through frmAddPics and the loader
-    ' into the person's pictures.
+    ' into the person's pictures; a later add for the family stores only the family's file.
     <Test>
-    Public Sub EditorAddsChosenFilesToThePerson()
-        FamUserIdEdit = 5 : FamUserNumEdit = 1 : m_StrUsersId(1) = 5 : EditPicForm = "User"
+    Public Sub EditorAddsChosenFilesToThePersonThenTheFamily()
+        FamUserIdEdit = 5 : FamUserNumEdit = 1 : m_StrUsersId(1) = 5 : m_StrFamId = 3
         DragPicCount = 0
         Dim f As New frmEditPic
+        Dim guard As New Timer With {.Interval = 15000}
+        AddHandler guard.Tick, Sub() FamilyBookPro.My.MyProject.Forms.loader.Close()
         Try
             f.Show()
-            f.OpnFiles.FileName = Jpeg("new.jpg", Path.GetDirectoryName(picFolder), 40, 30)
-            f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load") ' as the file dialog's OK leaves it
-            Dim t As Timer = SaveDetailsWhenAsked("Added")
-            TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
-            t.Stop()
-            Assert.AreEqual("Added", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE userid = 5 AND realpicname = 'new.jpg'"))
+            guard.Start()
+            For Each target As String In {"User", "Family"}
+                EditPicForm = target
+                f.OpnFiles.FileName = Jpeg(target & ".jpg", Path.GetDirectoryName(picFolder), 40, 30)
+                f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load") ' as the file dialog's OK leaves it
+                Dim t As Timer = SaveDetailsWhenAsked(target)
+                TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
+                t.Stop()
+            Next
+            guard.Stop()
+            Assert.AreEqual("User.jpg", TestDb.Scalar("SELECT group_concat(realpicname) FROM tbl_pic WHERE userid = 5"))
+            Assert.AreEqual("Family.jpg", TestDb.Scalar("SELECT group_concat(realpicname) FROM tbl_pic WHERE famid = 3"))
         Finally
             f.Dispose()
         End Try
+    End Sub
+
+    ' Job 3: Home in a person's picture editor closes it, the card's Edit Pictures handler disposes
+    ' it once ShowDialog is back, and the main window answers again.
+    <Test>
+    Public Sub EditorHomeGivesTheMainWindowBack()
+        Dim top As frmTop = Card()
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Dim editor As frmEditPic = Nothing
+        Dim t As Timer = TestDb.WhenShown(Of frmEditPic)(Sub(f)
+                                                             editor = f
+                                                             TestDb.Invoke(f, "BtnHome_Click", f, EventArgs.Empty)
+                                                         End Sub)
+        TestDb.Invoke(top, "HandleDynamicButtonAddPicClick", top.Controls.Find("BtnAddPic21", True)(0), EventArgs.Empty)
+        t.Stop()
+        Assert.IsTrue(top.Enabled, "main window answers")
+        Assert.IsTrue(editor.IsDisposed)
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Show", TestDb.Field(top, "Status"))
     End Sub
 
     ' Job 8: the card's screenshot is saved in FBPrintScreen, and the viewer is given that file.
