@@ -605,7 +605,8 @@ Partial Public Class frmTop
 
     Private Sub PnlSet_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PnlSet.MouseMove
         PnlBigPic.Visible = False
-        PnlEvents.Visible = False
+        ' Under Mono PnlSet is also moved as the pointer crosses into the events panel on it.
+        If Not PnlEvents.Bounds.Contains(e.Location) Then PnlEvents.Visible = False
     End Sub
 
 

@@ -214,7 +214,8 @@ Partial Public Class frmTop
     End Sub
 
     Private Sub PnlEvents_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles PnlEvents.MouseLeave
-        PnlEvents.Visible = False
+        ' The pointer entering the panel's own table leaves the panel too; it hides once the pointer is out.
+        If Not PnlEvents.ClientRectangle.Contains(PnlEvents.PointToClient(Cursor.Position)) Then PnlEvents.Visible = False
 
     End Sub
     Private Sub PnlEvents_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles PnlEvents.MouseMove

@@ -133,6 +133,13 @@ Public Class MainWindowTests
         Assert.AreEqual(1, top.dtg.Rows.Count)
         Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
         Invoke(top, "lblMessage_MouseEnter", top, EventArgs.Empty)
+        ' The pointer moving in: Mono moves PnlSet at the panel's top edge, then the panel is left for its table.
+        Cursor.Position = top.dtg.PointToScreen(New Point(20, 20))
+        Invoke(top, "PnlSet_MouseMove", top.PnlSet, New MouseEventArgs(MouseButtons.None, 0, top.PnlEvents.Left + 20, 0, 0))
+        Invoke(top, "PnlEvents_MouseLeave", top.PnlEvents, EventArgs.Empty)
+        Assert.IsTrue(top.PnlEvents.Visible)
+        Invoke(top, "PnlSet_MouseMove", top.PnlSet, New MouseEventArgs(MouseButtons.None, 0, top.PnlEvents.Left + 20, top.PnlEvents.Bottom + 5, 0))
+        Assert.IsFalse(top.PnlEvents.Visible, "the pointer out of the panel hides it")
         Assert.Greater(top.ChkOnClickGotoFamily.Width, 0, "Show Family has room beside Excel")
         top.ChkOnClickGotoFamily.Checked = True
         Invoke(top, "dtg_CellClick", top.dtg, New DataGridViewCellEventArgs(3, 0))
