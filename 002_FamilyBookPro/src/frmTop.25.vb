@@ -155,6 +155,7 @@ Partial Public Class frmTop
             tlpFamNum = 0
             BringToFrontNum = 0
             With OpenFileMap
+                .FileName = ""
                 .InitialDirectory = varaiables.FBDataMapFolderLocation
                 .Filter = "Map Files(*.map)|*.map"
                 .Title = "Select Map Files"

@@ -39,10 +39,26 @@ Public Class MapTests
         Return String.Join(vbLf, cards)
     End Function
 
-    Private Sub OpenMap(ByVal file As String)
-        top.OpenFileMap.FileName = file
-        MainWindowTests.AcceptingDialog(top, "BtnOpenMap_Click_1")
-    End Sub
+    ''' <summary>Opens a map or seq as a user does, typing its path into the Open dialog; returns the folder the dialog started in.</summary>
+    Private Function OpenMap(ByVal file As String) As String
+        Dim lookIn As String = ""
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot top AndAlso f.Modal)
+                               If d Is Nothing Then Exit Sub
+                               t.Stop()
+                               lookIn = d.Controls.Cast(Of Control).First(Function(c) c.GetType().Name = "DirComboBox").Text
+                               d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                               d.BeginInvoke(New MethodInvoker(AddressOf d.AcceptButton.PerformClick))
+                           End Sub
+        t.Start()
+        Try
+            Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
+        Finally
+            t.Stop()
+        End Try
+        Return lookIn
+    End Function
 
     Private Function MapFile(ByVal name As String) As String
         Return FBDataMapFolderLocation.Replace("\", "/") & "/" & name & ".map"
@@ -132,7 +148,7 @@ Public Class MapTests
         Assert.AreEqual("Hide", File.ReadAllLines(MapFile("two"))(2).Split(";"c)(14))
     End Sub
     <Test>
-    Public Sub SeqOfThreeFamiliesSavedAndReopenedFromTheSeqFolderShowsThemInTheirPlaces()
+    Public Sub SeqOfThreeFamiliesSavedAndReopenedFromTheSeqFolderShowsThemInTheirPlacesAndAMapOpenStartsInTheMapFolder()
         top = MainWindowTests.OpenMain()
         MainWindowTests.AddPerson(5, "Avraham", "Cohen", #1/1/1920#, 1)
         MainWindowTests.AddPerson(6, "Rivka", "Cohen", #1/1/1922#, 0)
@@ -157,20 +173,12 @@ Public Class MapTests
         top.cmbView.SelectedIndex = 0 : top.cmbView.SelectedIndex = 2
         ' An earlier map open leaves its file name in the dialog.
         top.OpenFileMap.FileName = MapFile("three")
-        Dim lookIn As String = ""
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               Dim d As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f IsNot top AndAlso f.Modal)
-                               If d Is Nothing Then Exit Sub
-                               t.Stop()
-                               lookIn = d.Controls.Cast(Of Control).First(Function(c) c.GetType().Name = "DirComboBox").Text
-                               d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = seq
-                               d.BeginInvoke(New MethodInvoker(AddressOf d.AcceptButton.PerformClick))
-                           End Sub
-        t.Start()
-        Invoke(top, "BtnOpenMap_Click_1", top, EventArgs.Empty)
-        Assert.AreEqual("Seq", lookIn)
+        Assert.AreEqual("Seq", OpenMap(seq))
         Assert.AreEqual(before, shown())
+        ' And the seq's name left in the dialog does not start a map open in the Seq folder.
+        top.cmbView.SelectedIndex = 3
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("Maps", OpenMap(MapFile("three")))
     End Sub
 
     Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
