@@ -450,6 +450,8 @@ Partial Public Class frmTop
                 Else
                     tlpFam(tlpFamNum).Location = New Point((l + w / 2) + 10, t + h + 10)
                 End If
+                tlpFamRemLocationL(tlpFamNum, 0) = tlpFam(tlpFamNum).Left
+                tlpFamRemLocationT(tlpFamNum, 0) = tlpFam(tlpFamNum).Top
 
             End If
 

@@ -106,6 +106,23 @@ Public Class MapTests
                         File.ReadAllLines(MapFile("three")).Select(Function(l) String.Join(";", l.Split(";"c), 5, 4)))
     End Sub
     <Test>
+    Public Sub CardAddedWithTheChildButtonAfterAZoomStaysInPlaceOnUndo()
+        top = MainWindowTests.OpenMain()
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        top.cmbView.SelectedIndex = 3
+        Invoke(top, "BtnValueMinus_Click", top, EventArgs.Empty)
+        CType(top.Controls.Find("Btn1,1", True)(0), Button).PerformClick()
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        Dim added As Point = cards(2).Location
+        Invoke(top, "tlpFamMouseDown", cards(1), New MouseEventArgs(MouseButtons.Left, 1, 20, 20, 0))
+        Invoke(top, "tlpFamMouseMove", cards(1), New MouseEventArgs(MouseButtons.Left, 0, 70, 20, 0))
+        Invoke(top, "tlpFamMouseUp", cards(1), New MouseEventArgs(MouseButtons.Left, 1, 70, 20, 0))
+        Invoke(top, "BtnUndoMap_Click", top, EventArgs.Empty)
+        Assert.AreEqual("Moshe", top.Controls.Find("Btn21,2", True)(0).Text)
+        Assert.AreEqual(added, cards(2).Location)
+    End Sub
+    <Test>
     Public Sub MalformedMapFileStopsTheOpen()
         MapOfThree()
         File.WriteAllText(MapFile("bad"), "x;1" & vbCrLf)
