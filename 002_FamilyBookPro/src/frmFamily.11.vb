@@ -695,18 +695,16 @@ NextVIsOk:
 
     Private Sub chkMother_CheckedChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkMother.CheckedChanged
 
-        ' While the mother option is checked, single-father mode is blocked. The show-order combo
-        ' stays enabled while either parent option is checked.
+        ' While the mother option is checked, single-father mode is blocked and the mother's
+        ' show-order combo is enabled.
         If chkMother.Checked = True Then
             chkOneFather.Enabled = False
-            CmbGarosFamilyShowOrder.Enabled = True
+            CmbGrosaFamilyShowOrder.Enabled = True
             ChkShowGrosaChilds.Enabled = True
 
         Else
             chkOneFather.Enabled = True
-            If chkFather.Checked = False Then
-                CmbGarosFamilyShowOrder.Enabled = False
-            End If
+            CmbGrosaFamilyShowOrder.Enabled = False
             ChkShowGrosaChilds.Enabled = False
 
         End If
@@ -813,9 +811,7 @@ NextVIsOk:
 
         Else
             chkOneMother.Enabled = True
-            If chkMother.Checked = False Then
-                CmbGarosFamilyShowOrder.Enabled = False
-            End If
+            CmbGarosFamilyShowOrder.Enabled = False
             ChkShowGarosChilds.Enabled = False
 
         End If

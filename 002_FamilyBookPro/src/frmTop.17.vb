@@ -782,9 +782,8 @@ Partial Public Class frmTop
         FormFocusFamily = "EditFamily"
         m_StrFamId = loadedFamId
 
-        ' Each loop stores the last matching position. A match in g_StrFamIdsIma runs second and
-        ' overrides one found in g_StrFamIdsAba. With no match, GarosFamOrderNum keeps its earlier
-        ' value.
+        ' Each loop stores the last matching position: the father's order in GarosFamOrderNum, the
+        ' mother's in GrosaFamOrderNum. With no match, each keeps its earlier value.
         For A = 1 To g_StrFamIdMaxAba
             ' The Max values are assigned only when the matching list has at least one entry.
             GarosFamOrderMax = g_StrFamIdMaxAba
@@ -795,7 +794,7 @@ Partial Public Class frmTop
         For I = 1 To g_StrFamIdMaxIma
             GrosaFamOrderMax = g_StrFamIdMaxIma
             If g_StrFamIdsIma(I) = loadedFamId Then
-                GarosFamOrderNum = I
+                GrosaFamOrderNum = I
             End If
         Next
 

@@ -417,6 +417,27 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub EditFamilyInfoShowsTheMothersOrderInHerOwnList()
+        Dim x As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim y As Integer = AddFamily("Beni", "Dina", "Katz")
+        g_StrFamIdMaxAba = 0 : g_StrFamIdMaxIma = 2 : g_StrFamIdsIma(1) = x : g_StrFamIdsIma(2) = y
+        GarosFamOrderNum = 0 : GrosaFamOrderNum = 0 : loadedFamId = y
+        Dim shown As String = "", hers As Boolean, his As Boolean
+        TestDb.WhenShown(Of frmFamily)(Sub(f)
+                                           TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+                                           f.chkMother.Checked = True : f.chkFather.Checked = True : f.chkFather.Checked = False
+                                           shown = f.CmbGrosaFamilyShowOrder.Text
+                                           hers = f.CmbGrosaFamilyShowOrder.Enabled : his = f.CmbGarosFamilyShowOrder.Enabled
+                                           f.Close()
+                                       End Sub)
+        Dim top As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop
+        TestDb.Invoke(top, "BtnEditFamInfo_Click_1", top.BtnEditFamInfo, EventArgs.Empty)
+        Assert.AreEqual("2", shown)
+        Assert.IsTrue(hers, "the mother's box opens her list")
+        Assert.IsFalse(his, "the father's list closes with his box")
+    End Sub
+
+    <Test>
     Public Sub NameBoxesTakeLettersOnlySetTheJoiningWordAndMoveOnWithEnter()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
         Dim digit As New KeyPressEventArgs("7"c)
