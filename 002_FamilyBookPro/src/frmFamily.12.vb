@@ -204,7 +204,7 @@ Partial Public Class frmFamily
     Private Sub CmbGarosFamilyShowOrder_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CmbGarosFamilyShowOrder.SelectedIndexChanged
     End Sub
 
-    Private Sub CmbGarosFamilyShowOrder_TextChanged(sender As Object, e As EventArgs) Handles CmbGarosFamilyShowOrder.TextChanged
+    Private Sub CmbGarosFamilyShowOrder_TextChanged(sender As Object, e As EventArgs) Handles CmbGarosFamilyShowOrder.TextChanged, CmbGrosaFamilyShowOrder.TextChanged
         CheckTreeTxtFileds()
     End Sub
 

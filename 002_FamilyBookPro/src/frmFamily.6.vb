@@ -449,7 +449,7 @@ Partial Public Class frmFamily
         Dim abaIndex As Integer
         Dim ru As Integer, i As Integer
 LetKnowtheAbaChildNum:
-        If ds.Tables("childfamily").Rows(ru)(3) < 21 Then
+        If ds.Tables("childfamily").Rows.Count > ru AndAlso ds.Tables("childfamily").Rows(ru)(3) < 21 Then
 
             abaIndex = ds.Tables("childfamily").Rows(i)(1)
             ds.Tables("childfamily").Rows(i)(4) = g_StrFamIdsAba(CmbGarosFamilyShowOrder.Text)

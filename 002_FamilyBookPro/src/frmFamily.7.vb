@@ -20,7 +20,7 @@ Partial Public Class frmFamily
 		Dim Ychild As Integer
 		Dim i As Integer
 		Dim x = 0
-		If ds.Tables("childfamily").Rows(x).Item(3) < 21 Then
+		If ds.Tables("childfamily").Rows.Count > x AndAlso ds.Tables("childfamily").Rows(x).Item(3) < 21 Then
 			lKnownChildKeyID = ds.Tables("childfamily").Rows(i).Item(1)
 			ds.Tables("childfamily").Rows(i).Item(4) = g_StrFamIdsIma(CInt(CmbGrosaFamilyShowOrder.Text)) '总览里面不可以重复冲突的!
 		End If
@@ -59,7 +59,7 @@ Partial Public Class frmFamily
 		For iChild As Integer = 0 To y - 1
 			If ds.Tables("familys").Rows(iChild).Item(0) = g_StrFamIdsIma(GrosaFamOrderNum) Then
 				lKnownChildKeyID = ds.Tables("familys").Rows(iChild).Item(0)
-				ds.Tables("familys").Rows(iChild).Item(9) = 0
+				ds.Tables("familys").Rows(iChild).Item(10) = 0
 			End If
 			lBuilder = New OleDbCommandBuilder(da)
 			da.Update(ds, "familys")
@@ -73,7 +73,7 @@ Partial Public Class frmFamily
 		y = ds.Tables("familys").Rows.Count
 		For iChild As Integer = 0 To y - 1
 			If ds.Tables("familys").Rows(iChild).Item(0) = g_StrFamIdsIma(CInt(CmbGrosaFamilyShowOrder.Text)) Then
-				ds.Tables("familys").Rows(iChild).Item(9) = lKnownChildKeyID
+				ds.Tables("familys").Rows(iChild).Item(10) = lKnownChildKeyID
 			End If
 			lBuilder = New OleDbCommandBuilder(da)
 			da.Update(ds, "familys")

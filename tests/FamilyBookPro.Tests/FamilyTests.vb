@@ -438,6 +438,31 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub SpecialSettingsSwapBothParentsOrdersWhenNeitherHasAParentsFamily()
+        Dim x As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim y As Integer = AddFamily("Beni", "Dina", "Katz")
+        Dim z As Integer = AddFamily("Avi", "Gila", "Levi")
+        ' One Avi (families x, z) and one Dina (x, y), x first for both, as frmFirst's GarosFamOrderCheckNum numbers them.
+        For Each p As Integer() In {New Integer() {21, z}, New Integer() {22, y}}
+            TestDb.Scalar("UPDATE tbl_child_fam SET userid=(SELECT userid FROM tbl_child_fam WHERE famid=" & x & " AND cnumber=" & p(0) & "), var1=CASE famid WHEN " & x & " THEN '1' ELSE '2' END WHERE cnumber=" & p(0) & " AND famid IN (" & x & "," & p(1) & ")")
+        Next
+        TestDb.Scalar("UPDATE tbl_fam SET abaGaros=" & z & ", imaGrosa=" & y & ", str1='9' WHERE famid=" & x)
+        g_StrFamIdsAba(1) = x : g_StrFamIdsAba(2) = z : g_StrFamIdsIma(1) = x : g_StrFamIdsIma(2) = y
+        GarosFamOrderMax = 2 : GarosFamOrderNum = 1 : GrosaFamOrderMax = 2 : GrosaFamOrderNum = 1
+        Dim f As frmFamily = EditFamily(x)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.CmbGrosaFamilyShowOrder.Text = "2"
+        Assert.IsTrue(f.BtnSaveOrEdit.Visible, "a new order of the mother offers Update")
+        f.CmbGarosFamilyShowOrder.Text = "2"
+        Save(f)
+        Assert.AreEqual("2", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=21 AND famid=" & x))
+        Assert.AreEqual("2", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=22 AND famid=" & x))
+        Assert.AreEqual("0 0", TestDb.Scalar("SELECT abaGaros || ' ' || imaGrosa FROM tbl_fam WHERE famid=" & x))
+        Assert.AreEqual(x & " 0", TestDb.Scalar("SELECT abaGaros || ' ' || imaGrosa FROM tbl_fam WHERE famid=" & z))
+        Assert.AreEqual("0 " & x, TestDb.Scalar("SELECT abaGaros || ' ' || imaGrosa FROM tbl_fam WHERE famid=" & y))
+    End Sub
+
+    <Test>
     Public Sub NameBoxesTakeLettersOnlySetTheJoiningWordAndMoveOnWithEnter()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
         Dim digit As New KeyPressEventArgs("7"c)
