@@ -408,6 +408,7 @@ Partial Public Class frmFamily
             m_strParentDivorce = "2"
         End If
         m_strParentDivorceDate = txtDivorseDate.Text
+        m_StrVar2 = 0
         If Not m_strParentDivorceDate = "" And Not txtWedDate.Text = "  /  /" Then
             m_StrVar2 = m_strParentDivorceDate - Mid(txtWedDate.Text, 7, 4)
         End If

@@ -246,7 +246,7 @@ Partial Module varaiables
         AddrowFam.Item("str1") = m_strParentDivorce
         AddrowFam.Item("str3") = m_strParentDivorceDate
         AddrowFam.Item("str4") = ""
-        AddrowFam.Item("var2") = "0"
+        AddrowFam.Item("var2") = m_StrVar2
         ' Only "Non", "Father" and "Mother" set var3 (9, 1, 2). Any other value leaves var3
         ' unassigned.
         If m_StrParentOneSet = "Non" Then AddrowFam.Item("var3") = "9"

@@ -463,6 +463,20 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub ANewFamilyWithADivorceYearStoresItsYearsMarried()
+        For Each divorce As String In {"2005", ""}
+            Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+            f.txtFatherName.Text = "Beni" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Katz" & divorce
+            f.txtWedDate.Text = "05/05/1995"
+            TestDb.Invoke(f, "BtnMoreSettings_Click_2", f, EventArgs.Empty)
+            f.ChkSecoundMerried.Checked = True : f.rbtDivorse.Checked = True : f.txtDivorseDate.Text = divorce
+            Save(f)
+        Next
+        Assert.AreEqual("10", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE FamilyName='Katz2005'"))
+        Assert.AreEqual("0", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE FamilyName='Katz'"), "none from the family added before")
+    End Sub
+
+    <Test>
     Public Sub NameBoxesTakeLettersOnlySetTheJoiningWordAndMoveOnWithEnter()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
         Dim digit As New KeyPressEventArgs("7"c)
