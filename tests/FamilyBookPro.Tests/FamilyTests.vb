@@ -417,6 +417,66 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub EditFamilyInfoShowsTheMothersOrderInHerOwnList()
+        Dim x As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim y As Integer = AddFamily("Beni", "Dina", "Katz")
+        g_StrFamIdMaxAba = 0 : g_StrFamIdMaxIma = 2 : g_StrFamIdsIma(1) = x : g_StrFamIdsIma(2) = y
+        GarosFamOrderNum = 0 : GrosaFamOrderNum = 0 : loadedFamId = y
+        Dim shown As String = "", hers As Boolean, his As Boolean
+        TestDb.WhenShown(Of frmFamily)(Sub(f)
+                                           TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+                                           f.chkMother.Checked = True : f.chkFather.Checked = True : f.chkFather.Checked = False
+                                           shown = f.CmbGrosaFamilyShowOrder.Text
+                                           hers = f.CmbGrosaFamilyShowOrder.Enabled : his = f.CmbGarosFamilyShowOrder.Enabled
+                                           f.Close()
+                                       End Sub)
+        Dim top As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop
+        TestDb.Invoke(top, "BtnEditFamInfo_Click_1", top.BtnEditFamInfo, EventArgs.Empty)
+        Assert.AreEqual("2", shown)
+        Assert.IsTrue(hers, "the mother's box opens her list")
+        Assert.IsFalse(his, "the father's list closes with his box")
+    End Sub
+
+    <Test>
+    Public Sub SpecialSettingsSwapBothParentsOrdersWhenNeitherHasAParentsFamily()
+        Dim x As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim y As Integer = AddFamily("Beni", "Dina", "Katz")
+        Dim z As Integer = AddFamily("Avi", "Gila", "Levi")
+        ' One Avi (families x, z) and one Dina (x, y), x first for both, as frmFirst's GarosFamOrderCheckNum numbers them.
+        For Each p As Integer() In {New Integer() {21, z}, New Integer() {22, y}}
+            TestDb.Scalar("UPDATE tbl_child_fam SET userid=(SELECT userid FROM tbl_child_fam WHERE famid=" & x & " AND cnumber=" & p(0) & "), var1=CASE famid WHEN " & x & " THEN '1' ELSE '2' END WHERE cnumber=" & p(0) & " AND famid IN (" & x & "," & p(1) & ")")
+        Next
+        TestDb.Scalar("UPDATE tbl_fam SET abaGaros=" & z & ", imaGrosa=" & y & ", str1='9' WHERE famid=" & x)
+        g_StrFamIdsAba(1) = x : g_StrFamIdsAba(2) = z : g_StrFamIdsIma(1) = x : g_StrFamIdsIma(2) = y
+        GarosFamOrderMax = 2 : GarosFamOrderNum = 1 : GrosaFamOrderMax = 2 : GrosaFamOrderNum = 1
+        Dim f As frmFamily = EditFamily(x)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.CmbGrosaFamilyShowOrder.Text = "2"
+        Assert.IsTrue(f.BtnSaveOrEdit.Visible, "a new order of the mother offers Update")
+        f.CmbGarosFamilyShowOrder.Text = "2"
+        Save(f)
+        Assert.AreEqual("2", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=21 AND famid=" & x))
+        Assert.AreEqual("2", TestDb.Scalar("SELECT var1 FROM tbl_child_fam WHERE cnumber=22 AND famid=" & x))
+        Assert.AreEqual("0 0", TestDb.Scalar("SELECT abaGaros || ' ' || imaGrosa FROM tbl_fam WHERE famid=" & x))
+        Assert.AreEqual(x & " 0", TestDb.Scalar("SELECT abaGaros || ' ' || imaGrosa FROM tbl_fam WHERE famid=" & z))
+        Assert.AreEqual("0 " & x, TestDb.Scalar("SELECT abaGaros || ' ' || imaGrosa FROM tbl_fam WHERE famid=" & y))
+    End Sub
+
+    <Test>
+    Public Sub ANewFamilyWithADivorceYearStoresItsYearsMarried()
+        For Each divorce As String In {"2005", ""}
+            Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+            f.txtFatherName.Text = "Beni" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Katz" & divorce
+            f.txtWedDate.Text = "05/05/1995"
+            TestDb.Invoke(f, "BtnMoreSettings_Click_2", f, EventArgs.Empty)
+            f.ChkSecoundMerried.Checked = True : f.rbtDivorse.Checked = True : f.txtDivorseDate.Text = divorce
+            Save(f)
+        Next
+        Assert.AreEqual("10", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE FamilyName='Katz2005'"))
+        Assert.AreEqual("0", TestDb.Scalar("SELECT var2 FROM tbl_fam WHERE FamilyName='Katz'"), "none from the family added before")
+    End Sub
+
+    <Test>
     Public Sub NameBoxesTakeLettersOnlySetTheJoiningWordAndMoveOnWithEnter()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
         Dim digit As New KeyPressEventArgs("7"c)
