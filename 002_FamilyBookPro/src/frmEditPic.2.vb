@@ -443,6 +443,8 @@ Partial Public Class frmEditPic
                 .ShowDialog()
                 .Dispose()
             End With
+            ' frmAddPics brings the main window to front as it closes; this editor stays in front of it.
+            Me.BringToFront()
         End If
         Application.DoEvents()
         ' The loader dialog is shown after every add that was not cancelled.
