@@ -493,6 +493,50 @@ Public Class PictureTests
         Assert.AreEqual("Show", TestDb.Field(top, "Status"))
     End Sub
 
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (ByVal name As IntPtr) As IntPtr
+    Private Declare Function XQueryTree Lib "libX11.so.6" (ByVal display As IntPtr, ByVal w As IntPtr, ByRef root As IntPtr, ByRef parent As IntPtr, ByRef children As IntPtr, ByRef n As Integer) As Integer
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (ByVal display As IntPtr) As Integer
+
+    ''' <summary>Place of a form's window among the X display's top windows, the bottom one first.</summary>
+    Private Function StackPlace(ByVal f As Form) As Integer
+        Dim d As IntPtr = XOpenDisplay(IntPtr.Zero)
+        Dim w As IntPtr = f.Handle, root, parent, children As IntPtr, n As Integer
+        Do
+            XQueryTree(d, w, root, parent, children, n)
+            If parent = root Then Exit Do
+            w = parent
+        Loop
+        XQueryTree(d, root, root, parent, children, n)
+        Dim place As Integer = Enumerable.Range(0, n).First(Function(i) Runtime.InteropServices.Marshal.ReadIntPtr(children, i * IntPtr.Size) = w)
+        XCloseDisplay(d)
+        Return place
+    End Function
+
+    ' Job 3: frmAddPics brings the main window to front as it closes; after Add Pictures the
+    ' person's picture editor is in front of it again, so its Home can be clicked (no window
+    ' manager keeps a dialog above its owner here).
+    <Test>
+    Public Sub EditorStaysInFrontOfTheMainWindowAfterAddPictures()
+        Dim top As frmTop = Card()
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Dim inFront As Boolean
+        Dim t As Timer = TestDb.WhenShown(Of frmEditPic)(Sub(f)
+                                                             f.OpnFiles.FileName = Jpeg("front.jpg", Path.GetDirectoryName(picFolder), 40, 30)
+                                                             f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load")
+                                                             Dim s As Timer = SaveDetailsWhenAsked("Front")
+                                                             TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
+                                                             s.Stop()
+                                                             Application.DoEvents()
+                                                             inFront = StackPlace(f) > StackPlace(top)
+                                                             TestDb.Invoke(f, "BtnHome_Click", f, EventArgs.Empty)
+                                                         End Sub)
+        TestDb.Invoke(top, "HandleDynamicButtonAddPicClick", top.Controls.Find("BtnAddPic21", True)(0), EventArgs.Empty)
+        t.Stop()
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Assert.AreEqual("Front", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE realpicname = 'front.jpg'"))
+        Assert.IsTrue(inFront, "the editor is in front of the main window")
+    End Sub
+
     ' Job 8: the card's screenshot is saved in FBPrintScreen, and the viewer is given that file.
     <Test>
     Public Sub CardScreenshotIsSavedInPrintScreenFolder()
