@@ -349,7 +349,7 @@ Public Class FrmFileSet
         Dim Explore As Process
         Explore = New Process
         Explore.StartInfo.FileName = "explorer.exe"
-        Explore.StartInfo.Arguments = """" & LocationShow.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        Explore.StartInfo.Arguments = ShellPath(LocationShow)
         Explore.Start()
         If Not Explore.HasExited Then
             ' This blocks the UI thread until the started explorer.exe process exits.
@@ -421,7 +421,7 @@ Public Class FrmFileSet
         Dim Explore As Process
         Explore = New Process
         Explore.StartInfo.FileName = "explorer.exe"
-        Explore.StartInfo.Arguments = """" & (AppPath & "\FBPicturesCopy").Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        Explore.StartInfo.Arguments = ShellPath(AppPath & "\FBPicturesCopy")
         Explore.Start()
         If Not Explore.HasExited Then
             Explore.WaitForExit()

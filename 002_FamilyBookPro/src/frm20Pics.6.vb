@@ -206,7 +206,7 @@ Partial Public Class frm20Pics
 
         End If
 
-        System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen """ & (copyFolder & "\" & PicName).Replace("\", IO.Path.DirectorySeparatorChar) & """")
+        System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & ShellPath(copyFolder & "\" & PicName))
 
         ' MsgBoxRight right-aligns the Hebrew text.
         If aLang = "Heb" Then MsgBox("התמונה נשמרה בתיקיה " & vbCrLf & AppPath & "\FBPrintScreen" & vbCrLf & " עם קובץ בשם " & vbCrLf & PicName, MsgBoxStyle.MsgBoxRight)
@@ -320,7 +320,7 @@ pofff:
 
         End If
 
-        System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen """ & (prntScrFolder & "\" & PicName).Replace("\", IO.Path.DirectorySeparatorChar) & """")
+        System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & ShellPath(prntScrFolder & "\" & PicName))
 
         If aLang = "Heb" Then MsgBox("התמונה נשמרה בתיקיה " & vbCrLf & AppPath & "\FBPrintScreen" & vbCrLf & " עם קובץ בשם " & vbCrLf & PicName, MsgBoxStyle.MsgBoxRight)
         If aLang = "Eng" Then MsgBox("A Picture Saved in Folder " & vbCrLf & AppPath & "\FBPrintScreen" & vbCrLf & " With the Name " & vbCrLf & PicName, MsgBoxStyle.MsgBoxRtlReading)
@@ -458,7 +458,7 @@ pofff:
         ' Bitmap.Save does not map "\" to the system's separator as the file calls do under Mono.
         myImage.Save(Saveto.Replace("\", IO.Path.DirectorySeparatorChar))
 
-        System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen """ & Saveto.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+        System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & ShellPath(Saveto))
 
         If aLang = "Heb" Then msgStr = "התמונה נשמרה בתיקיה FBPrintScreen עם קובץ בשם " & PicName
         If aLang = "Eng" Then msgStr = "A Picture Saved in Folder FBPrintScreen Named " & PicName

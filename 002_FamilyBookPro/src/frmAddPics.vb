@@ -496,7 +496,7 @@ Public Class frmAddPics
 
 
         procFBBackup.StartInfo.FileName = "explorer.exe"
-        procFBBackup.StartInfo.Arguments = """" & sPath.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        procFBBackup.StartInfo.Arguments = ShellPath(sPath)
         procFBBackup.Start()
         If procFBBackup.HasExited = False Then
             ' This blocks the click handler until the started process exits.

@@ -456,7 +456,7 @@ Public Class frmDeploy
         Dim prs_start As New Process()
         prs_start.StartInfo.FileName = "explorer.exe"
 
-        prs_start.StartInfo.Arguments = """" & AppPath.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        prs_start.StartInfo.Arguments = ShellPath(AppPath)
 
         prs_start.Start()
 
@@ -530,7 +530,7 @@ Public Class frmDeploy
         prs_start.StartInfo.FileName = "explorer.exe"
 
         ' This opens AppPath, the same folder that BtnInfFile opens.
-        prs_start.StartInfo.Arguments = """" & AppPath.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        prs_start.StartInfo.Arguments = ShellPath(AppPath)
 
         prs_start.Start()
 
@@ -548,7 +548,7 @@ Public Class frmDeploy
         prs_start.StartInfo.FileName = "explorer.exe"
 
         ' This opens FBFileLocation, the folder whose FBData subfolder holds the start picture.
-        prs_start.StartInfo.Arguments = """" & FBFileLocation.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        prs_start.StartInfo.Arguments = ShellPath(FBFileLocation)
 
         prs_start.Start()
 

@@ -907,7 +907,7 @@ myExit:
         ' Setup process start information
         explorer.StartInfo.FileName = "explorer.exe"
 
-        explorer.StartInfo.Arguments = """" & FBVidFolderLocation.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+        explorer.StartInfo.Arguments = ShellPath(FBVidFolderLocation)
 
 
         explorer.Start()

@@ -840,7 +840,7 @@ Public Class frmSettings
     End Sub
 
     Private Sub BtnMusicFolderShow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnMusicFolderShow.Click
-        System.Diagnostics.Process.Start("explorer.exe", """" & FBMp3FolderLocation.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+        System.Diagnostics.Process.Start("explorer.exe", ShellPath(FBMp3FolderLocation))
     End Sub
 
 

@@ -577,7 +577,7 @@ Partial Public Class frmTop
             filename = (varaiables.AppPath & "\FBPrintScreen\" & FBPrintScreenFileName)
             bm.Save(filename)
             ' This opens the saved file in the Windows picture viewer through rundll32.
-            System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen """ & filename.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+            System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & ShellPath(filename))
             If varaiables.aLang = "Heb" Then
                 varaiables.msgStr = "התמונה נשמרה בתיקיה " & vbCrLf & varaiables.AppPath & "\FBPrintScreen" & vbCrLf & " עם קובץ בשם " & vbCrLf & Me.FBPrintScreenFileName
             End If

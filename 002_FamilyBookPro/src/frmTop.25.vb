@@ -30,7 +30,7 @@ Partial Public Class frmTop
             Dim apath As String = varaiables.AppPath & "\" & "FBPrintScreen" & "\" & aFileName
             Btm.Save(apath.Replace("\", IO.Path.DirectorySeparatorChar))
 
-            Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen """ & apath.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+            Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & ShellPath(apath))
 
             If varaiables.aLang = "Heb" Then
                 varaiables.msgStr = "התמונה נשמרה בתיקיה " & vbCrLf & varaiables.AppPath & "\" & "FBPrintScreen" & vbCrLf & " עם קובץ בשם " & vbCrLf & aFileName

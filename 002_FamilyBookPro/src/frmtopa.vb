@@ -506,7 +506,7 @@ EndHigh24:
             picSi.Save(PrintScreenLoc.Replace("\", IO.Path.DirectorySeparatorChar))
 
             ' Opens the saved file full screen in the Windows picture viewer.
-            System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen """ & PrintScreenLoc.Replace("\", IO.Path.DirectorySeparatorChar) & """")
+            System.Diagnostics.Process.Start("rundll32", "shimgvw.dll,ImageView_Fullscreen " & ShellPath(PrintScreenLoc))
 
 
             If aLang = "Heb" Then msgStr = "התמונה נשמרה בתיקיה FBPrintScreen עם קובץ בשם " & PrintScreenPic

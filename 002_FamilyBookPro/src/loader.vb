@@ -190,7 +190,7 @@ Public Class loader
             Dim proc As New Process
             With proc
                 .StartInfo.FileName = "explorer.exe"
-                .StartInfo.Arguments = """" & FBPrintScreenFolder.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+                .StartInfo.Arguments = ShellPath(FBPrintScreenFolder)
                 .Start()
                 If .HasExited = False Then .WaitForExit()
                 .Close()
@@ -595,7 +595,7 @@ Public Class loader
             Dim proc As New Process
             With proc
                 .StartInfo.FileName = "explorer.exe"
-                .StartInfo.Arguments = """" & FBPrintScreenFolder.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+                .StartInfo.Arguments = ShellPath(FBPrintScreenFolder)
                 .Start()
                 ' The worker waits here until that Explorer process ends.
                 If .HasExited = False Then .WaitForExit()

@@ -238,11 +238,7 @@ Partial Module varaiables
         ' This stores the same "0"/"1" language flag that column 16 is read as elsewhere.
         If m_strLang = " ו" Then AddrowFam.Item("var1") = "0" Else AddrowFam.Item("var1") = "1"
         AddrowFam.Item("abaid") = "0"
-        ' Column 8 takes the children shown as UpdateFamilyInfo writes it: 1 garos, 2 grosa, 3 both.
-        AddrowFam.Item("imaid") = "0"
-        If ShowGarosChild = True Then AddrowFam.Item("imaid") = "1"
-        If ShowGrosaChild = True Then AddrowFam.Item("imaid") = "2"
-        If ShowGarosChild = True And ShowGrosaChild = True Then AddrowFam.Item("imaid") = "3"
+        AddrowFam.Item("imaid") = ShownChildrenCode()
         AddrowFam.Item("str1") = m_strParentDivorce
         AddrowFam.Item("str3") = m_strParentDivorceDate
         AddrowFam.Item("str4") = ""
@@ -384,6 +380,17 @@ Partial Module varaiables
         End If
     End Sub
 
+    ''' <summary>
+    ''' Column 8 of tbl_fam: which grandchild sides are shown, 0 none, 1 garos only, 2 grosa only,
+    ''' 3 both.
+    ''' </summary>
+    Private Function ShownChildrenCode() As Integer
+        If ShowGarosChild And ShowGrosaChild Then Return 3
+        If ShowGarosChild Then Return 1
+        If ShowGrosaChild Then Return 2
+        Return 0
+    End Function
+
     Public Sub UpdateFamilyInfo()
         If con.State = ConnectionState.Closed Then
             con.Open()
@@ -408,15 +415,7 @@ Partial Module varaiables
         ds.Tables("familys").Rows(0).Item(13) = m_StrWedDateHeb
         ds.Tables("familys").Rows(0).Item(12) = m_strParentDivorce
         ds.Tables("familys").Rows(0).Item(14) = m_strParentDivorceDate
-        ' Column 8 encodes which grandchild sides are shown: 0 none, 1 garos only, 2 grosa only, 3
-        ' both.
-        If ShowGarosChild Or ShowGrosaChild Then
-            If ShowGarosChild = True And ShowGrosaChild = True Then ds.Tables("familys").Rows(0).Item(8) = 3
-            If ShowGarosChild = True And ShowGrosaChild = False Then ds.Tables("familys").Rows(0).Item(8) = 1
-            If ShowGarosChild = False And ShowGrosaChild = True Then ds.Tables("familys").Rows(0).Item(8) = 2
-        Else
-            ds.Tables("familys").Rows(0).Item(8) = 0
-        End If
+        ds.Tables("familys").Rows(0).Item(8) = ShownChildrenCode()
 
         If m_strLang = " ו" Then ds.Tables("familys").Rows(0).Item(16) = "0" Else ds.Tables("familys").Rows(0).Item(16) = "1"
         ds.Tables("familys").Rows(0).Item(17) = m_StrVar2

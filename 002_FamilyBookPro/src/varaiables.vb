@@ -606,6 +606,13 @@ Module varaiables
         App_Path = System.AppDomain.CurrentDomain.BaseDirectory
     End Function
     ''' <summary>
+    ''' A path as one argument for a started program (explorer.exe, rundll32): "\" becomes the
+    ''' system's separator and the whole is quoted, so spaces don't split it.
+    ''' </summary>
+    Function ShellPath(ByVal path As String) As String
+        Return """" & path.Replace("\", IO.Path.DirectorySeparatorChar) & """"
+    End Function
+    ''' <summary>
     ''' Converts DateTextGandH in place from a Gregorian date string to Hebrew-calendar text. The
     ''' layout is fixed-position: two digits, one separator, two digits, one separator, then a
     ''' four-digit year. DateStrFormatM says which pair is the day. Empty input returns with the
