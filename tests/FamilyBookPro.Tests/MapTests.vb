@@ -15,13 +15,18 @@ Public Class MapTests
     Private Sub MapOfThree()
         top = MainWindowTests.OpenMain()
         MainWindowTests.AddFamily(3, "Levi", "Yossi", "Dina", #5/5/1990#, 0, 0)
-        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
-        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
-        top.cmbView.SelectedIndex = 3
+        LogInToView(3)
         For id As Integer = 2 To 3
             loadedFamId = id : LoadOrRefresh = "Load" : SetField("SetDorDownOrUp", "add")
             top.loadFamily()
         Next
+    End Sub
+
+    ''' <summary>Logs in to the Cohen family as the start family and turns the view (2 Seq, 3 Map).</summary>
+    Private Sub LogInToView(ByVal view As Integer)
+        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
+        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
+        top.cmbView.SelectedIndex = view
     End Sub
 
     Private Sub SetField(ByVal name As String, ByVal value As Object)
@@ -108,9 +113,7 @@ Public Class MapTests
     <Test>
     Public Sub CardAddedWithTheChildButtonAfterAZoomStaysInPlaceOnUndo()
         top = MainWindowTests.OpenMain()
-        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
-        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
-        top.cmbView.SelectedIndex = 3
+        LogInToView(3)
         Invoke(top, "BtnValueMinus_Click", top, EventArgs.Empty)
         CType(top.Controls.Find("Btn1,1", True)(0), Button).PerformClick()
         Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
@@ -132,9 +135,7 @@ Public Class MapTests
     <Test>
     Public Sub SeqViewShowsTheFamilyAndPrintScreenSavesThePicture()
         top = MainWindowTests.OpenMain()
-        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
-        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
-        top.cmbView.SelectedIndex = 2
+        LogInToView(2)
         Assert.AreEqual("Seq", SetSize)
         Assert.AreEqual("David", top.Controls.Find("Btn21," & Field(top, "tlpFamUp"), True)(0).Text)
         Dim folder As String = Path.Combine(AppPath, "FBPrintScreen")
@@ -172,9 +173,7 @@ Public Class MapTests
         MainWindowTests.AddFamily(3, "Cohen", "Avraham", "Rivka", #1/1/1945#, 1, 0)
         MainWindowTests.Place(3, 5, 21, 3) : MainWindowTests.Place(3, 6, 22, 3) : MainWindowTests.Place(3, 1, 1, 1)
         Exec("UPDATE tbl_child_fam SET loadcfamid = 3 WHERE famid = 1 AND cnumber = 21")
-        StartFamId = 1 : StartFamName = "Cohen" : SetSize = "Full"
-        Invoke(top, "BtnPassword_Click_4", top, EventArgs.Empty)
-        top.cmbView.SelectedIndex = 2
+        LogInToView(2)
         CType(top.Controls.Find("Btn21,100", True)(0), Button).PerformClick()
         CType(top.Controls.Find("Btn1,100", True)(0), Button).PerformClick()
         Dim shown = Function() Enumerable.Range(99, 3).Select(Function(k) top.Controls.Find("Btn21," & k, True)(0).Text & " " &
