@@ -406,6 +406,7 @@ Partial Public Class frmEditPic
             ' Cancel leaves before DragPicCount is touched and before the loader dialog is shown.
             If result = Windows.Forms.DialogResult.Cancel Then
                 BtnAddPic.Enabled = True
+                FormFocusAddPics = "None"
                 Exit Sub
             Else
                 AddPicStatus = "Load"
@@ -470,9 +471,11 @@ Partial Public Class frmEditPic
         BtnAddPic.Enabled = True
         LoadPicByWho()
         LblMessage.Text = msgStr
-        ' Reset so the next add fills the slots again from 1 and no slot keeps this add's count.
+        ' Reset so the next add fills the slots again from 1 and no slot keeps this add's count,
+        ' and the loader's next run (a gallery copy) does not take the add's mode again.
         DragPicCount = 0
         ReDim DragPicUserCount(24)
+        FormFocusAddPics = "None"
     End Sub
 
 End Class

@@ -755,11 +755,12 @@ Partial Public Class frmTop
         ' Image loading does not map "\" to the system's separator as the file calls do under Mono.
         findIfPicExistStr = findIfPicExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
 
-        ' Uses whatever path findIfPicExist leaves in findIfPicExistStr.
-        PicPicFam.ImageLocation = findIfPicExistStr
+        ' Uses whatever path findIfPicExist leaves in findIfPicExistStr. Mono's PictureBox cannot
+        ' start a second load of the same file while the first runs (the slideshow tick asks twice).
+        If PicPicFam.ImageLocation <> findIfPicExistStr Then PicPicFam.ImageLocation = findIfPicExistStr
 
         ' The large view follows the selection only while it is open.
-        If PicBig.Visible = True Then PicBig.ImageLocation = findIfPicExistStr
+        If PicBig.Visible = True And PicBig.ImageLocation <> findIfPicExistStr Then PicBig.ImageLocation = findIfPicExistStr
 
 
         PicPicFam.SizeMode = PictureBoxSizeMode.StretchImage

@@ -87,7 +87,8 @@ Partial Public Class frmTop
         ' to sit between building the path and assigning ImageLocation.
         findIfPicExistStr = FBPicFolderLocation & "\" & p_strfamilyPicName(iPic)
         findIfPicExist()
-        PicBig.ImageLocation = findIfPicExistStr
+        findIfPicExistStr = findIfPicExistStr.Replace("\", IO.Path.DirectorySeparatorChar)
+        If PicBig.ImageLocation <> findIfPicExistStr Then PicBig.ImageLocation = findIfPicExistStr
         ' This stops the history scroll while the enlarged picture is shown.
         Timer1.Enabled = False
 

@@ -393,6 +393,12 @@ Public Class PictureTests
         Assert.AreEqual(1, PicCountDragPic)
         l.Dispose()
     End Sub
+    ''' <summary>Lets the window run until the box has loaded its picture (Mono loads it apart), as a user waits to see it.</summary>
+    Private Sub Loaded(ByVal box As PictureBox)
+        Do While TestDb.Field(box, "image_download") IsNot Nothing
+            Application.DoEvents()
+        Loop
+    End Sub
     ''' <summary>The main window logged in to family 1 (child Moshe, user 3, in slot 1).</summary>
     Private Function Card(Optional ByVal davidsPic As String = Nothing) As frmTop
         Dim top As frmTop = MainWindowTests.OpenMain()
@@ -558,6 +564,7 @@ Public Class PictureTests
         AddPic("m1.jpg", 3, 0, 0) : AddPic("m2.jpg", 3, 0, 0)
         Dim shown As New List(Of String)
         For k As Integer = 1 To 3
+            Loaded(TestDb.Field(top, "arrPic")(1))
             TestDb.Invoke(top, "BtnChangePic_Click", top, EventArgs.Empty)
             shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
         Next
@@ -584,12 +591,12 @@ Public Class PictureTests
         Jpeg("f1.jpg", Nothing, 8, 6) : Jpeg("f2.jpg", Nothing, 6, 8)
         AddPic("f1.jpg", 0, 1, 0) : AddPic("f2.jpg", 0, 1, 0)
         loadFamilyPictures()
-        top.PicPicFam.WaitOnLoad = True
         TestDb.Invoke(top, "BtnPicFam_Click", top, EventArgs.Empty)
         Assert.AreEqual(2, top.LstPicFam.Items.Count)
         Dim shown As New List(Of String)
         For k As Integer = 1 To 3
             TestDb.Invoke(top, "tmrFamilyPic_Tick", top, EventArgs.Empty)
+            Loaded(top.PicPicFam)
             shown.Add(top.LstPicFam.Text & ":" & top.PicPicFam.Image.Width)
         Next
         Assert.AreEqual({"1:8", "2:6", "1:8"}, shown.ToArray())
