@@ -331,6 +331,39 @@ pofff:
 
     Private Sub BtnExportAllPP20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnExportAllPP20.Click
 
+        Application.DoEvents()
+
+        Dim i As Integer
+        Dim oPPApp As Object = CreateObject("PowerPoint.Application")
+        oPPApp.Visible = True
+        Dim oPPPres As Object = oPPApp.Presentations.Add(True)
+        Dim oPPSlide As Object
+        Dim top As Integer
+        Dim Width As Integer
+        Dim left As Integer
+
+        ' Twenty pictures a slide, as in the gallery: 4 rows of 5 cells, each cell 144 by 135 on the
+        ' 720 by 540 slide. Each picture is a fifth of its size in BtnExportAllPP_Click (140 or 84
+        ' wide, 104 high), centred in its cell.
+        For i = 1 To Fam20MaxPic
+
+            If (i - 1) Mod 20 = 0 Then oPPSlide = oPPPres.Slides.Add(oPPPres.Slides.Count + 1, 12)
+
+            If picsize(i) = "L" Then
+                Width = 140
+                left = 2
+            Else
+                Width = 84
+                left = 30
+            End If
+
+            left = left + ((i - 1) Mod 5) * 144
+            top = (((i - 1) Mod 20) \ 5) * 135 + 15
+
+            oPPSlide.Shapes.AddPicture(FBPicFolderLocation & "\" & User20PicName(i), False, True, left, top, Width, 104)
+
+        Next
+
     End Sub
 
     Private Sub LblWait_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LblWait.Click

@@ -225,6 +225,36 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub FamilyGalleryGoesTwentyPicturesToASlide()
+        ShowUserPicInFam = "False" : m_StrFamId = 3 : FormFocus20PicsShow = "ShowFamilyPic"
+        For k As Integer = 1 To 22
+            Exec("INSERT INTO tbl_pic (picname, picsize, famid, defPic, picdate, str1, var1, var2, var3) VALUES (?, ?, 3, 0, '1111-11-11 00:00:00', '0', 0, 0, 0)", "f" & k & ".jpg", If(k Mod 2 = 0, "L", "H"))
+            Using picture As New Bitmap(4, 4)
+                picture.Save(Path.Combine(FBFileLocation, "FBPictures", "f" & k & ".jpg"), Imaging.ImageFormat.Jpeg)
+            End Using
+            If k <> 3 AndAlso k <> 22 Then Continue For
+            Dim gallery As New frm20Pics
+            gallery.Show()
+            TestDb.Invoke(gallery, "BtnExportAllPP20_Click", gallery, EventArgs.Empty)
+            gallery.Dispose()
+            Dim perSlide As New List(Of Integer), names As New List(Of String)
+            For Each slide As String In LastSlides().Split({"Slide "}, StringSplitOptions.None).Skip(1)
+                Dim places As New HashSet(Of String)
+                For Each m As Text.RegularExpressions.Match In Text.RegularExpressions.Regex.Matches(slide, "Picture (\S+) left (\S+) top (\S+) width (\S+) height (\S+)")
+                    names.Add(m.Groups(1).Value)
+                    places.Add(m.Groups(2).Value & " " & m.Groups(3).Value)
+                    Dim n() As Double = Enumerable.Range(2, 4).Select(Function(g) Double.Parse(m.Groups(g).Value, Globalization.CultureInfo.InvariantCulture)).ToArray()
+                    Assert.That(n(0) >= 0 AndAlso n(1) >= 0 AndAlso n(2) > 0 AndAlso n(3) > 0 AndAlso n(0) + n(2) <= 720 AndAlso n(1) + n(3) <= 540, m.Value)
+                Next
+                Assert.AreEqual(places.Count, Text.RegularExpressions.Regex.Matches(slide, "Picture ").Count, "pictures on one place")
+                perSlide.Add(places.Count)
+            Next
+            Assert.AreEqual(If(k = 3, {3}, {20, 2}), perSlide.ToArray())
+            Assert.AreEqual(Enumerable.Range(1, k).Select(Function(j) "f" & j & ".jpg").ToArray(), names.ToArray())
+        Next
+    End Sub
+
+    <Test>
     Public Sub StartUpFindsPowerPoint()
         PPsAppExist = False
         TestDb.Invoke(New frmFirst, "CheckPP")
