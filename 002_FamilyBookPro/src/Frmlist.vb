@@ -2068,6 +2068,7 @@ NextT:
                 .Sort(.Columns("UserId"), SortDirection)
                 .Columns("UserId").HeaderCell.SortGlyphDirection = SortDirection
             End With
+            shortUsersDtg()
         End If
 
         If FormFocusFrmListSet = "ShowFamilyList" Then
@@ -2075,6 +2076,7 @@ NextT:
                 .Sort(.Columns("FamId"), SortDirection)
                 .Columns("FamId").HeaderCell.SortGlyphDirection = SortDirection
             End With
+            shortFamilyDtg()
         End If
 
     End Sub

@@ -398,10 +398,17 @@ Partial Public Class frmTop
         ' This fixed date marks a family with no wedding date, and it blanks the label.
         If m_StrWedDate = CDate("11/11/1111") Then
             lblParentDate.Text = ""
+            Exit Sub
         Else
             CheckDsize = m_StrDSize
             CheckDfs = m_StrWedDate
             CheckUdates()
+            If m_StrDSize = "0" Then checkIndexDateEng = ""
+            ' For a 10-character string such as 15/03/1980, Mid(7, 4) gives 1980 and Mid(4, 7)
+            ' gives 03/1980.
+            If m_StrDSize = "1" Or m_StrDSize = "4" Then checkIndexDateEng = Mid(CheckDStr, 7, 4)
+            If m_StrDSize = "2" Or m_StrDSize = "6" Then checkIndexDateEng = Mid(CheckDStr, 4, 7)
+            If m_StrDSize = "9" Or m_StrDSize = "8" Then checkIndexDateEng = CheckDStr
         End If
         ' An unassigned String local is Nothing, which VB treats as equal to "" in comparisons and
         ' concatenation. Whichever of these two the branch below does not set therefore acts as
@@ -409,12 +416,6 @@ Partial Public Class frmTop
         Dim checkIndexDateEng1 As String
         Dim checkIndexDateEng2 As String
         If DateFormatIndex = 0 Or DateFormatIndex = 1 Or DateFormatIndex = 2 Then
-            If m_StrDSize = "0" Then checkIndexDateEng = ""
-            ' For a 10-character string such as 15/03/1980, Mid(7, 4) gives 1980 and Mid(4, 7)
-            ' gives 03/1980.
-            If m_StrDSize = "1" Or m_StrDSize = "4" Then checkIndexDateEng = Mid(CheckDStr, 7, 4)
-            If m_StrDSize = "2" Or m_StrDSize = "6" Then checkIndexDateEng = Mid(CheckDStr, 4, 7)
-            If m_StrDSize = "9" Or m_StrDSize = "8" Then checkIndexDateEng = CheckDStr
             DateFormatIndexSetAny()
             checkIndexDateEng1 = m_StrUsersDateFormat
         End If

@@ -254,4 +254,17 @@ Public Class FrmlistTests
         Assert.AreEqual(3, lines.Length)
         f.Close()
     End Sub
+
+    <Test>
+    Public Sub ResetThenExcelExportsTheDatesAndGendersOfEachList()
+        Dim book As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Book1.txt")
+        For Each mode As String In {"ShowFamilyList", "ShowUsersList"}
+            File.Delete(book)
+            Dim f As Frmlist = Open(mode)
+            TestDb.Invoke(f, "BtnReset_Click_1", f, EventArgs.Empty)
+            TestDb.Invoke(f, "BtnExcel_Click_1", f, EventArgs.Empty)
+            StringAssert.Contains(If(mode = "ShowFamilyList", "Katz" & vbTab & "15/03/1980", "M" & vbTab & vbTab & vbTab & "01/05/1990"), File.ReadAllText(book))
+            f.Close()
+        Next
+    End Sub
 End Class

@@ -234,6 +234,21 @@ Public Class MainWindowTests
         Assert.AreEqual("Merried In: 2000", Field(top, "lblParentDate").Text)
     End Sub
 
+    ''' <summary>From David and Sarah (1973) to Moshe and Rachel (2000) in a Hebrew format, then back to David and Sarah, left with no wedding date.</summary>
+    <Test>
+    Public Sub WeddingLinesShowTheShownFamilysDateOrNothing()
+        ShowHebDates = "True" : top = OpenMain()
+        Exec("UPDATE tbl_fam SET var4 = '8'") : Login()
+        top.CmbDatesShow.SelectedIndex = 1
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        top.CmbDatesShow.SelectedIndex = 3
+        Assert.AreEqual("15/08/2000", Field(top, "LblDateHeb").Text)
+        Exec("UPDATE tbl_fam SET WedDate = ?, var4 = '1' WHERE famid = 1", #11/11/1111#)
+        Invoke(top, "BtnFamMoveMinus_Click_1", top.BtnFamMoveMinus, EventArgs.Empty)
+        top.CmbDatesShow.SelectedIndex = 1
+        Assert.AreEqual("", Field(top, "lblParentDate").Text)
+    End Sub
+
     <Test>
     Public Sub MusicMuteButtonPlaysAgainAndVolumeFollowsTheBar()
         top = OpenMain("song.mp3") : Login()
