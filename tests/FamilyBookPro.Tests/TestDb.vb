@@ -26,7 +26,9 @@ Friend Module TestDb
         FormFocusLoader = "None" : FormFocusAddPics = "" : FormFocus20PicsShow = ""
         AppPath = TestContext.CurrentContext.TestDirectory
         FBFileLocation = target
-        Invoke(New frmFirst, "setAllPath")
+        Using first As New frmFirst
+            Invoke(first, "setAllPath")
+        End Using
         DbSource = "Data Source=" & FBFileLocation & "\FamilyBookDataBase.mdb; Jet OLEDB:Database Password=x;"
         con.ConnectionString = DbProvider & DbSource
         Return target
@@ -89,7 +91,9 @@ End Module
 ''' <summary>
 ''' Before each fixture the program's windows are closed, its default form instances (My.Forms)
 ''' dropped and its modules' globals set back as a new start of the program has them, so each
-''' fixture meets the program as a new start makes it.
+''' fixture meets the program as a new start makes it. After each test, what it left behind
+''' (forms it made and dropped, their fonts) is finalized while no window draws: left to Mono's
+''' finalizer thread, a font freed in libgdiplus while the next test draws can crash the process.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly)>
 Public Class FreshFormsAttribute
@@ -121,8 +125,11 @@ Public Class FreshFormsAttribute
             Next
             If t.TypeInitializer IsNot Nothing Then t.TypeInitializer.Invoke(Nothing, Nothing)
         Next
+        AfterTest(test) ' what closing the windows left behind, too
     End Sub
 
     Public Sub AfterTest(ByVal test As NUnit.Framework.Interfaces.ITest) Implements ITestAction.AfterTest
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
     End Sub
 End Class
