@@ -91,9 +91,10 @@ End Module
 ''' <summary>
 ''' Before each fixture the program's windows are closed, its default form instances (My.Forms)
 ''' dropped and its modules' globals set back as a new start of the program has them, so each
-''' fixture meets the program as a new start makes it. After each test, what it left behind
-''' (forms it made and dropped, their fonts) is finalized while no window draws: left to Mono's
-''' finalizer thread, a font freed in libgdiplus while the next test draws can crash the process.
+''' fixture meets the program as a new start makes it; the run's end does the same, so that the
+''' unloading of the tests' domain finalizes little. After each test, what it left behind (forms
+''' it made and dropped, their fonts) is finalized while no window draws: left to Mono's finalizer
+''' thread, a font freed in libgdiplus while the next test draws can crash the process.
 ''' </summary>
 <AttributeUsage(AttributeTargets.Assembly)>
 Public Class FreshFormsAttribute
@@ -104,13 +105,18 @@ Public Class FreshFormsAttribute
 
     Public ReadOnly Property Targets As ActionTargets Implements ITestAction.Targets
         Get
-            Return ActionTargets.Test
+            Return ActionTargets.Test Or ActionTargets.Suite
         End Get
     End Property
 
     Public Sub BeforeTest(ByVal test As NUnit.Framework.Interfaces.ITest) Implements ITestAction.BeforeTest
-        If test.TypeInfo.Type Is lastFixture Then Exit Sub
+        If test.IsSuite OrElse test.TypeInfo.Type Is lastFixture Then Exit Sub
         lastFixture = test.TypeInfo.Type
+        Fresh()
+        AfterTest(test) ' what closing the windows left behind, too
+    End Sub
+
+    Private Sub Fresh()
         For Each f As Form In New List(Of Form)(Application.OpenForms.Cast(Of Form))
             f.Dispose()
         Next
@@ -125,10 +131,10 @@ Public Class FreshFormsAttribute
             Next
             If t.TypeInitializer IsNot Nothing Then t.TypeInitializer.Invoke(Nothing, Nothing)
         Next
-        AfterTest(test) ' what closing the windows left behind, too
     End Sub
 
     Public Sub AfterTest(ByVal test As NUnit.Framework.Interfaces.ITest) Implements ITestAction.AfterTest
+        If test.IsSuite Then Fresh() ' the run's end
         GC.Collect()
         GC.WaitForPendingFinalizers()
     End Sub
