@@ -141,6 +141,7 @@ Public Class frmPicSubject
         txtSubject.Text = ""
         BtnSave.Visible = False
         TlpTxt.Visible = False
+        BtnAdd.Visible = True
 
     End Sub
 

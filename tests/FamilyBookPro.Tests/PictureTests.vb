@@ -298,6 +298,24 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 5: after a save the subject window offers Add again for the next subject.
+    <Test>
+    Public Sub SubjectWindowAddsOneSubjectAfterAnother()
+        Dim s As New frmPicSubject
+        Try
+            s.Show()
+            For Each subject As String In {"Zoo", "Sea"}
+                TestDb.Invoke(s, "BtnAdd_Click", s, EventArgs.Empty)
+                s.txtSubject.Text = subject
+                TestDb.Invoke(s, "BtnSave_Click", s, EventArgs.Empty)
+                Assert.IsTrue(s.BtnAdd.Visible, subject)
+            Next
+            Assert.AreEqual("Trips,Zoo,Sea", TestDb.Scalar("SELECT group_concat(var1) FROM tbl_sys WHERE sysName = 'PicCategory'"))
+        Finally
+            s.Dispose()
+        End Try
+    End Sub
+
     ' Job 7: the gallery's Copy All (shrunk) copies each of the person's pictures into a new
     ' folder in FBPrintScreen.
     <Test>
