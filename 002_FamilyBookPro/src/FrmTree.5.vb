@@ -27,9 +27,9 @@ Partial Public Class frmTree
                         If ds.Tables("family").Rows(TD).Item(11) = 0 Then cahcePsFamName(TD) = ds.Tables("family").Rows(TD).Item(2) & " and " & ds.Tables("family").Rows(TD).Item(3) & " " & ds.Tables("family").Rows(TD).Item(1)
                         If ds.Tables("family").Rows(TD).Item(11) = 1 Then cahcePsFamName(TD) = ds.Tables("family").Rows(TD).Item(2) & " and " & ds.Tables("family").Rows(TD).Item(3) & " " & ds.Tables("family").Rows(TD).Item(1) & " - " & ds.Tables("family").Rows(TD).Item(4)
                     End If
-                    ' A match jumps past the Close, so the connection stays open. The State check
+                    ' A match goes on to the next row, so every matching slot is refreshed. The State check
                     ' at the top avoids opening it twice.
-                    GoTo NxtFam
+                    Continue For
                 End If
             Next
             If con.State = ConnectionState.Open Then con.Close()
@@ -52,7 +52,7 @@ NxtFam:
                     Else
                         cahcePsUserName(TD, 0) = ds.Tables("user").Rows(TD).Item(1) & " " & ds.Tables("user").Rows(TD).Item(4)
                     End If
-                    GoTo NxtUser
+                    Continue For
                 End If
             Next
             If con.State = ConnectionState.Open Then con.Close()
@@ -301,8 +301,9 @@ Redo:
         If PPCcount * dCtimesLaps > Ctimes Then SetPPfamPic = PicW : SetPPfamPicH = PicH : PPCcount = SetPPC : q = dCtimesLaps Else GoTo RetT1
         dCtimesLaps = Math.Ceiling(Ctimes / (e + 1))
         GoTo Redo
-' From here e and dCtimesLaps hold the rejected attempt's values, not the kept size's.
+' From here dCtimesLaps holds the rejected attempt's value; e is set back to the kept size's row count.
 RetT1:
+        If SetPPfamPic = 0 Then SetPPfamPicH = 180 : SetPPfamPic = SetPPfamPicH / 1.4 Else e -= 1
         PicW = SetPPfamPic
         PicH = SetPPfamPicH
         Dim FC As Integer = 1

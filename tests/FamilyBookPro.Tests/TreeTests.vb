@@ -164,6 +164,14 @@ Public Class TreeTests
         StringAssert.Contains("Picture Rachel.jpg left 370 top 285", slides)
         StringAssert.Contains("Picture Yosef.jpg", slides)
     End Sub
+
+    <Test>
+    Public Sub AFamilyTreeWithOneGrandchildDrawsHisPictureAtAVisibleSize()
+        pp_StrFamId = 2 : pp_StrFullFamilyName = "Yitzhak and Rivka Cohen"
+        Dim tree As frmTree = OpenTree("ShowFamilyTree")
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        StringAssert.IsMatch("Picture Yosef.jpg left \S+ top \S+ width [1-9]\d* height [1-9]", LastSlides())
+    End Sub
     ''' <summary>frmTop's "print the family" button on the family it shows.</summary>
     Private Shared Sub ExportShownFamily(ByVal famId As Integer)
         Dim top As frmTop = Global.FamilyBookPro.My.MyProject.Forms.frmTop
