@@ -19,7 +19,7 @@ Partial Public Class FrmUserInf
             ' 10.
             tmrMessageStop()
         End If
-        lblMessage.Font = New Font("Tahoma", 9, FontStyle.Bold)
+        If Not (lblMessage.Font.Name = "Tahoma" AndAlso lblMessage.Font.Size = 9 AndAlso lblMessage.Font.Style = FontStyle.Bold) Then lblMessage.Font = New Font("Tahoma", 9, FontStyle.Bold)
         If snia = 1 Then
             lblMessage.ForeColor = Color.Red
         End If
