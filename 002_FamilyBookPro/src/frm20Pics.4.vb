@@ -136,8 +136,7 @@ Partial Public Class frm20Pics
                         ' 160-high cell gives a 100-wide box.
                         .Location = New Point((Columns - Rows * 5 / 8) / 2, 0)
                         .Dock = DockStyle.None
-                        .Anchor = AnchorStyles.Top
-                        .Anchor = AnchorStyles.Bottom
+                        .Anchor = AnchorStyles.Top Or AnchorStyles.Bottom
                     End If
                     .SizeMode = PictureBoxSizeMode.StretchImage
                     findIfPicExistStr = FBPicFolderLocation & "\" & User20PicName(h)
@@ -166,7 +165,8 @@ Partial Public Class frm20Pics
     ''' back.
     ''' </summary>
     Private Sub newPictureBox_MouseDoubleClick(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Me.MouseDoubleClick
-        Dim pic As PictureBox = CType(sender, PictureBox)
+        Dim pic As PictureBox = TryCast(sender, PictureBox)
+        If pic Is Nothing Then Exit Sub
         Dim newTop, NewLeft As Integer
         newTop = Tbl20.Height
         NewLeft = Tbl20.Width
@@ -495,7 +495,7 @@ Partial Public Class frm20Pics
         End If
         ' With 45 pictures on 3 pages, stepping from page 3 picture 5 gives 40 + 6 = 46, which is
         ' past the end, so it wraps.
-        If pic20SetCount = pic20SetMaxCount _
+        If pic20SetCount >= pic20SetMaxCount _
         And Fam20MaxPic < ((pic20SetCount - 1) * 20 + PicNum) Then
             pic20SetCount = 1
             PicNum = 1
@@ -567,6 +567,9 @@ Partial Public Class frm20Pics
             If pic20SetCount = 1 And PicNum < 1 Then
                 pic20SetCount = pic20SetMaxCount
                 PicNum = Fam20MaxPic - (pic20SetMaxCount - 1) * 20
+            ElseIf PicNum < 1 Then
+                pic20SetCount = pic20SetCount - 1
+                PicNum = 20
             End If
             ShowPic()
             ShowBigPic()
@@ -578,8 +581,8 @@ Partial Public Class frm20Pics
 
             If pic20SetCount <= 1 Then
                 BtnBack.Enabled = False
-                BtnForward.Enabled = True
             End If
+            BtnForward.Enabled = True
             CountPicNum()
             ShowPicLblCount()
             ReleaseLock()
@@ -595,7 +598,9 @@ Partial Public Class frm20Pics
         findIfIconExistStr = FBIconPath & "\FB_Lock.png"
         findIfIconExist()
         If findIfIconExistBoolean Then
+            Dim oldIcon As Image = BtnRelease.BackgroundImage
             BtnRelease.BackgroundImage = Image.FromFile(findIfIconExistStr)
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             BtnRelease.BackgroundImageLayout = ImageLayout.Center
         End If
     End Sub
@@ -609,7 +614,9 @@ Partial Public Class frm20Pics
         findIfIconExistStr = FBIconPath & "\FB_Unlock.png"
         findIfIconExist()
         If findIfIconExistBoolean Then
+            Dim oldIcon As Image = BtnRelease.BackgroundImage
             BtnRelease.BackgroundImage = Image.FromFile(findIfIconExistStr)
+            If oldIcon IsNot Nothing Then oldIcon.Dispose()
             BtnRelease.BackgroundImageLayout = ImageLayout.Center
         End If
     End Sub

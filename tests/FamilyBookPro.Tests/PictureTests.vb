@@ -93,6 +93,37 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 1: the enlarged view of 40 pictures steps back over each page's start and from the 1st
+    ' to the 40th, and forward from the 40th to the 1st; a double-click on the window's own
+    ' background leaves the grid as it is.
+    <Test>
+    Public Sub EnlargedViewWrapsBothWaysAndIgnoresABackgroundDoubleClick()
+        Jpeg("a.jpg")
+        For k As Integer = 1 To 40
+            AddPic("a.jpg", 5, 0, 0)
+        Next
+        FamUserIdEdit = 5
+        FormFocus20PicsShow = "ShowUserPic"
+        Dim f As New frm20Pics
+        Try
+            f.Show()
+            Dim click As New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)
+            TestDb.Invoke(f, "OnMouseDoubleClick", click)
+            Assert.IsFalse(f.PnlBigPic.Visible)
+            TestDb.Invoke(f, "newPictureBox_MouseDoubleClick", TestDb.Field(f, "arr20Pic")(1), click)
+            For k As Integer = 1 To 42
+                TestDb.Invoke(f, "BtnBack_Click", f, EventArgs.Empty)
+            Next
+            Assert.AreEqual(39, TestDb.Field(f, "iPicNum"))
+            For k As Integer = 1 To 42
+                TestDb.Invoke(f, "BtnPrevious_Click", f, EventArgs.Empty)
+            Next
+            Assert.AreEqual(1, TestDb.Field(f, "iPicNum"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Twenty family pictures fill one page: Forward stays off.
     <Test>
     Public Sub FamilyGalleryOfOnePageHasNoForward()
