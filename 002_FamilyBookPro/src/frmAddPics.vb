@@ -105,6 +105,8 @@ Public Class frmAddPics
     Private Sub findSubjectTextToNum()
         Dim i As Integer
 
+        SubNumCheck = -1
+
         For i = 0 To varaiables.maxSubject - 1
             If varaiables.subjectText(i) = SubTextCheck Then
                 SubNumCheck = varaiables.subjectNum(i)

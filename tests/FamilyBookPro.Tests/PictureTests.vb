@@ -347,6 +347,22 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 4: a subject box whose text is no listed subject saves no subject, not the subject of
+    ' the box before it.
+    <Test>
+    Public Sub AddPicsSavesNoSubjectForAnUnlistedText()
+        Dim add As frmAddPics = FamilyBookPro.My.MyProject.Forms.frmAddPics
+        Try
+            add.Show()
+            add.CmbCategory1.Text = "Trips"
+            add.CmbCategory2.Text = "Unlisted"
+            TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
+            Assert.AreEqual({subj, -1}, {p_StrPicCategory1, p_StrPicCategory2})
+        Finally
+            add.Dispose()
+        End Try
+    End Sub
+
     ' Job 7: the gallery's Copy All (shrunk) copies each of the person's pictures into a new
     ' folder in FBPrintScreen.
     <Test>
