@@ -265,7 +265,7 @@ Partial Public Class frmEditPic
         findIfIconExist()
         ' The icon is loaded only when the file is found. The back color is set either way, so the
         ' lock state stays visible without the image.
-        If findIfIconExistBoolean = True Then BtnLockTitle.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockTitle, findIfIconExistStr)
         BtnLockTitle.BackColor = Color.Red
 
     End Sub
@@ -276,7 +276,7 @@ Partial Public Class frmEditPic
         p_LockTitle = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockTitle.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockTitle, findIfIconExistStr)
         BtnLockTitle.BackColor = Color.Yellow
 
     End Sub
@@ -296,7 +296,7 @@ Partial Public Class frmEditPic
         p_LockDescribe = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockDescribe.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDescribe, findIfIconExistStr)
         BtnLockDescribe.BackColor = Color.Red
 
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class frmEditPic
         p_LockDescribe = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockDescribe.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDescribe, findIfIconExistStr)
         BtnLockDescribe.BackColor = Color.Yellow
 
     End Sub
@@ -327,7 +327,7 @@ Partial Public Class frmEditPic
         p_LockDate = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockDate.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDate, findIfIconExistStr)
         BtnLockDate.BackColor = Color.Red
 
     End Sub
@@ -338,7 +338,7 @@ Partial Public Class frmEditPic
         p_LockDate = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockDate.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDate, findIfIconExistStr)
         BtnLockDate.BackColor = Color.Yellow
 
     End Sub
@@ -357,7 +357,7 @@ Partial Public Class frmEditPic
         p_LockPeriod = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockPeriod.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockPeriod, findIfIconExistStr)
         BtnLockPeriod.BackColor = Color.Red
 
     End Sub
@@ -368,7 +368,7 @@ Partial Public Class frmEditPic
         p_LockPeriod = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockPeriod.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockPeriod, findIfIconExistStr)
         BtnLockPeriod.BackColor = Color.Yellow
 
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class frmEditPic
         p_LockAge = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockAge.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockAge, findIfIconExistStr)
         BtnLockAge.BackColor = Color.Red
 
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class frmEditPic
         p_LockAge = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockAge.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockAge, findIfIconExistStr)
         BtnLockAge.BackColor = Color.Yellow
 
     End Sub
@@ -418,7 +418,7 @@ Partial Public Class frmEditPic
         p_LockSubject1 = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockSubject1.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject1, findIfIconExistStr)
         BtnLockSubject1.BackColor = Color.Red
 
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class frmEditPic
         p_LockSubject1 = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockSubject1.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject1, findIfIconExistStr)
         BtnLockSubject1.BackColor = Color.Yellow
 
     End Sub
@@ -448,7 +448,7 @@ Partial Public Class frmEditPic
         p_LockSubject2 = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockSubject2.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject2, findIfIconExistStr)
         BtnLockSubject2.BackColor = Color.Red
 
     End Sub
@@ -459,7 +459,7 @@ Partial Public Class frmEditPic
         p_LockSubject2 = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockSubject2.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject2, findIfIconExistStr)
         BtnLockSubject2.BackColor = Color.Yellow
 
     End Sub
@@ -479,7 +479,7 @@ Partial Public Class frmEditPic
         p_LockSubject3 = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockSubject3.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject3, findIfIconExistStr)
         BtnLockSubject3.BackColor = Color.Red
 
     End Sub
@@ -490,7 +490,7 @@ Partial Public Class frmEditPic
         p_LockSubject3 = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then BtnLockSubject3.BackgroundImage = Bitmap.FromFile(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject3, findIfIconExistStr)
         BtnLockSubject3.BackColor = Color.Yellow
 
     End Sub
@@ -683,9 +683,8 @@ Partial Public Class frmEditPic
         'p_LockTitle, p_LockDescribe, p_LockDate...
 
         Dim i As Integer
-        ' Slots 1 to 1000 hold ids and slot 0 is never used. A 1001st checked row raises
-        ' IndexOutOfRangeException before anything is saved.
-        Dim PicIdPosition(1000) As Integer
+        ' Slots 1 to the row count hold ids and slot 0 is never used.
+        Dim PicIdPosition(dtg.Rows.Count) As Integer
 
         Dim PicIdLast As Integer
         Dim PicIdHowMany As Integer
@@ -732,9 +731,10 @@ Partial Public Class frmEditPic
         ChangeColumnText()
         ' Unlocking before AllPicHideSet means the next selection starts with no fields locked.
         UnLockAll()
+        Dim singlePicSaved As Boolean = (MultiSelect = 1)
         AllPicHideSet()
 
-        If MultiSelect = 1 Then
+        If singlePicSaved Then
             If aLang = "Heb" Then msgStr = "פרטי התמונה עודכנו"
             If aLang = "Eng" Then msgStr = "Picture Detailes Saved"
         Else
@@ -759,6 +759,12 @@ Partial Public Class frmEditPic
         subject2UnLocker()
         Subject3UnLocker()
 
+    End Sub
+
+    Private Sub SetLockIcon(ByVal btn As Control, ByVal iconPath As String)
+        Dim oldImage As Image = btn.BackgroundImage
+        btn.BackgroundImage = Bitmap.FromFile(iconPath)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub AllPicHideSet()

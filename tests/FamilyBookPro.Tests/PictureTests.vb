@@ -275,6 +275,34 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 3: Select All and Save give the title to each of over a thousand pictures and tell of
+    ' pictures saved; saving one checked picture tells of one picture.
+    <Test>
+    Public Sub EditorSavesAllOfALargeCollectionAndTellsHowManyWereSaved()
+        TestDb.Scalar("WITH RECURSIVE n(k) AS (SELECT 1 UNION ALL SELECT k + 1 FROM n WHERE k < 1001) " &
+                      "INSERT INTO tbl_pic (picname, picsize, famid, userid, ZogId, defPic, pictitle, picdescribe, picdate, picperiod, userage, str1, var1, var2, var3) " &
+                      "SELECT 'a.jpg', 'L', 0, 5, 0, 0, 't', 'd', '1990-12-25 00:00:00', 'youth', '7', '8', 0, 0, 0 FROM n")
+        loadFamilyPictures() ' the card's family load, which leaves the shared "pictures" table the grid shows
+        FamUserIdEdit = 5
+        EditPicForm = "User"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.ChkSelectAll.Checked = True
+            TestDb.Invoke(f, "TxtPicTitle_Click", f, EventArgs.Empty)
+            f.TxtPicTitle.Text = "Trip"
+            TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+            Assert.AreEqual(1001L, TestDb.Scalar("SELECT count(*) FROM tbl_pic WHERE pictitle = 'Trip'"))
+            Assert.AreEqual("Pictures Detailes Saved", f.LblMessage.Text)
+            f.dtg.Rows(0).Cells("chk").Value = True
+            TestDb.Invoke(f, "dtg_CellContentClick", f, New DataGridViewCellEventArgs(0, 0))
+            TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+            Assert.AreEqual("Picture Detailes Saved", f.LblMessage.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Saving a couple's picture in the editor reloads the grid with all the couple's pictures.
     <Test>
     Public Sub EditorSaveReloadsCoupleGrid()
