@@ -4,10 +4,11 @@ Partial Public Class frmEditPic
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Takes the first matching text. If nothing matches, SubNumCheck keeps its previous value.
+    ''' Takes the first matching text. If nothing matches, SubNumCheck is -1, as for an empty box.
     ''' </summary>
     Private Sub findSubjectTextToNum()
         Dim i As Integer
+        SubNumCheck = -1
         For i = 0 To maxSubject - 1
             If subjectText(i) = SubTextCheck Then
                 SubNumCheck = subjectNum(i)
@@ -193,6 +194,7 @@ Partial Public Class frmEditPic
     ''' </summary>
     Private Sub CountH()
         Dim i As Integer
+        HpicCount = 0
         For i = 0 To dtg.Rows.Count - 1
             If dtg.Rows(i).Cells(4).Value = "H" Then
                 HpicCount = HpicCount + 1
@@ -292,7 +294,7 @@ Partial Public Class frmEditPic
                 Chksum = Chksum - 1
             End If
         End If
-        ' Chksum counts the boxes checked by clicking. It maps to MultiSelect: 0 for none, 1 for a
+        ' Chksum counts the checked boxes. It maps to MultiSelect: 0 for none, 1 for a
         ' single picture, 100 for several.
         If Chksum = 0 Then
             MultiSelect = 0
@@ -661,6 +663,7 @@ Partial Public Class frmEditPic
             BtnDel.Visible = True
             ' Select All uses the same MultiSelect value as checking several boxes by hand.
             MultiSelect = 100
+            Chksum = dtg.Rows.Count
 
         Else
             Dim rnext As DataGridViewRow
@@ -673,6 +676,7 @@ Partial Public Class frmEditPic
             If aLang = "Eng" Then ChkSelectAll.Text = "Select All"
             AllPicHideSet()
             MultiSelect = 0
+            Chksum = 0
         End If
     End Sub
 

@@ -303,6 +303,31 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 3: after Select All, unticking a picture and ticking it again keeps Delete for the
+    ' pictures ticked.
+    <Test>
+    Public Sub EditorKeepsDeleteAfterSelectAllAndTicksByHand()
+        Jpeg("a.jpg")
+        For k As Integer = 1 To 3
+            AddPic("a.jpg", 5, 0, 0)
+        Next
+        loadFamilyPictures() ' the card's family load, which leaves the shared "pictures" table the grid shows
+        FamUserIdEdit = 5
+        EditPicForm = "User"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.ChkSelectAll.Checked = True
+            For Each ticked As Boolean In {False, True}
+                f.dtg.Rows(0).Cells("chk").Value = ticked
+                TestDb.Invoke(f, "dtg_CellContentClick", f, New DataGridViewCellEventArgs(0, 0))
+            Next
+            Assert.IsTrue(f.BtnDel.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Saving a couple's picture in the editor reloads the grid with all the couple's pictures.
     <Test>
     Public Sub EditorSaveReloadsCoupleGrid()
