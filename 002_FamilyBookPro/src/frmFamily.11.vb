@@ -208,7 +208,9 @@ Partial Public Class frmFamily
                 findIfIconExistStr = FBIconPath + "\FB_Cancel.png"
                 Call findIfIconExist()
                 If findIfIconExistBoolean = True Then
+                    Dim oldConflictPreviesImage As System.Drawing.Image = BtnConflictPrevies.BackgroundImage
                     BtnConflictPrevies.BackgroundImage = System.Drawing.Image.FromFile(findIfIconExistStr)
+                    If oldConflictPreviesImage IsNot Nothing Then oldConflictPreviesImage.Dispose()
 
                 End If
                 BtnConflictPrevies.Visible = True
@@ -245,7 +247,7 @@ NextIsOk:
         ' Steps back to the nearest earlier conflict whose USolvedStr entry is not "0". Entries 1
         ' to 21 are reset to "0" when the conflict panel opens.
         Unext = Unext - 1
-        If USolvedStr(Unext) = "0" Then
+        If Unext > 1 AndAlso USolvedStr(Unext) = "0" Then
             GoTo NextIsOk
         Else
             UnextCheck = True
@@ -258,7 +260,7 @@ NextIsOk:
         i = Unext
 NextVIsOk:
         i = i - 1
-        If USolvedStr(i) = "0" Then
+        If i > 1 AndAlso USolvedStr(i) = "0" Then
             GoTo NextVIsOk
         End If
         If i <= 1 Then
@@ -419,7 +421,7 @@ NextVIsOk:
             BtnShowChild.Enabled = False
         ElseIf FormFocusFamily = "LinkFamily" Then
             Exit Sub
-        ElseIf ListBox1.Text = 0 Then
+        ElseIf Val(ListBox1.Text) = 0 Then
             BtnShowChild.Enabled = False
         Else
 
