@@ -172,6 +172,8 @@ Partial Public Class frmFamily
         Else
             ' One-mother is offered again only when chkFather is not checked.
             If chkFather.Checked = False Then chkOneMother.Enabled = True
+            ' As ChkSecoundMerried and the load set it: only with a second marriage, not when locked.
+            If ChkSecoundMerried.Checked And m_StrImaGrosa <= 0 Then chkMother.Enabled = True
             txtMotherName.Enabled = True
             txtMotherDate.Enabled = True
             ' In SpecialOptions the name boxes stay as they are.

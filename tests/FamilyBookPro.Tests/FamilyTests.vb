@@ -277,6 +277,23 @@ Public Class FamilyTests
         Assert.AreEqual(1L, TestDb.Scalar("SELECT imaid FROM tbl_fam"))
     End Sub
 
+    ' Unticking the one-father box gives the mother's second-marriage box back, while a second
+    ' marriage is ticked.
+    <Test>
+    Public Sub UntickingOneFatherGivesTheMothersBoxBack()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        TestDb.Invoke(f, "BtnMoreSettings_Click_2", f, EventArgs.Empty)
+        Dim enabled As New List(Of Boolean)
+        For Each married As Boolean In {True, False}
+            f.ChkSecoundMerried.Checked = married
+            f.chkOneFather.Checked = True
+            f.chkOneFather.Checked = False
+            enabled.Add(f.chkMother.Enabled)
+        Next
+        Assert.AreEqual({True, False}, enabled.ToArray())
+        f.Close()
+    End Sub
+
     <Test>
     Public Sub SpecialSettingsKeepASingleParentFamilySingle()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
