@@ -429,7 +429,7 @@ Public Class frmFirst
         If System.IO.Directory.Exists(FBPicDefFolderLocation) = True Then
 
         Else
-            WhatMiss = "FBSound"
+            WhatMiss = "FBPicturesDef"
 
         End If
 
@@ -1214,6 +1214,8 @@ licenseDone:
         Application.DoEvents()
 
         PPsAppExist = True
+        On Error Resume Next
+        System.Runtime.InteropServices.Marshal.ReleaseComObject(PPApp)
         Exit Sub
 
 err_ppt:
@@ -1380,6 +1382,7 @@ err_handler:
 
                 DateGtoHFunction()
                 StrHebrewDateString = DateTextGandH
+                FullHeberewDateNumber = UpdatePass1
                 If u_StrDSizeS = "1" Then
                     HebrewDateToNumber1()
                 End If
@@ -1402,6 +1405,7 @@ err_handler:
 
                 DateGtoHFunction()
                 StrHebrewDateString = DateTextGandH
+                FullHeberewDateNumber = UpdatePass2
                 If u_StrDSizeS = "1" Then
                     HebrewDateToNumber1()
                 End If
@@ -1455,6 +1459,7 @@ err_handler:
 
                 DateGtoHFunction()
                 StrHebrewDateString = DateTextGandH
+                FullHeberewDateNumber = ds.Tables("family").Rows(iUser).Item(7).ToString
                 If u_StrDSizeS = "1" Then
                     HebrewDateToNumber1()
                 End If
@@ -1490,7 +1495,7 @@ err_handler:
         If System.IO.File.Exists(theFilepath) = False Then
 
             On Error GoTo err_file
-            System.IO.File.Create(theFilepath)
+            System.IO.File.Create(theFilepath).Dispose()
             DBWrite = True
 
             Exit Sub

@@ -160,4 +160,17 @@ Public Class HebrewDateTests
         Assert.AreEqual(Expected(#4/23/2024#), TestDb.Scalar("SELECT abaid FROM tbl_fam"))
         Assert.AreEqual(Expected(#4/23/2024#), TestDb.Scalar("SELECT str4 FROM tbl_fam"))
     End Sub
+
+    <Test>
+    Public Sub OneTimeRepairsKeepTheNumberOfARowWithAnOldCode()
+        TestDb.FreshDatabase()
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userDate, userEdate, str4, var3) VALUES " &
+                      "('Dan', '2023-10-16 00:00:00', '1111-11-11 00:00:00', '0', '9999'), ('Ron', '1960-05-02 00:00:00', '1111-11-11 00:00:00', '072000205000000000', '0000')")
+        TestDb.Scalar("INSERT INTO tbl_fam (FamilyName, WedDate, abaid, var4) VALUES ('Levi', '2024-04-23 00:00:00', '0', '9'), ('Cohen', '1960-05-02 00:00:00', '072000205', '0')")
+        Dim first As New frmFirst
+        TestDb.Invoke(first, "FixUserHebDates")
+        TestDb.Invoke(first, "FixFamilyHebDates")
+        Assert.AreEqual("072000205000000000", TestDb.Scalar("SELECT str4 FROM tbl_user WHERE UserBName = 'Ron'"))
+        Assert.AreEqual("072000205", TestDb.Scalar("SELECT abaid FROM tbl_fam WHERE FamilyName = 'Cohen'"))
+    End Sub
 End Class
