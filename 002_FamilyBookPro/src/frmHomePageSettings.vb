@@ -117,6 +117,7 @@ Public Class frmHomePageSettings
 
             ld.ShowDialog()
             ld = Nothing
+            picChanhed = False
         End If
 
         ' The update button stays hidden until a text box is clicked or a new picture is chosen.
