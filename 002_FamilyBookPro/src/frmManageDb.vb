@@ -135,6 +135,7 @@ Public Class frmManageDb
                 If aLang = "Heb" Then lblMissingPic.Text = "נמצאו " & BackDelPicCount & " תמונות מקושרות ללא תמונה"
                 If aLang = "Eng" Then lblMissingPic.Text = BackDelPicCount & " Link Pictures was found that dosent have Pictures"
             Else
+                BtnDel.Visible = False
                 If aLang = "Heb" Then lblMissingPic.Text = "כל התמונות במאגר הנתונים מקושרות לקובץ תמונה"
                 If aLang = "Eng" Then lblMissingPic.Text = "All the Pictures in the DataBase are linked to a Picture"
             End If

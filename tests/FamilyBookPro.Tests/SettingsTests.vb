@@ -164,6 +164,21 @@ Public Class SettingsTests
         f.Dispose()
     End Sub
 
+    ' A search that finds every file again takes Delete away, so the earlier list deletes nothing.
+    <Test>
+    Public Sub ManageDbDeletesNothingAfterASearchThatFindsEveryFile()
+        TestDb.Scalar("INSERT INTO tbl_pic (picname) VALUES ('back.jpg')")
+        Dim f As New frmManageDb
+        f.Show()
+        f.btnPicNoLink.PerformClick()
+        f.BtnDelMissingPic.PerformClick()
+        File.WriteAllText(Path.Combine(FBPicFolderLocation, "back.jpg"), "x")
+        f.BtnDelMissingPic.PerformClick()
+        f.BtnDel.PerformClick()
+        Assert.AreEqual("back.jpg", TestDb.Scalar("SELECT group_concat(picname) FROM tbl_pic"))
+        f.Dispose()
+    End Sub
+
     <Test>
     Public Sub ManageFilesShowsTheFolderSizesAndKeepsTheBackupSetting()
         File.WriteAllBytes(Path.Combine(FBPicFolderLocation, "a.jpg"), New Byte(3 * 1024 * 1024 - 1) {})
