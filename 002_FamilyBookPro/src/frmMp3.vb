@@ -66,6 +66,7 @@ Public Class frmMp3
             foundfiles = foundfiles + 1
 
             mp3FileMax = foundfiles
+            If foundfiles > UBound(mp3File) Then ReDim Preserve mp3File(foundfiles * 2)
             mp3File(foundfiles) = ffiles.Name
             ' The tracks follow on from the start track.
             If ffiles.Name = varaiables.MP3Start Then mp3FileNext = foundfiles

@@ -196,6 +196,18 @@ Public Class MediaTests
     End Sub
 
     <Test>
+    Public Sub MusicLoadsAFolderOfMoreThanAThousandSoundFiles()
+        For n As Integer = 1 To 1001
+            File.WriteAllText(Path.Combine(FBMp3FolderLocation, n & ".mp3"), "")
+        Next
+        MP3Start = "1.mp3"
+        Dim m As New frmMp3
+        TestDb.Invoke(m, "frmMp3_Load", m, EventArgs.Empty)
+        StringAssert.EndsWith("1.mp3", m.MediaAudio.URL)
+        m.Dispose()
+    End Sub
+
+    <Test>
     Public Sub MemoryPageShowsWithItsFilesMissing()
         ShowNomi = True
         Dim music As frmMp3 = FamilyBookPro.My.MyProject.Forms.frmMp3
