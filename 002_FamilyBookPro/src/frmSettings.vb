@@ -202,7 +202,7 @@ Public Class frmSettings
             playMusic = False
         End If
         'set DefMusicPlay
-        If (Not LblDefMusic.Text = "טרם הוגדר") Or (Not LblDefMusic.Text = "Not Set Yet") Then
+        If (Not LblDefMusic.Text = "טרם הוגדר") And (Not LblDefMusic.Text = "Not Set Yet") And LblDefMusic.Text <> "" Then
             DefMusicPlay = LblDefMusic.Text
         Else
             DefMusicPlay = "Non"

@@ -78,6 +78,15 @@ Public Class SettingsTests
         Assert.AreEqual("-65536", TestDb.Scalar("SELECT var2 FROM tbl_sys WHERE sysName = 'ColorSet'"))
     End Sub
 
+    <Test>
+    Public Sub SaveWithoutStartMusicKeepsNoStartMusic()
+        Dim f As frmSettings = OpenSettings()
+        f.ChkShowUserBigPic.Checked = False
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        NextStart()
+        Assert.AreEqual("Non", DefMusicPlay)
+    End Sub
+
     Private Function Sys(ByVal name As String, ByVal column As String) As Object
         Return TestDb.Scalar("SELECT " & column & " FROM tbl_sys WHERE sysName = '" & name & "'")
     End Function
