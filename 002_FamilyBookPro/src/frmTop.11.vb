@@ -129,6 +129,7 @@ Partial Public Class frmTop
                     ' 22 and 24 put it at the left edge.
                     If Xii = 21 Then
                         .Location = New Point(arrBtnX(Xii, tlpFamNum).Width - arrBtnNextX(Xii, tlpFamNum).Width, 0)
+                        .Anchor = AnchorStyles.Top Or AnchorStyles.Right
                     End If
                     If Xii = 22 Then
                         .Location = New Point(0, 0)
