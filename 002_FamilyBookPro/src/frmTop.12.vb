@@ -328,8 +328,9 @@ Partial Public Class frmTop
                         .Font = New Font("Tahoma", 7, FontStyle.Bold)
 
                         .Anchor = AnchorStyles.Left
-                        .Anchor = AnchorStyles.Right
-                        .Anchor = AnchorStyles.Top
+                        .Anchor = .Anchor Or AnchorStyles.Right
+                        .Anchor = .Anchor Or AnchorStyles.Top
+                        .AllowDrop = True
 
                         .TextAlign = ContentAlignment.TopCenter
                         TlpParentMid.Controls.Add(LblDateHeb, 0, 0)
