@@ -428,10 +428,15 @@ Partial Public Class frmTop
             TlpW = WReso / rr                                        'Make TlpW Smaller
         End If                                                       'End of Placement Check
         TlpH = TlpW * 2                                              'Calculate TlpH To Be TlpW X 2
-        ' Gap on each side of the children row. It multiplies this routine's TlpW, sized from rr,
-        ' by the children count. Example: width 1200, TlpW 128 and 5 children give (1200 - 640) /
+        ' Gap on each side of the children row. It multiplies the children's column width, sized
+        ' as in aoChildSetup, by the children count. Example: width 1200, width 128 and 5 children give (1200 - 640) /
         ' 2 = 280.
-        PnlSetW = (Me.PnlSetW - (TlpW * cFamNumSetEndC)) / 2       'Calculate PnlSetW Variable To Be (Panel Width - Children Width) / 2
+        Dim TlpWC As Integer = HChild * 1 / 2                        'Children Column Width, Sized As In aoChildSetup
+        If (TlpWC * cFamNumSetEndC > WReso) Then
+            TlpWC = WReso / (cFamNumSetEndC)
+        End If
+        PnlSetW = (Me.PnlSetW - (TlpWC * cFamNumSetEndC)) / 2       'Calculate PnlSetW Variable To Be (Panel Width - Children Width) / 2
+        If PnlSetW < 0 Then PnlSetW = 0                              'No Room Left Beside Children Wider Then the Panel
         qq = TlpW * rr                                               'Need to Find out if TlpW is getting bigger then PnlSetW, If So Make TlpW smaller.
 
         ' If rr columns would overflow the gap, the columns shrink to fit it and turn taller (2.4
@@ -467,7 +472,7 @@ Partial Public Class frmTop
                 .ColumnStyles.Add(New ColumnStyle(SizeType.Absolute, TlpW))       'Set Column Size
             Next cntl
             ' Bands of cFamNum + rr pick the row split: up to 7 gives 80/5/15, 8 to 10 gives
-            ' 77/5/18, and above 11 gives 75/5/20. The name row grows as the total rises.
+            ' 77/5/18, and 11 or more gives 75/5/20. The name row grows as the total rises.
             If cFamNum + rr <= 7 Then                                    'If 7 or Less, Set the Rows to Hight
                 .RowStyles.Add(New RowStyle(SizeType.Percent, 80))     'Set Row 1 Height to 80% Height
                 .RowStyles.Add(New RowStyle(SizeType.Percent, 5))      'Set Row 2 Height to 5% Height
@@ -480,7 +485,7 @@ Partial Public Class frmTop
                 .RowStyles.Add(New RowStyle(SizeType.Percent, 18))     'Set Row 3 Height to 18% Height
             End If
 
-            If cFamNum + rr > 11 Then              'Else is more then 11 Make it bigger!
+            If cFamNum + rr >= 11 Then              'Else is 11 or more Make it bigger!
                 .RowStyles.Add(New RowStyle(SizeType.Percent, 75))     'Set Row 1 Height to 75% Height
                 .RowStyles.Add(New RowStyle(SizeType.Percent, 5))      'Set Row 2 Height to 5% Height
                 .RowStyles.Add(New RowStyle(SizeType.Percent, 20))     'Set Row 3 Height to 20% Height
@@ -536,7 +541,7 @@ Partial Public Class frmTop
                         .Font = New System.Drawing.Font("Tahoma", 8, FontStyle.Regular)        'Set Font
                     ElseIf cFamNum + rr > 7 And cFamNum + rr < 11 Then
                         .Font = New System.Drawing.Font("Tahoma", 6, FontStyle.Regular)        'Set Font
-                    ElseIf cFamNum + rr > 11 Then
+                    ElseIf cFamNum + rr >= 11 Then
                         .Font = New System.Drawing.Font("Tahoma", 6, FontStyle.Regular)        'Set Font
                     End If
                     .Text = g_StrUserGDate(ww, cntl)           'Set Label to The DOB
@@ -555,7 +560,7 @@ Partial Public Class frmTop
                         .Font = New System.Drawing.Font("Tahoma", 11, FontStyle.Bold)        'Set Font
                     ElseIf cFamNum + rr > 7 And cFamNum + rr < 11 Then
                         .Font = New System.Drawing.Font("Tahoma", 9, FontStyle.Bold)        'Set Font
-                    ElseIf cFamNum + rr > 11 Then
+                    ElseIf cFamNum + rr >= 11 Then
                         .Font = New System.Drawing.Font("Tahoma", 8, FontStyle.Bold)        'Set Font
                     End If
                     .Text = g_StrUserGName(ww, cntl)                'Set Button Text

@@ -56,7 +56,11 @@ Partial Public Class frmTop
         LblShellH = CInt(PicShellW * 2)
 
         ''Width of all Garosa tables.
-        PnlGrosaW = CInt((PnlSetW - (PicShellW * cFamNumSetEndC)) / 2)
+        ' The children's row is sized as in aoChildSetup, from the children count.
+        Dim PicShellWC As Integer = CInt(HChild * 1 / 2)
+        If (PicShellWC * cFamNumSetEndC) > WReso Then PicShellWC = CInt(WReso / cFamNumSetEndC)
+        PnlGrosaW = CInt((PnlSetW - (PicShellWC * cFamNumSetEndC)) / 2)
+        If PnlGrosaW < 0 Then PnlGrosaW = 0
 
         ' Centers the strip inside PnlGrosaW. For example, PnlSetW 1000, PicShellW 100 and
         ' cFamNumSetEndC 4 give PnlGrosaW 300; with 2 entries, PicLeft is (300 - 200) / 2 = 50.

@@ -319,6 +319,25 @@ Public Class MainWindowTests
     End Sub
 
 
+    ''' <summary>Moshe and Rachel with fourteen children, shown beside Moshe's brother Aharon and Rachel's sister Leah (tbl_fam imaid 3).</summary>
+    <Test>
+    Public Sub FamilyOfManyChildrenOpensBesideTheParentsBrothersAndSisters()
+        top = OpenMain()
+        AddPerson(5, "Aharon", "Cohen", #4/4/1978#, 1) : Place(1, 5, 2, 0)
+        AddPerson(6, "Yaakov", "Levi", #1/1/1950#, 1) : AddPerson(7, "Miriam", "Levi", #1/1/1952#, 0) : AddPerson(8, "Leah", "Levi", #5/5/1979#, 0)
+        AddFamily(3, "Levi", "Yaakov", "Miriam", #6/1/1974#, 2, 0)
+        Place(3, 6, 21, 3) : Place(3, 7, 22, 3) : Place(3, 4, 1, 2) : Place(3, 8, 2, 0)
+        For i As Integer = 1 To 14
+            AddPerson(10 + i, "Child" & i, "Cohen", #1/1/2001#, 1) : Place(2, 10 + i, i, 0)
+        Next
+        Exec("UPDATE tbl_fam SET ChildNum = 2 WHERE famid = 1")
+        Exec("UPDATE tbl_fam SET ChildNum = 14, imaid = 3, imaGrosa = 3 WHERE famid = 2")
+        Login()
+        Invoke(top, "HandleDynamicButtonClick", Ctl("Btn1"), EventArgs.Empty)
+        Assert.AreEqual("Moshe", Ctl("Btn21").Text)
+        Assert.AreEqual("Child14", Ctl("Btn14").Text)
+    End Sub
+
     <TearDown>
     Public Sub Close()
         If top IsNot Nothing Then top.Dispose()
