@@ -243,7 +243,7 @@ Partial Public Class frmTop
                 If aLang = "Heb" Then msgStr = "כדי להוסיף תמונות, יש להיות במצב תצוגה"
                 If aLang = "Eng" Then msgStr = "To add Pictures, App should be in Show mode"
             End If
-            If SetSizeLimit = "Edit" Then
+            If SetSizeLimit = "Yes" Then
                 If aLang = "Heb" Then msgStr = "כדי להוסיף תמונות, יש להיות במצב רגיל"
                 If aLang = "Eng" Then msgStr = "To add Pictures, App should be in Regular mode"
             End If

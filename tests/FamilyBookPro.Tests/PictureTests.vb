@@ -538,6 +538,17 @@ Public Class PictureTests
         Assert.AreEqual({0, 0}, {DragPicCount, DragPicUserCount(1)})
     End Sub
 
+    ' Job 4: in the Big view a drop on a child's box is refused with the message that names the
+    ' regular view.
+    <Test>
+    Public Sub DropInBigViewAsksForTheRegularView()
+        Dim top As frmTop = Card()
+        top.cmbView.SelectedIndex = 1
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)})
+        TestDb.Invoke(top, "newPictureBox_DragDrop", top.Controls.Find("Pic1", True)(0), New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Assert.AreEqual("To add Pictures, App should be in Regular mode", msgStr)
+    End Sub
+
     ''' <summary>The card with a picture dropped on the first child's box and checked on mouse-up.</summary>
     Private Function DropOnChild() As frmTop
         Dim top As frmTop = Card()
