@@ -43,6 +43,7 @@ Partial Public Class frmTop
             If findIfIconExistBoolean = True Then
                 ' The background changes only when the icon file is found; otherwise the old image
                 ' stays. Image.FromFile keeps the file locked until the image is disposed.
+                If BtnShow.BackgroundImage IsNot Nothing Then BtnShow.BackgroundImage.Dispose()
                 BtnShow.BackgroundImage = Image.FromFile(findIfIconExistStr)
             End If
 
@@ -261,6 +262,7 @@ Partial Public Class frmTop
             findIfIconExistStr = FBIconPath & "\FB_Edit.png"
             findIfIconExist()
             If findIfIconExistBoolean = True Then
+                If BtnShow.BackgroundImage IsNot Nothing Then BtnShow.BackgroundImage.Dispose()
                 BtnShow.BackgroundImage = Image.FromFile(findIfIconExistStr)
             End If
 
@@ -280,9 +282,7 @@ Partial Public Class frmTop
 
                 TlpParentMid.Controls.Add(BtnZogAddPic, 0, 1)
                 TlpParentMid.Controls.Add(LblDateHeb, 0, 0)
-                LblDateHeb.Anchor = AnchorStyles.Left
-                LblDateHeb.Anchor = AnchorStyles.Right
-                LblDateHeb.Anchor = AnchorStyles.Top
+                LblDateHeb.Anchor = AnchorStyles.Left Or AnchorStyles.Right Or AnchorStyles.Top
 
                 BtnZogAddPic.Visible = False
 
