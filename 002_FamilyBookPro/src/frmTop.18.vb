@@ -180,8 +180,8 @@ Partial Public Class frmTop
     End Sub
 
     Private Sub TxtHis_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtHis.MouseLeave
-        ' Leaving always restarts the timer, even if it was stopped by a click.
-        Timer1.Enabled = True
+        ' Leaving restarts the timer only while the history view is shown.
+        If PnlHis.Visible = True Then Timer1.Enabled = True
         moveFromTxtHis = True
     End Sub
 
@@ -454,7 +454,7 @@ Partial Public Class frmTop
         End If
         ' The counter wraps back to the start only when some user has more than 5 pictures. Below
         ' that, ChangePicNum keeps growing and the per-user wrap below picks each picture.
-        If ChangePicNum > m_StrUsersPicMaximum And m_StrUsersPicMaximum > 5 Then
+        If ChangePicNum >= m_StrUsersPicMaximum And m_StrUsersPicMaximum > 5 Then
             ChangePicNum = 0
             If aLang = "Heb" Then msgStr = "כל התמונות האישיות הוצגו, מתחיל מהתחלה"
             If aLang = "Eng" Then msgStr = "All Personal Pictures Showen, Start Again"

@@ -699,6 +699,21 @@ Public Class PictureTests
         Next
         Assert.AreEqual({"m1.jpg", "m2.jpg", "m1.jpg"}, shown.ToArray())
     End Sub
+    ' With more than five pictures, the press after the last shows the first again, and the next the second.
+    <Test>
+    Public Sub ChangePicturesWrapsOnceAfterTheLastOfSix()
+        Dim top As frmTop = Card()
+        For k As Integer = 1 To 6
+            Jpeg("m" & k & ".jpg") : AddPic("m" & k & ".jpg", 3, 0, 0)
+        Next
+        Dim shown As New List(Of String)
+        For k As Integer = 1 To 8
+            Loaded(TestDb.Field(top, "arrPic")(1))
+            TestDb.Invoke(top, "BtnChangePic_Click", top, EventArgs.Empty)
+            shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
+        Next
+        Assert.AreEqual({"m1.jpg", "m2.jpg", "m3.jpg", "m4.jpg", "m5.jpg", "m6.jpg", "m1.jpg", "m2.jpg"}, shown.ToArray())
+    End Sub
     ' Job 7: Copy Pictures on the card copies each person's default picture into a new folder in
     ' FBPrintScreen named by the family.
     <Test>
