@@ -108,6 +108,8 @@ Partial Public Class frmTop
         da.Fill(ds, "childfamily")
 
         Dim v_StrFamIdTargil As Integer = ds.Tables("childfamily").Rows.Count
+        Dim v_FamIdFirst As Object = Nothing
+        If v_StrFamIdTargil > 0 Then v_FamIdFirst = ds.Tables("childfamily").Rows(0).Item(1)
 
         ds.Clear()
 
@@ -125,9 +127,9 @@ Partial Public Class frmTop
         If con.State = ConnectionState.Open Then con.Close()
 
         If v_StrFamIdTargil > 0 Then
-            ' The row count tested above comes from the cnumber < 21 query, but Rows(0) here is
-            ' read from the cnumber > 20 result that replaced it after ds.Clear.
-            m_StrFamId = ds.Tables("childfamily").Rows(0).Item(1)
+            ' The row count tested above comes from the cnumber < 21 query, and the family id is
+            ' the one kept from its first row before ds.Clear.
+            m_StrFamId = v_FamIdFirst
         End If
 
     End Sub
@@ -142,6 +144,8 @@ Partial Public Class frmTop
         da.Fill(ds, "childfamily")
 
         Dim v_StrFamIdTargil As Integer = ds.Tables("childfamily").Rows.Count
+        Dim v_FamIdFirst As Object = Nothing
+        If v_StrFamIdTargil > 0 Then v_FamIdFirst = ds.Tables("childfamily").Rows(0).Item(1)
 
         ds.Clear()
 
@@ -157,7 +161,7 @@ Partial Public Class frmTop
         If con.State = ConnectionState.Open Then con.Close()
 
         If v_StrFamIdTargil > 0 Then
-            m_StrFamId = ds.Tables("childfamily").Rows(0).Item(1)
+            m_StrFamId = v_FamIdFirst
         End If
 
     End Sub
