@@ -137,7 +137,7 @@ Partial Public Class frmTop
 
                     For dd = mainTTTT - 1 To tlpFamUp Step -1
                         If PnlSet.Controls.ContainsKey("tlpFam" & CStr(dd)) = True Then
-                            PnlSet.Controls.RemoveByKey("tlpFam" & CStr(dd))
+                            PnlSet.Controls("tlpFam" & CStr(dd)).Dispose()
                             Dnum = Dnum - 1
                         End If
                     Next dd
@@ -192,7 +192,7 @@ Partial Public Class frmTop
 
                     For dd = mainTTTT + 1 To tlpFamDown
                         If PnlSet.Controls.ContainsKey("tlpFam" & CStr(dd)) = True Then
-                            PnlSet.Controls.RemoveByKey("tlpFam" & CStr(dd))
+                            PnlSet.Controls("tlpFam" & CStr(dd)).Dispose()
                             Dnum = Dnum - 1
                         End If
                     Next dd
