@@ -432,10 +432,10 @@ Partial Public Class frmTop
 
     Private Sub addRow()
 
-        ' Checks index iEvent in every category row from 0 to 4, not just the row the caller used.
-        ' The last row that matches sets the label. Every row from 0 to 4 must hold at least
-        ' iEvent + 1 entries.
-        For j As Integer = 0 To 4
+        ' Checks index iEvent only in the category row that matches ShowEventsBy, which is the row
+        ' the caller used.
+        Dim r As Integer = Array.IndexOf(New String() {"", "EngEvents", "HebEvents", "EngEnd", "HebEnd"}, ShowEventsBy)
+        For j As Integer = r To r
             If ShowEventsBy = "HebEvents" Or ShowEventsBy = "EngEvents" Then
                 ' The flag is compared as the text "True". A match today gives the "Day" wording,
                 ' and any other date gives the "Date" wording.

@@ -165,6 +165,21 @@ Public Class MainWindowTests
         StringAssert.Contains("Avraham", lines(2))
     End Sub
 
+    ''' <summary>This month only the Levi wedding by the calendar and Noa's birthday by the Hebrew one: each keeps its own kind.</summary>
+    <Test>
+    Public Sub MonthEventsNameEachEventByItsOwnKind()
+        top = OpenMain()
+        Exec("UPDATE tbl_user SET userDate = ?", #11/11/1111#) : Exec("UPDATE tbl_fam SET WedDate = ?", #11/11/1111#)
+        Dim y As Integer = CInt(DateY), m As Integer = CInt(DateM)
+        AddPerson(5, "Noa", "Levi", New Date(y - 20, If(m = 1, 2, 1), 1), 0)
+        Exec("UPDATE tbl_user SET str4 = ? WHERE userid = 5", HebrewDayNumber("10") & "000000000")
+        AddFamily(3, "Levi", "Yossi", "Dina", New Date(y - 15, m, 20), 0, 0)
+        Login()
+        Invoke(top, "btnEngEvents_CheckedChanged_1", top, EventArgs.Empty)
+        Assert.AreEqual(1, top.dtg.Rows.Count)
+        Assert.AreEqual("Wedding Date", top.dtg(2, 0).Value)
+    End Sub
+
     <Test>
     Public Sub RecentFamiliesListReopensAFamilyAndIsCleared()
         top = OpenMain()
