@@ -8,9 +8,9 @@ Partial Public Class frmTree
         ' WReso 1920 gives 864. The Double results are rounded into integer pixels.
         Me.Height = HReso * 9 / 10
         Me.Width = WReso * 4.5 / 10
-        ' Centring uses the client size, measured after the resize above.
-        Me.Top = (HReso - Me.ClientSize.Height) / 2
-        Me.Left = (WReso - Me.ClientSize.Width) / 2
+        ' Centring uses the outer size, measured after the resize above.
+        Me.Top = (HReso - Me.Height) / 2
+        Me.Left = (WReso - Me.Width) / 2
 
         ProgressBar1.Value = 0
         ' A range of 0 to 10 means the value 2 set below shows 20% progress.
