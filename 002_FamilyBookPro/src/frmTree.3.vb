@@ -263,10 +263,10 @@ nexts:
                 MaxRows = ds.Tables("pictures").Rows.Count
                 '----------------
                 For y = 0 To MaxRows - 1
-                    ' This pass compares column 0, not column 5, against the id. The first such
-                    ' row ends the scan either way, and its path is taken only when column 5 also
-                    ' matches; otherwise the placeholder is set at 301.
-                    If ds.Tables("pictures").Rows(y).Item(0) = cahcePsUserid(z, x) Then
+                    ' This pass compares column 5 against the id, so any photo of the user is
+                    ' taken. The first such row ends the scan; with none, the placeholder is set
+                    ' below.
+                    If ds.Tables("pictures").Rows(y).Item(5) = cahcePsUserid(z, x) Then
                         If ds.Tables("pictures").Rows(y).Item(5) = cahcePsUserid(z, 0) Then
                             PsloadUserPics(z, x) = FBPicFolderLocation & "\" & ds.Tables("pictures").Rows(y).Item(1)
                             GoTo nexts

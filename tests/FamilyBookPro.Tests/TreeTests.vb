@@ -90,6 +90,15 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub AParentWithoutAMainPhotoIsShownByHisOtherPhoto()
+        Exec("DELETE FROM tbl_pic WHERE userid = 3")
+        Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES ('Yitzhak.jpg', 'H', 3, 0)")
+        Dim tree As frmTree = PersonTree(3)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        StringAssert.Contains("Picture Yitzhak.jpg left 380 top 270", LastSlides())
+    End Sub
+
+    <Test>
     Public Sub OneAndTwoGenerationTreesLayTheBackgroundAcrossTheSlideAndFollowTheRtLChoice()
         Dim tree As frmTree = PersonTree(2)
         TestDb.Invoke(tree, "PicTree1_Click", tree, EventArgs.Empty)
