@@ -20,7 +20,7 @@ Partial Public Class frmTree
 
         If varaiables.BackgoundPicSelect <> "" Then
             ' LinkToFile False with SaveWithDocument True embeds the picture in the presentation.
-            oSlide.Shapes.AddPicture(varaiables.BackgoundPicSelect, False, True, 0, 0, picheight, picwidth)
+            oSlide.Shapes.AddPicture(varaiables.BackgoundPicSelect, False, True, 0, 0, picwidth, picheight)
             ' Cleared so the background applies to this slide only.
             varaiables.BackgoundPicSelect = ""
         End If
@@ -149,8 +149,8 @@ GoBack4:
 GoBack1:
         For SerSite = 1 To varaiables.cahcePsFamid1UnderCNum
             varaiables.TreeChildLocation(SerSite) = varaiables.TreeChildLocation(SerSite) - Poscount
-            GoTo GoPoscount
         Next
+        GoTo GoPoscount
 GoBack2:
         For SerSite = 1 To varaiables.cahcePsFamid1UnderCNum
             varaiables.TreeChildLocation(SerSite) = varaiables.TreeChildLocation(SerSite) + PosAdd
