@@ -149,7 +149,7 @@ Partial Public Class frmTree
             HigtPic = 70
 
         End If
-        If cahcePsFamid1TopCNum > 12 And cahcePsFamid1TopCNum < 14 Then
+        If cahcePsFamid1TopCNum > 11 And cahcePsFamid1TopCNum < 14 Then
 
             WidthPic = 45
             HigtPic = 60
@@ -161,14 +161,14 @@ Partial Public Class frmTree
             HigtPic = 55
 
         End If
-        If cahcePsFamid1TopCNum > 16 And cahcePsFamid1TopCNum < 18 Then
+        If cahcePsFamid1TopCNum > 15 And cahcePsFamid1TopCNum < 18 Then
 
             WidthPic = 35
             HigtPic = 55
 
         End If
 
-        If cahcePsFamid1TopCNum > 18 And cahcePsFamid1TopCNum < 21 Then
+        If cahcePsFamid1TopCNum > 17 Then
 
             WidthPic = 30
             HigtPic = 40
@@ -220,17 +220,17 @@ GotoUpStart222:
 
 Check0Down:
 
-        ' The first negative position is taken as MinBro, and subtracting it shifts every entry
-        ' right so that one lands at 0.
+        ' The first negative position is taken as MinBro, or the family's most negative one where
+        ' that is lower, and subtracting it shifts every entry right so that one lands at 0 and no
+        ' sibling stays left of the slide.
         For DwonOrUpone = 1 To 24
-            If TreeBrosLocation(DwonOrUpone) < 0 Then
+            If TreeBrosLocation(DwonOrUpone) < MinBro And (MinBro = 0 Or DwonOrUpone <= cahcePsFamid1TopCNum) Then
 
                 MinBro = TreeBrosLocation(DwonOrUpone)
 
-                GoTo GotoUpStart222
-
             End If
         Next
+        If MinBro < 0 Then GoTo GotoUpStart222
 
 
         ' This is reached only when no position was negative, so MinBro is still 0 here and
@@ -341,9 +341,9 @@ Check70:
 
             TreeChildLocation(DwonOrUpone) = TreeChildLocation(DwonOrUpone) - add
 
-            GoTo 88888
-
         Next
+
+        GoTo 88888
 
 Check60:
 
@@ -394,7 +394,7 @@ Check80:
                         With oSlide1.Shapes
                             ' Puts this picture 5 points after the user's 120-wide picture; with
                             ' UserBroLoc 300 it lands at 425.
-                            .AddPicture(PsloadUserPics(ChildRow, DwonOrUpone), False, True, UserBroLoc + 120 + 5, 100, WidthPic, HigtPic)
+                            .AddPicture(PsloadUserPics(ChildRow, DwonOrUpone), False, True, UserBroLoc + 120 + 5, 100 - PSStartDown, WidthPic, HigtPic)
 
                         End With
 
@@ -404,7 +404,7 @@ Check80:
                         'retrin user
 
                         With oSlide1.Shapes
-                            .AddPicture(PsloadUserPics(ChildRow, DwonOrUpone), False, True, UserBroLoc + 120 + 5, 100, WidthPic, HigtPic)
+                            .AddPicture(PsloadUserPics(ChildRow, DwonOrUpone), False, True, UserBroLoc + 120 + 5, 100 - PSStartDown, WidthPic, HigtPic)
 
                         End With
 

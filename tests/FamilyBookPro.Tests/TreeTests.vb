@@ -99,6 +99,24 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub TwelveSiblingsAreAllDrawnOnTheSlide()
+        ' Ten more children of Yitzhak and Rivka, each with a picture.
+        For c As Integer = 3 To 12
+            Exec("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, benbat) VALUES (?, 'Cohen', '', '', 1)", "Child" & c)
+            Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES (?, 'H', ?, 1)", "Child" & c & ".jpg", c + 6)
+            Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid) VALUES (2, ?, ?, 0)", c + 6, c)
+        Next
+        Exec("UPDATE tbl_fam SET ChildNum = 12 WHERE famid = 2")
+        Dim tree As frmTree = PersonTree(3)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yaakov.jpg left 550 top 100 width 120 height 160", slides)
+        StringAssert.Contains("Picture Esav.jpg left 500 top 190 width 45 height 60", slides)
+        StringAssert.Contains("Picture Child12.jpg left 0 top 190 width 45 height 60", slides)
+        StringAssert.Contains("Picture Rachel.jpg left 675 top 100 width 45 height 60", slides)
+    End Sub
+
+    <Test>
     Public Sub OneAndTwoGenerationTreesLayTheBackgroundAcrossTheSlideAndFollowTheRtLChoice()
         Dim tree As frmTree = PersonTree(2)
         TestDb.Invoke(tree, "PicTree1_Click", tree, EventArgs.Empty)
