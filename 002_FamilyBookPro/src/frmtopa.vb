@@ -482,11 +482,12 @@ EndHigh24:
         Application.DoEvents()
 
         cGraphics = Nothing
+        Dim picSi As Bitmap = Nothing
         Try
             Dim bnds As Rectangle = Me.Bounds
             Dim FileLocation As Point = bnds.Location
 
-            Dim picSi As New Bitmap(WReso, HReso - TplTop.Height)
+            picSi = New Bitmap(WReso, HReso - TplTop.Height)
 
             cGraphics = Graphics.FromImage(picSi)
 
@@ -497,7 +498,7 @@ EndHigh24:
             cGraphics.CopyFromScreen(Location, New Point(0, ((TplTop.Height) * -1) * (3 / 2)), New Size(WReso, HReso))
 
             Dim PrintScreenPic As String
-            PrintScreenPic = "FBPs - -" & Format(Now, "ddMMyyyy") & "-" & Format(Now, "hhmmss") & ".jpg"
+            PrintScreenPic = "FBPs - -" & Format(Now, "ddMMyyyy") & "-" & Format(Now, "HHmmss") & ".jpg"
             Dim PrintScreenLoc As String
             ' The FBPrintScreen folder is not created here. If it is missing, Save throws and the
             ' Catch below shows the message.
@@ -513,11 +514,11 @@ EndHigh24:
             If aLang = "Eng" Then msgStr = "A Picture Saved in Folder FBPrintScreen Named " & PrintScreenPic
             messageOnTop()
 
-            picSi.Dispose()
-            cGraphics.Dispose()
-
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If cGraphics IsNot Nothing Then cGraphics.Dispose()
+            If picSi IsNot Nothing Then picSi.Dispose()
         End Try
 
         ' Only the controls that were visible before the capture are shown again.
