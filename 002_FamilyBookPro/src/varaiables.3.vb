@@ -523,8 +523,8 @@ Partial Module varaiables
         Da.Fill(ds, "childfamily")
         MaxRows = ds.Tables("childfamily").Rows.Count
         ' The user id must be read before the tbl_child_fam row is deleted below. When no row
-        ' matches, m_StrUserId keeps whatever value it already held, and that value is used for
-        ' the picture delete.
+        ' matches, m_StrUserId keeps whatever value it already held, and the picture delete is
+        ' skipped.
         If MaxRows <> 0 Then m_StrUserId = ds.Tables("childfamily").Rows(0).Item(2)
         If con.State = ConnectionState.Open Then
             con.Close()
@@ -542,7 +542,7 @@ Partial Module varaiables
             If con.State = ConnectionState.Closed Then
                 con.Open()
             End If
-            cmd.ExecuteNonQuery()
+            If MaxRows <> 0 Then cmd.ExecuteNonQuery()
         End Using
         If con.State = ConnectionState.Open Then
             con.Close()
@@ -664,6 +664,7 @@ Partial Module varaiables
         da.Fill(ds, "users")
         MaxRows = ds.Tables("users").Rows.Count
         If MaxRows = 0 Then 'input if empty table
+            If con.State = ConnectionState.Open Then con.Close()
             Exit Sub
         End If
         ds.Tables("users").Rows(0).Item(8) = DateCultureStrDate
@@ -690,7 +691,7 @@ Partial Module varaiables
         da.Fill(ds, "childfamily")
         MaxRows = ds.Tables("childfamily").Rows.Count
         Dim myR As DataRow
-        myR = ds.Tables("childfamily").Rows(0)
+        If MaxRows > 0 Then myR = ds.Tables("childfamily").Rows(0)
         Dim userNum As Integer
         For userNum = 0 To MaxRows - 1
             ' The cnumber text is used as the array index, so it must be numeric and within the

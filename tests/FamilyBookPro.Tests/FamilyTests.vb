@@ -309,6 +309,23 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub SpecialSettingsOfASingleParentFamilyKeepTheChosenPersonsPictures()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtFamilyName.Text = "Levi" : f.chkOneFather.Checked = True
+        f.ListBox1.Text = "1" : Names(f)(1).Text = "Ron"
+        Save(f)
+        Dim id As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        Dim ron As Integer = CInt(UserOf(id, 1, "userid"))
+        TestDb.Exec("INSERT INTO tbl_pic (picname, famid, userid) VALUES ('ron.jpg', ?, ?)", id, ron)
+        m_StrUserId = ron ' as picking Ron in the relatives list leaves it
+        f = EditFamily(id)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.ChkSecoundMerried.Checked = True
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_pic WHERE userid=" & ron))
+    End Sub
+
+    <Test>
     Public Sub ShowOrderListsOfferEveryFamilyOfEachParent()
         GarosFamOrderMax = 3 : GarosFamOrderNum = 2
         GrosaFamOrderMax = 3 : GrosaFamOrderNum = 1
