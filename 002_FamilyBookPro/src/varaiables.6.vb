@@ -173,6 +173,7 @@ Partial Module varaiables 'Stores Varibles.
             If StrSplictStr(3) = "ב" Then
                 HebMonth2 = "206"
             End If
+            If HebMonth2 <> "000" Then StrHebrewMonthNum = HebMonth2
 
             ChangeStrToNumber = StrSplictStr(4)
             GetNumberOfLetter.main()
