@@ -183,7 +183,7 @@ Partial Module varaiables
             checkD = Mid(ds.Tables("users").Rows(m).Item(19), 6, 2) & Mid(ds.Tables("users").Rows(m).Item(19), 8, 2)
             ' StartD, EndD, CurrentD and checkD are compared as strings, which orders them like
             ' numbers only while every part keeps two digits.
-            If checkD < StartD Or checkD > EndD Then : GoTo 88030
+            If Mid(StartD, 1, 2) <> "12" And (checkD < StartD Or checkD > EndD) Then : GoTo 88030
             End If
             If (Mid(StartD, 1, 2) = "12" And (checkD > StartD And checkD < "1231")) Or (checkD > "0101" And checkD < EndD) Or (Not (Mid(StartD, 1, 2) = "12") And checkD > StartD And checkD < EndD) Then
             Else
@@ -245,7 +245,7 @@ Partial Module varaiables
                     If aD = cD Then
                         UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(aH - cH)
                     Else
-                        UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(HebDateNumOfDays - aH - cH)
+                        UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(aH - HebDateNumOfDays - cH)
                     End If
                 End If
                 If checkD = CurrentD Then
@@ -273,7 +273,7 @@ Partial Module varaiables
                 GoTo 88040
             End If
             checkD = Mid(ds.Tables("users").Rows(m).Item(19), 15, 2) & Mid(ds.Tables("users").Rows(m).Item(19), 17, 2)
-            If checkD < StartD Or checkD > EndD Then : GoTo 88040
+            If Mid(StartD, 1, 2) <> "12" And (checkD < StartD Or checkD > EndD) Then : GoTo 88040
             End If
             If (Mid(StartD, 1, 2) = "12" And (checkD > StartD And checkD < "1231")) Or (checkD > "0101" And checkD < EndD) Or (Not (Mid(StartD, 1, 2) = "12") And checkD > StartD And checkD < EndD) Then
             Else
@@ -331,7 +331,7 @@ Partial Module varaiables
                     If aD = cD Then
                         UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(aH - cH)
                     Else
-                        UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(HebDateNumOfDays - aH - cH)
+                        UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(aH - HebDateNumOfDays - cH)
                     End If
                 End If
                 If checkD = CurrentD Then
@@ -396,7 +396,7 @@ Partial Module varaiables
                 Else
                     UserDateMonthDateToday(i, UserDateMonthEventMax(i)) = "False"
                 End If
-                UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(CDbl(Mid(StringBEmg, 1, 2)) - CDbl(DateD))
+                UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(CDbl(Mid(StringBEmg, 1, 2)) - CDbl(DateD) + EngMonthDaysNumberCount)
                 UserDateMonthDateNumYears(i, UserDateMonthEventMax(i)) = CStr(CDbl(DateYEvent) - CDbl(Mid(StringBEmg, 7, 4)))
 88227:
             Next
@@ -416,7 +416,9 @@ Partial Module varaiables
             checkD = Mid(ds.Tables("family").Rows(m).Item(7), 6, 2) & Mid(ds.Tables("family").Rows(m).Item(7), 8, 2)
             ' Both bounds are exclusive here, so an anniversary falling exactly on StartD or EndD
             ' is left out.
-            If checkD <= StartD Or checkD >= EndD Then : GoTo 88210
+            If Mid(StartD, 1, 2) <> "12" And (checkD <= StartD Or checkD >= EndD) Then : GoTo 88210
+            End If
+            If Mid(StartD, 1, 2) = "12" And Not (checkD > StartD Or (checkD > "0101" And checkD < EndD)) Then : GoTo 88210
             End If
             ' Hebrew anniversaries share slot 2 with Hebrew births.
             For i = 0 To 4
@@ -456,7 +458,7 @@ Partial Module varaiables
                     If aD = cD Then
                         UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(aH - cH)
                     Else
-                        UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(HebDateNumOfDays - aH - cH)
+                        UserDateMonthDateInDays(i, UserDateMonthEventMax(i)) = CStr(aH - HebDateNumOfDays - cH)
                     End If
                 End If
                 If checkD = CurrentD Then

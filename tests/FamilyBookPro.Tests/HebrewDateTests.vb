@@ -146,6 +146,40 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub EventsOfAMonthAcrossTheHebrewNewYearAreListed()
+        TestDb.FreshDatabase()
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
+                      "VALUES ('Dan', 'Levi', 'Sara', 'Avi', '1990-06-05 00:00:00', '2020-06-05 00:00:00', 1, 'x', 'y', '078500110078500120', '8888', '0')")
+        TestDb.Scalar("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, WedDate, abaid, str2, var2) " &
+                      "VALUES ('Levi', 'Avi', 'Sara', '2000-06-01 00:00:00', '078500115', 'z', '0')")
+        CheckEventsByMonth()
+        ' October 2024 runs from 28 Elul 5784 to 29 Tishrei 5785.
+        DateMEvent = "10" : DateYEvent = "2024" : DateD = "01" : EventMonthPlusStus = "Non"
+        StartD = "1228" : EndD = "0129" : CurrentD = "1228"
+        CheckEventsByMonth()
+        Assert.AreEqual("HebBirth HebEnd HebWed", String.Join(" ", Enumerable.Range(1, UserDateMonthEventMax(0)).Select(Function(k) UserDateMonthEventType(0, k))))
+    End Sub
+
+    <Test>
+    Public Sub EventsOfTheMonthCountTheDaysFromToday()
+        TestDb.FreshDatabase()
+        ' Born on 10 April and 25 Adar II, died on 26 Adar II, married on 10 April and 27 Adar II.
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
+                      "VALUES ('Dan', 'Levi', 'Sara', 'Avi', '1990-04-10 00:00:00', '2020-06-05 00:00:00', 1, 'x', 'y', '078400625078400626', '8888', '0')")
+        TestDb.Scalar("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, WedDate, abaid, str2, var2) " &
+                      "VALUES ('Levi', 'Avi', 'Sara', '2000-04-10 00:00:00', '078400627', 'z', '0')")
+        Number("כב בניסן תשפד") ' the last day of April 2024, converted last as frmFirst's Loader does
+        CheckEventsByMonth()
+        ' April 2024 seen from the month before; today is 13 April, 5 Nisan 5784.
+        DateMEvent = "04" : DateYEvent = "2024" : DateD = "13" : EventMonthPlusStus = "Plus"
+        StartD = "0622" : EndD = "0722" : CurrentD = "0705"
+        CheckEventsByMonth()
+        Dim birthday As String = UserDateMonthDateInDays(0, 1)
+        Assert.AreEqual("EngBirth=" & birthday & " HebBirth=-9 HebEnd=-8 EngWed=" & birthday & " HebWed=-7",
+                        String.Join(" ", Enumerable.Range(1, UserDateMonthEventMax(0)).Select(Function(k) UserDateMonthEventType(0, k) & "=" & UserDateMonthDateInDays(0, k))))
+    End Sub
+
+    <Test>
     Public Sub OneTimeRepairsRebuildOldRows()
         TestDb.FreshDatabase()
         TestDb.Scalar("INSERT INTO tbl_user (UserBName, userDate, userEdate, userBurndateHeb, userEdateHeb, str4, var3) " &
