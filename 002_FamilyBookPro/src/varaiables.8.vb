@@ -381,7 +381,7 @@ Partial Module varaiables
                 userPassword = ds.Tables("sys").Rows(a).Item(7).ToString
             End If
         Next a
-
+        If con.State = ConnectionState.Open Then con.Close()
     End Sub
     Sub GetApplicationLicenseInfo()
         Dim licenseCustomer As String
