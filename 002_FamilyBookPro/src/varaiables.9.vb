@@ -231,11 +231,12 @@ Partial Module varaiables
 
         Dim x = Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern
 
-        ' A pattern with neither "-" nor "/" leaves StrSplictStr as it was, so the parts read
+        ' A pattern with no separator character leaves StrSplictStr as it was, so the parts read
         ' below are its earlier contents.
         For z = 1 To Len(x)
             If Mid(x, z, 1) = "-" Then StrSplitBySpace = x : splitDateByMinus() : Exit For
             If Mid(x, z, 1) = "/" Then StrSplitBySpace = x : splitDateByNext() : Exit For
+            If Not Char.IsLetter(x, z - 1) Then StrSplitBySpace = x.Replace(Mid(x, z, 1), "/") : splitDateByNext() : Exit For
         Next
 
         Dim YNow_Fm As String = StrSplictStr(1)
@@ -419,7 +420,7 @@ Partial Module varaiables
             If ds.Tables("sys").Rows(irow).Item(1).ToString = "CreditDown" Then If ds.Tables("sys").Rows(irow).Item(2).ToString <> "0" Then lblDeployUserCredit2Str = ds.Tables("sys").Rows(irow).Item(2).ToString Else lblDeployUserCredit2Str = ""
 
         Next
-
+        If con.State = ConnectionState.Open Then con.Close()
 
     End Sub
 

@@ -130,6 +130,15 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub DateOrderIsReadFromAPatternWithDots()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
+        GetSystemDateFormat()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        GetSystemDateFormat()
+        Assert.AreEqual("m", DateStrFormatM)
+    End Sub
+
+    <Test>
     Public Sub EventsOfTheMonthIncludeTheFirstPersonAndFamily()
         TestDb.FreshDatabase()
         TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
