@@ -667,16 +667,16 @@ Module varaiables
             Exit Sub
         End If
 
-        ' The IsDate check runs only for m and s. With my or sy, an impossible day such as 31/02
-        ' goes straight to the DateTime constructor, which throws.
-        If DateStrFormatM = "m" Then
+        ' The IsDate check runs for m, my, s and sy, so an impossible day such as 31/02 never
+        ' reaches the DateTime constructor, which would throw.
+        If DateStrFormatM = "m" Or DateStrFormatM = "my" Then
             If Not IsDate(DateD & "/" & DateM & "/" & DateYStr) Then
                 DateMistake = True
                 Exit Sub
             End If
         End If
 
-        If DateStrFormatM = "s" Then
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then
             If Not IsDate(DateM & "/" & DateD & "/" & DateYStr) Then
                 DateMistake = True
                 Exit Sub

@@ -58,6 +58,20 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub PersonFormWithATwoDigitYearCultureRefusesAnImpossibleDay()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("fr-BE")
+        GetSystemDateFormat()
+        Assert.AreEqual("my", DateStrFormatM)
+        Dim f As New FrmUserInf
+        f.lblDate.Text = "29/02/2024"
+        TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
+        Assert.AreEqual(Expected(#2/29/2024#), Number(f.lblDateHeb.Text))
+        f.lblDate.Text = "31/02/2024"
+        TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
+        Assert.AreEqual(f.lblDate.Text, f.lblDateHeb.Text)
+    End Sub
+
+    <Test>
     Public Sub FamilyFormConvertsWeddingBothWays()
         Dim f As New frmFamily
         f.txtWedDate.Text = "14/03/2024"
