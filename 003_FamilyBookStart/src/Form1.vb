@@ -150,9 +150,9 @@ Public Class Form1
         ' Only a version string starting with a space falls through to enable all three buttons.
         If Mid(SetupVersion, 1, 1) = " " Then
         Else
-            ' The versions are compared as text, character by character. For example, "8.1" >
+            ' The versions are compared part by part as numbers. For example, "8.1" >
             ' "8.0", so Update is offered.
-            If SetupVersion > InstalledVersion Then
+            If IsVersionNewer(SetupVersion, InstalledVersion) Then
                 BtnInstall.Enabled = False
                 BtnRun.Enabled = True
                 BtnUpdate.Enabled = True
@@ -168,6 +168,20 @@ Public Class Form1
         BtnRun.Enabled = True
         BtnUpdate.Enabled = True
     End Sub
+
+    Private Function IsVersionNewer(ByVal a As String, ByVal b As String) As Boolean
+        Dim pa() As String = Split(a, ".")
+        Dim pb() As String = Split(b, ".")
+        Dim n As Int32
+        For n = 0 To Math.Max(pa.Length, pb.Length) - 1
+            Dim va As Double = 0
+            Dim vb As Double = 0
+            If n < pa.Length Then va = Val(pa(n))
+            If n < pb.Length Then vb = Val(pb(n))
+            If va <> vb Then Return va > vb
+        Next
+        Return False
+    End Function
 
     Private Sub ReadRegistry()
         ' A missing value gives Nothing, which leaves the path as "\FamilyBookView8.exe", so the
@@ -211,7 +225,7 @@ Public Class Form1
 
             ' Style 1 opens the setup normal and focused. The launcher then ends whether or not
             ' the setup existed.
-            Shell(FBFilesFolderSetupFile, 1)
+            Shell(Chr(34) & FBFilesFolderSetupFile & Chr(34), 1)
         End If
 
         End
@@ -222,7 +236,7 @@ Public Class Form1
 
         FBFilesFolderSetupFile = appPath & "\FBFiles\FamilyBookView8Setup.exe"
         If System.IO.File.Exists(FBFilesFolderSetupFile) Then
-            Shell(FBFilesFolderSetupFile, 1)
+            Shell(Chr(34) & FBFilesFolderSetupFile & Chr(34), 1)
 
         End If
         End
@@ -234,7 +248,7 @@ Public Class Form1
         InstalledFolderPathAndName = InstalledFolderPath & "\FamilyBookView8.exe"
         If System.IO.File.Exists(InstalledFolderPathAndName) Then
             ' The disc's FBFiles folder is passed as the viewer's command-line argument.
-            InstalledFolderPathAndName = InstalledFolderPath & "\FamilyBookView8.exe " & appPath & "\FBFiles"
+            InstalledFolderPathAndName = Chr(34) & InstalledFolderPath & "\FamilyBookView8.exe" & Chr(34) & " " & Chr(34) & appPath & "\FBFiles" & Chr(34)
             Shell(InstalledFolderPathAndName, 1)
         End If
         End

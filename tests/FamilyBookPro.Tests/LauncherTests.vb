@@ -61,13 +61,21 @@ Public Class LauncherTests
         AssertButtons(Start(), False, True, True)
     End Sub
 
+    <Test>
+    Public Sub UpdateIsOfferedForASetupWithATwoDigitVersion()
+        Microsoft.Win32.Registry.SetValue(Command, "ViewAppPath", installed)
+        File.Copy(GetType(Assert).Assembly.Location, Path.Combine(installed, "FamilyBookView8.exe")) ' 3.14
+        File.Copy(GetType(Microsoft.VisualBasic.Interaction).Assembly.Location, Path.Combine(folder, "FBFiles", "FamilyBookView8Setup.exe")) ' 10.0
+        AssertButtons(Start(), False, True, True)
+    End Sub
+
     ''' <summary>
     ''' Each button ends the program (End), so the click runs in a child test run (ClickInChildRun) and
-    ''' the program it starts, a script standing in for the viewer or its setup, writes its command line
-    ''' to started.txt beside it.
+    ''' the program it starts, a script standing in for the viewer or its setup, writes its name and its
+    ''' arguments, each after a "|", to started.txt beside it.
     ''' </summary>
     Private Function Click(ByVal button As String, ByVal program As String) As String
-        File.WriteAllText(program, "#!/bin/sh" & vbLf & "echo ""$0|$*"" >> ""$(dirname ""$0"")/started.txt""" & vbLf)
+        File.WriteAllText(program, "#!/bin/sh" & vbLf & "IFS='|'; echo ""$0|$*"" >> ""$(dirname ""$0"")/started.txt""" & vbLf)
         Process.Start("chmod", "+x """ & program & """").WaitForExit()
         Dim console As String = Environment.GetCommandLineArgs()(0) ' the console runs the tests in its own process
         Dim child As New ProcessStartInfo("mono", """" & console & """ """ & GetType(LauncherTests).Assembly.Location & """ --where ""method == ClickInChildRun"" --noresult")
@@ -93,6 +101,13 @@ Public Class LauncherTests
 
     <Test>
     Public Sub RunStartsTheInstalledViewerWithTheFBFilesPath()
+        Dim viewer As String = Path.Combine(installed, "FamilyBookView8.exe")
+        Assert.AreEqual(viewer & "|" & folder & "\FBFiles", Click("BtnRun_Click", viewer))
+    End Sub
+
+    <Test>
+    Public Sub RunFromAFolderWithSpacesGivesTheViewerItsFBFilesPathWhole()
+        folder = Path.Combine(folder, "Family Book Disc")
         Dim viewer As String = Path.Combine(installed, "FamilyBookView8.exe")
         Assert.AreEqual(viewer & "|" & folder & "\FBFiles", Click("BtnRun_Click", viewer))
     End Sub
