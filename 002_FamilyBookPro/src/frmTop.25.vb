@@ -10,12 +10,13 @@ Partial Public Class frmTop
         ' current display.
         Application.DoEvents()
         Dim gx As Graphics = Nothing
+        Dim Btm As Bitmap = Nothing
 
         Try
 
             Dim rect As Rectangle = Me.Bounds
             Dim pint As Point = rect.Location
-            Dim Btm As Bitmap = New Bitmap(varaiables.WReso, varaiables.HReso - TplTop.Height * 2)
+            Btm = New Bitmap(varaiables.WReso, varaiables.HReso - TplTop.Height * 2)
             gx = Graphics.FromImage(Btm)
             ' The destination point is shifted up by one and a half TplTop heights, and the bitmap
             ' is two TplTop heights shorter than the screen. For example, with HReso 1080 and
@@ -24,7 +25,7 @@ Partial Public Class frmTop
             gx.CopyFromScreen(Location, New Point(0, -TplTop.Height * 3 / 2), New Size(varaiables.WReso, varaiables.HReso))
             ' The name carries the date and time to the second, so two captures in the same second
             ' share one file name.
-            Dim aFileName As String = "FBPs" & " - -" & Format(Now, "ddMMyyyy") & "-" & Format(Now, "hhmmss") & ".jpg"
+            Dim aFileName As String = "FBPs" & " - -" & Format(Now, "ddMMyyyy") & "-" & Format(Now, "HHmmss") & ".jpg"
             ' The FBPrintScreen folder must already exist. Otherwise Save throws and the catch
             ' shows the message.
             Dim apath As String = varaiables.AppPath & "\" & "FBPrintScreen" & "\" & aFileName
@@ -38,10 +39,11 @@ Partial Public Class frmTop
             If varaiables.aLang = "Eng" Then
                 varaiables.msgStr = "A Picture Saved in Folder " & vbCrLf & varaiables.AppPath & "\" & "FBPrintScreen" & vbCrLf & " With the Name " & vbCrLf & aFileName
             End If
-            Btm.Dispose()
-            gx.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message)
+        Finally
+            If gx IsNot Nothing Then gx.Dispose()
+            If Btm IsNot Nothing Then Btm.Dispose()
         End Try
 
 
