@@ -484,7 +484,7 @@ pofff:
         Dim PicName As String
         Dim Saveto As String
 
-        PicName = "FBPs - -" & Format(Now, "ddMMyyyy") & "-" & Format(Now, "hhmmss") & ".jpg"
+        PicName = "FBPs - -" & Format(Now, "ddMMyyyy") & "-" & Format(Now, "HHmmss") & ".jpg"
 
         Saveto = AppPath & "\FBPrintScreen\" & PicName
 
