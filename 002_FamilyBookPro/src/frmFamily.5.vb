@@ -283,7 +283,7 @@ Partial Public Class frmFamily
             For i = ListBox1.Text + 1 To m_StrChildNum
                 m_StrKidNum = i
                 DeleteFamilyUsersByFamAndNum()
-                DeleteUsers()
+                If MaxRows <> 0 Then DeleteUsers()
             Next
             m_StrChildNum = ListBox1.Text
             UpdateFamilyInfo()
@@ -382,7 +382,7 @@ Partial Public Class frmFamily
                 m_StrImaDate = "11/11/1111"
                 m_StrKidNum = 22
                 DeleteFamilyUsersByFamAndNum()
-                DeleteUsers()
+                If MaxRows <> 0 Then DeleteUsers()
             End If
             If chkOneMother.Checked = True Then
                 m_StrParentOneSet = "Mother"
@@ -390,7 +390,7 @@ Partial Public Class frmFamily
                 m_StrAbaDate = "11/11/1111"
                 m_StrKidNum = 21
                 DeleteFamilyUsersByFamAndNum()
-                DeleteUsers()
+                If MaxRows <> 0 Then DeleteUsers()
             End If
         End If
 

@@ -323,6 +323,7 @@ Public Class FamilyTests
         f.ChkSecoundMerried.Checked = True
         Save(f)
         Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_pic WHERE userid=" & ron))
+        Assert.AreEqual("Ron", UserOf(id, 1, "UserBName"))
     End Sub
 
     <Test>
