@@ -167,10 +167,12 @@ Partial Public Class frm20Pics
     End Sub
     ''' <summary>
     ''' Does the reverse of findSubjectNumToText: the text comes in through SubTextCheck and the
-    ''' number goes out in SubNumCheck. It follows the same rules for no match and for duplicates.
+    ''' number goes out in SubNumCheck, which is -1 when nothing matches. When several entries
+    ''' match, the last one wins.
     ''' </summary>
     Private Sub findSubjectTextToNum()
         Dim sCount As Integer
+        SubNumCheck = -1
         For sCount = 0 To maxSubject - 1
             If subjectText(sCount) = SubTextCheck Then
                 SubNumCheck = subjectNum(sCount)
