@@ -342,6 +342,7 @@ Public Class frmDeploy
             FormFocusAddPics = "SavefrmTopAddPicDeploy"
             picStartDeploy = picStartfile
             frmLoaderShow()
+            picChanhed = False
 
         End If
 
