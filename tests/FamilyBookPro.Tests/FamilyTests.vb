@@ -277,6 +277,23 @@ Public Class FamilyTests
         Assert.AreEqual(1L, TestDb.Scalar("SELECT imaid FROM tbl_fam"))
     End Sub
 
+    ' Unticking the one-father box gives the mother's second-marriage box back, while a second
+    ' marriage is ticked.
+    <Test>
+    Public Sub UntickingOneFatherGivesTheMothersBoxBack()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        TestDb.Invoke(f, "BtnMoreSettings_Click_2", f, EventArgs.Empty)
+        Dim enabled As New List(Of Boolean)
+        For Each married As Boolean In {True, False}
+            f.ChkSecoundMerried.Checked = married
+            f.chkOneFather.Checked = True
+            f.chkOneFather.Checked = False
+            enabled.Add(f.chkMother.Enabled)
+        Next
+        Assert.AreEqual({True, False}, enabled.ToArray())
+        f.Close()
+    End Sub
+
     <Test>
     Public Sub SpecialSettingsKeepASingleParentFamilySingle()
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
@@ -289,6 +306,24 @@ Public Class FamilyTests
         Save(f)
         Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_child_fam WHERE famid=" & id))
         Assert.AreEqual("Avi", UserOf(id, 21, "UserBName"))
+    End Sub
+
+    <Test>
+    Public Sub SpecialSettingsOfASingleParentFamilyKeepTheChosenPersonsPictures()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtFamilyName.Text = "Levi" : f.chkOneFather.Checked = True
+        f.ListBox1.Text = "1" : Names(f)(1).Text = "Ron"
+        Save(f)
+        Dim id As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        Dim ron As Integer = CInt(UserOf(id, 1, "userid"))
+        TestDb.Exec("INSERT INTO tbl_pic (picname, famid, userid) VALUES ('ron.jpg', ?, ?)", id, ron)
+        m_StrUserId = ron ' as picking Ron in the relatives list leaves it
+        f = EditFamily(id)
+        TestDb.Invoke(f, "BtnSpecialOptions_Click", f, EventArgs.Empty)
+        f.ChkSecoundMerried.Checked = True
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_pic WHERE userid=" & ron))
+        Assert.AreEqual("Ron", UserOf(id, 1, "UserBName"))
     End Sub
 
     <Test>

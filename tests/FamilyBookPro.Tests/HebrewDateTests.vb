@@ -58,6 +58,20 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub PersonFormWithATwoDigitYearCultureRefusesAnImpossibleDay()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("fr-BE")
+        GetSystemDateFormat()
+        Assert.AreEqual("my", DateStrFormatM)
+        Dim f As New FrmUserInf
+        f.lblDate.Text = "29/02/2024"
+        TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
+        Assert.AreEqual(Expected(#2/29/2024#), Number(f.lblDateHeb.Text))
+        f.lblDate.Text = "31/02/2024"
+        TestDb.Invoke(f, "BtnConvertGtoH_Click", f, EventArgs.Empty)
+        Assert.AreEqual(f.lblDate.Text, f.lblDateHeb.Text)
+    End Sub
+
+    <Test>
     Public Sub FamilyFormConvertsWeddingBothWays()
         Dim f As New frmFamily
         f.txtWedDate.Text = "14/03/2024"
@@ -130,6 +144,15 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub DateOrderIsReadFromAPatternWithDots()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
+        GetSystemDateFormat()
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        GetSystemDateFormat()
+        Assert.AreEqual("m", DateStrFormatM)
+    End Sub
+
+    <Test>
     Public Sub EventsOfTheMonthIncludeTheFirstPersonAndFamily()
         TestDb.FreshDatabase()
         TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
@@ -146,6 +169,40 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub EventsOfAMonthAcrossTheHebrewNewYearAreListed()
+        TestDb.FreshDatabase()
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
+                      "VALUES ('Dan', 'Levi', 'Sara', 'Avi', '1990-06-05 00:00:00', '2020-06-05 00:00:00', 1, 'x', 'y', '078500110078500120', '8888', '0')")
+        TestDb.Scalar("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, WedDate, abaid, str2, var2) " &
+                      "VALUES ('Levi', 'Avi', 'Sara', '2000-06-01 00:00:00', '078500115', 'z', '0')")
+        CheckEventsByMonth()
+        ' October 2024 runs from 28 Elul 5784 to 29 Tishrei 5785.
+        DateMEvent = "10" : DateYEvent = "2024" : DateD = "01" : EventMonthPlusStus = "Non"
+        StartD = "1228" : EndD = "0129" : CurrentD = "1228"
+        CheckEventsByMonth()
+        Assert.AreEqual("HebBirth HebEnd HebWed", String.Join(" ", Enumerable.Range(1, UserDateMonthEventMax(0)).Select(Function(k) UserDateMonthEventType(0, k))))
+    End Sub
+
+    <Test>
+    Public Sub EventsOfTheMonthCountTheDaysFromToday()
+        TestDb.FreshDatabase()
+        ' Born on 10 April and 25 Adar II, died on 26 Adar II, married on 10 April and 27 Adar II.
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
+                      "VALUES ('Dan', 'Levi', 'Sara', 'Avi', '1990-04-10 00:00:00', '2020-06-05 00:00:00', 1, 'x', 'y', '078400625078400626', '8888', '0')")
+        TestDb.Scalar("INSERT INTO tbl_fam (FamilyName, FatherName, MotherName, WedDate, abaid, str2, var2) " &
+                      "VALUES ('Levi', 'Avi', 'Sara', '2000-04-10 00:00:00', '078400627', 'z', '0')")
+        Number("כב בניסן תשפד") ' the last day of April 2024, converted last as frmFirst's Loader does
+        CheckEventsByMonth()
+        ' April 2024 seen from the month before; today is 13 April, 5 Nisan 5784.
+        DateMEvent = "04" : DateYEvent = "2024" : DateD = "13" : EventMonthPlusStus = "Plus"
+        StartD = "0622" : EndD = "0722" : CurrentD = "0705"
+        CheckEventsByMonth()
+        Dim birthday As String = UserDateMonthDateInDays(0, 1)
+        Assert.AreEqual("EngBirth=" & birthday & " HebBirth=-9 HebEnd=-8 EngWed=" & birthday & " HebWed=-7",
+                        String.Join(" ", Enumerable.Range(1, UserDateMonthEventMax(0)).Select(Function(k) UserDateMonthEventType(0, k) & "=" & UserDateMonthDateInDays(0, k))))
+    End Sub
+
+    <Test>
     Public Sub OneTimeRepairsRebuildOldRows()
         TestDb.FreshDatabase()
         TestDb.Scalar("INSERT INTO tbl_user (UserBName, userDate, userEdate, userBurndateHeb, userEdateHeb, str4, var3) " &
@@ -159,5 +216,18 @@ Public Class HebrewDateTests
         Assert.AreEqual(Expected(#10/16/2023#) & Expected(#3/24/2024#), TestDb.Scalar("SELECT str4 FROM tbl_user"))
         Assert.AreEqual(Expected(#4/23/2024#), TestDb.Scalar("SELECT abaid FROM tbl_fam"))
         Assert.AreEqual(Expected(#4/23/2024#), TestDb.Scalar("SELECT str4 FROM tbl_fam"))
+    End Sub
+
+    <Test>
+    Public Sub OneTimeRepairsKeepTheNumberOfARowWithAnOldCode()
+        TestDb.FreshDatabase()
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userDate, userEdate, str4, var3) VALUES " &
+                      "('Dan', '2023-10-16 00:00:00', '1111-11-11 00:00:00', '0', '9999'), ('Ron', '1960-05-02 00:00:00', '1111-11-11 00:00:00', '072000205000000000', '0000')")
+        TestDb.Scalar("INSERT INTO tbl_fam (FamilyName, WedDate, abaid, var4) VALUES ('Levi', '2024-04-23 00:00:00', '0', '9'), ('Cohen', '1960-05-02 00:00:00', '072000205', '0')")
+        Dim first As New frmFirst
+        TestDb.Invoke(first, "FixUserHebDates")
+        TestDb.Invoke(first, "FixFamilyHebDates")
+        Assert.AreEqual("072000205000000000", TestDb.Scalar("SELECT str4 FROM tbl_user WHERE UserBName = 'Ron'"))
+        Assert.AreEqual("072000205", TestDb.Scalar("SELECT abaid FROM tbl_fam WHERE FamilyName = 'Cohen'"))
     End Sub
 End Class

@@ -93,6 +93,37 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 1: the enlarged view of 40 pictures steps back over each page's start and from the 1st
+    ' to the 40th, and forward from the 40th to the 1st; a double-click on the window's own
+    ' background leaves the grid as it is.
+    <Test>
+    Public Sub EnlargedViewWrapsBothWaysAndIgnoresABackgroundDoubleClick()
+        Jpeg("a.jpg")
+        For k As Integer = 1 To 40
+            AddPic("a.jpg", 5, 0, 0)
+        Next
+        FamUserIdEdit = 5
+        FormFocus20PicsShow = "ShowUserPic"
+        Dim f As New frm20Pics
+        Try
+            f.Show()
+            Dim click As New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)
+            TestDb.Invoke(f, "OnMouseDoubleClick", click)
+            Assert.IsFalse(f.PnlBigPic.Visible)
+            TestDb.Invoke(f, "newPictureBox_MouseDoubleClick", TestDb.Field(f, "arr20Pic")(1), click)
+            For k As Integer = 1 To 42
+                TestDb.Invoke(f, "BtnBack_Click", f, EventArgs.Empty)
+            Next
+            Assert.AreEqual(39, TestDb.Field(f, "iPicNum"))
+            For k As Integer = 1 To 42
+                TestDb.Invoke(f, "BtnPrevious_Click", f, EventArgs.Empty)
+            Next
+            Assert.AreEqual(1, TestDb.Field(f, "iPicNum"))
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Twenty family pictures fill one page: Forward stays off.
     <Test>
     Public Sub FamilyGalleryOfOnePageHasNoForward()
@@ -244,6 +275,59 @@ Public Class PictureTests
         End Try
     End Sub
 
+    ' Job 3: Select All and Save give the title to each of over a thousand pictures and tell of
+    ' pictures saved; saving one checked picture tells of one picture.
+    <Test>
+    Public Sub EditorSavesAllOfALargeCollectionAndTellsHowManyWereSaved()
+        TestDb.Scalar("WITH RECURSIVE n(k) AS (SELECT 1 UNION ALL SELECT k + 1 FROM n WHERE k < 1001) " &
+                      "INSERT INTO tbl_pic (picname, picsize, famid, userid, ZogId, defPic, pictitle, picdescribe, picdate, picperiod, userage, str1, var1, var2, var3) " &
+                      "SELECT 'a.jpg', 'L', 0, 5, 0, 0, 't', 'd', '1990-12-25 00:00:00', 'youth', '7', '8', 0, 0, 0 FROM n")
+        loadFamilyPictures() ' the card's family load, which leaves the shared "pictures" table the grid shows
+        FamUserIdEdit = 5
+        EditPicForm = "User"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.ChkSelectAll.Checked = True
+            TestDb.Invoke(f, "TxtPicTitle_Click", f, EventArgs.Empty)
+            f.TxtPicTitle.Text = "Trip"
+            TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+            Assert.AreEqual(1001L, TestDb.Scalar("SELECT count(*) FROM tbl_pic WHERE pictitle = 'Trip'"))
+            Assert.AreEqual("Pictures Detailes Saved", f.LblMessage.Text)
+            f.dtg.Rows(0).Cells("chk").Value = True
+            TestDb.Invoke(f, "dtg_CellContentClick", f, New DataGridViewCellEventArgs(0, 0))
+            TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+            Assert.AreEqual("Picture Detailes Saved", f.LblMessage.Text)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
+    ' Job 3: after Select All, unticking a picture and ticking it again keeps Delete for the
+    ' pictures ticked.
+    <Test>
+    Public Sub EditorKeepsDeleteAfterSelectAllAndTicksByHand()
+        Jpeg("a.jpg")
+        For k As Integer = 1 To 3
+            AddPic("a.jpg", 5, 0, 0)
+        Next
+        loadFamilyPictures() ' the card's family load, which leaves the shared "pictures" table the grid shows
+        FamUserIdEdit = 5
+        EditPicForm = "User"
+        Dim f As New frmEditPic
+        Try
+            f.Show()
+            f.ChkSelectAll.Checked = True
+            For Each ticked As Boolean In {False, True}
+                f.dtg.Rows(0).Cells("chk").Value = ticked
+                TestDb.Invoke(f, "dtg_CellContentClick", f, New DataGridViewCellEventArgs(0, 0))
+            Next
+            Assert.IsTrue(f.BtnDel.Visible)
+        Finally
+            f.Dispose()
+        End Try
+    End Sub
+
     ' Saving a couple's picture in the editor reloads the grid with all the couple's pictures.
     <Test>
     Public Sub EditorSaveReloadsCoupleGrid()
@@ -293,6 +377,40 @@ Public Class PictureTests
             p_StrDSize = "x"
             TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
             Assert.AreEqual("8", p_StrDSize)
+        Finally
+            add.Dispose()
+        End Try
+    End Sub
+
+    ' Job 5: after a save the subject window offers Add again for the next subject.
+    <Test>
+    Public Sub SubjectWindowAddsOneSubjectAfterAnother()
+        Dim s As New frmPicSubject
+        Try
+            s.Show()
+            For Each subject As String In {"Zoo", "Sea"}
+                TestDb.Invoke(s, "BtnAdd_Click", s, EventArgs.Empty)
+                s.txtSubject.Text = subject
+                TestDb.Invoke(s, "BtnSave_Click", s, EventArgs.Empty)
+                Assert.IsTrue(s.BtnAdd.Visible, subject)
+            Next
+            Assert.AreEqual("Trips,Zoo,Sea", TestDb.Scalar("SELECT group_concat(var1) FROM tbl_sys WHERE sysName = 'PicCategory'"))
+        Finally
+            s.Dispose()
+        End Try
+    End Sub
+
+    ' Job 4: a subject box whose text is no listed subject saves no subject, not the subject of
+    ' the box before it.
+    <Test>
+    Public Sub AddPicsSavesNoSubjectForAnUnlistedText()
+        Dim add As frmAddPics = FamilyBookPro.My.MyProject.Forms.frmAddPics
+        Try
+            add.Show()
+            add.CmbCategory1.Text = "Trips"
+            add.CmbCategory2.Text = "Unlisted"
+            TestDb.Invoke(add, "BtnSavePictures_Click", add, EventArgs.Empty)
+            Assert.AreEqual({subj, -1}, {p_StrPicCategory1, p_StrPicCategory2})
         Finally
             add.Dispose()
         End Try
@@ -418,6 +536,17 @@ Public Class PictureTests
         TestDb.Invoke(top, "BtnSaveDragPicCancel_Click_1", top, EventArgs.Empty)
         Assert.AreEqual(0L, TestDb.Scalar("SELECT COUNT(*) FROM tbl_pic"))
         Assert.AreEqual({0, 0}, {DragPicCount, DragPicUserCount(1)})
+    End Sub
+
+    ' Job 4: in the Big view a drop on a child's box is refused with the message that names the
+    ' regular view.
+    <Test>
+    Public Sub DropInBigViewAsksForTheRegularView()
+        Dim top As frmTop = Card()
+        top.cmbView.SelectedIndex = 1
+        Dim data As New DataObject(DataFormats.FileDrop, New String() {Jpeg("drop.jpg", Path.GetDirectoryName(picFolder), 40, 30)})
+        TestDb.Invoke(top, "newPictureBox_DragDrop", top.Controls.Find("Pic1", True)(0), New DragEventArgs(data, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy))
+        Assert.AreEqual("To add Pictures, App should be in Regular mode", msgStr)
     End Sub
 
     ''' <summary>The card with a picture dropped on the first child's box and checked on mouse-up.</summary>
@@ -569,6 +698,21 @@ Public Class PictureTests
             shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
         Next
         Assert.AreEqual({"m1.jpg", "m2.jpg", "m1.jpg"}, shown.ToArray())
+    End Sub
+    ' With more than five pictures, the press after the last shows the first again, and the next the second.
+    <Test>
+    Public Sub ChangePicturesWrapsOnceAfterTheLastOfSix()
+        Dim top As frmTop = Card()
+        For k As Integer = 1 To 6
+            Jpeg("m" & k & ".jpg") : AddPic("m" & k & ".jpg", 3, 0, 0)
+        Next
+        Dim shown As New List(Of String)
+        For k As Integer = 1 To 8
+            Loaded(TestDb.Field(top, "arrPic")(1))
+            TestDb.Invoke(top, "BtnChangePic_Click", top, EventArgs.Empty)
+            shown.Add(Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(1)).Replace("\", "/")))
+        Next
+        Assert.AreEqual({"m1.jpg", "m2.jpg", "m3.jpg", "m4.jpg", "m5.jpg", "m6.jpg", "m1.jpg", "m2.jpg"}, shown.ToArray())
     End Sub
     ' Job 7: Copy Pictures on the card copies each person's default picture into a new folder in
     ' FBPrintScreen named by the family.

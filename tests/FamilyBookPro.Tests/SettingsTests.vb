@@ -78,6 +78,15 @@ Public Class SettingsTests
         Assert.AreEqual("-65536", TestDb.Scalar("SELECT var2 FROM tbl_sys WHERE sysName = 'ColorSet'"))
     End Sub
 
+    <Test>
+    Public Sub SaveWithoutStartMusicKeepsNoStartMusic()
+        Dim f As frmSettings = OpenSettings()
+        f.ChkShowUserBigPic.Checked = False
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        NextStart()
+        Assert.AreEqual("Non", DefMusicPlay)
+    End Sub
+
     Private Function Sys(ByVal name As String, ByVal column As String) As Object
         Return TestDb.Scalar("SELECT " & column & " FROM tbl_sys WHERE sysName = '" & name & "'")
     End Function
@@ -161,6 +170,21 @@ Public Class SettingsTests
         Assert.AreEqual({"gone.jpg", "lost.jpg"}, f.LstMissingPic.Items)
         f.BtnDel.PerformClick()
         Assert.AreEqual("here.jpg", TestDb.Scalar("SELECT group_concat(picname) FROM tbl_pic"))
+        f.Dispose()
+    End Sub
+
+    ' A search that finds every file again takes Delete away, so the earlier list deletes nothing.
+    <Test>
+    Public Sub ManageDbDeletesNothingAfterASearchThatFindsEveryFile()
+        TestDb.Scalar("INSERT INTO tbl_pic (picname) VALUES ('back.jpg')")
+        Dim f As New frmManageDb
+        f.Show()
+        f.btnPicNoLink.PerformClick()
+        f.BtnDelMissingPic.PerformClick()
+        File.WriteAllText(Path.Combine(FBPicFolderLocation, "back.jpg"), "x")
+        f.BtnDelMissingPic.PerformClick()
+        f.BtnDel.PerformClick()
+        Assert.AreEqual("back.jpg", TestDb.Scalar("SELECT group_concat(picname) FROM tbl_pic"))
         f.Dispose()
     End Sub
 
