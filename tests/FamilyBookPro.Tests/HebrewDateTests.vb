@@ -4,7 +4,7 @@ Imports FamilyBookPro
 
 ''' <summary>
 ''' Hebrew dates checked against System.Globalization.HebrewCalendar: both conversions, the numbers
-''' that HebrewDateToNumber builds through 001's helpers, the month's events and the one-time repairs.
+''' that HebrewDateToNumber builds through the Hebrew-date helpers, the month's events and the one-time repairs.
 ''' </summary>
 <TestFixture, Apartment(Threading.ApartmentState.STA)>
 Public Class HebrewDateTests
