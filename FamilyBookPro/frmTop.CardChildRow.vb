@@ -429,7 +429,7 @@ Partial Public Class frmTop
         End If                                                       'End of Placement Check
         TlpH = TlpW * 2                                              'Calculate TlpH To Be TlpW X 2
         ' Gap on each side of the children row. It multiplies the children's column width, sized
-        ' as in aoChildSetup, by the children count. Example: width 1200, width 128 and 5 children give (1200 - 640) /
+        ' as in aoChildSetup, by the children count. Example: panel 1200, column 128 and 5 children give (1200 - 640) /
         ' 2 = 280.
         Dim TlpWC As Integer = HChild * 1 / 2                        'Children Column Width, Sized As In aoChildSetup
         If (TlpWC * cFamNumSetEndC > WReso) Then
