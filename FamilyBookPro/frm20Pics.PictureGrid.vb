@@ -598,9 +598,7 @@ Partial Public Class frm20Pics
         findIfIconExistStr = FBIconPath & "\FB_Lock.png"
         findIfIconExist()
         If findIfIconExistBoolean Then
-            Dim oldIcon As Image = BtnRelease.BackgroundImage
-            BtnRelease.BackgroundImage = Image.FromFile(findIfIconExistStr)
-            If oldIcon IsNot Nothing Then oldIcon.Dispose()
+            SetBackgroundIcon(BtnRelease, findIfIconExistStr)
             BtnRelease.BackgroundImageLayout = ImageLayout.Center
         End If
     End Sub
@@ -614,9 +612,7 @@ Partial Public Class frm20Pics
         findIfIconExistStr = FBIconPath & "\FB_Unlock.png"
         findIfIconExist()
         If findIfIconExistBoolean Then
-            Dim oldIcon As Image = BtnRelease.BackgroundImage
-            BtnRelease.BackgroundImage = Image.FromFile(findIfIconExistStr)
-            If oldIcon IsNot Nothing Then oldIcon.Dispose()
+            SetBackgroundIcon(BtnRelease, findIfIconExistStr)
             BtnRelease.BackgroundImageLayout = ImageLayout.Center
         End If
     End Sub

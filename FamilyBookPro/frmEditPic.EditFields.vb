@@ -265,7 +265,7 @@ Partial Public Class frmEditPic
         findIfIconExist()
         ' The icon is loaded only when the file is found. The back color is set either way, so the
         ' lock state stays visible without the image.
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockTitle, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockTitle, findIfIconExistStr)
         BtnLockTitle.BackColor = Color.Red
 
     End Sub
@@ -276,7 +276,7 @@ Partial Public Class frmEditPic
         p_LockTitle = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockTitle, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockTitle, findIfIconExistStr)
         BtnLockTitle.BackColor = Color.Yellow
 
     End Sub
@@ -296,7 +296,7 @@ Partial Public Class frmEditPic
         p_LockDescribe = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDescribe, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockDescribe, findIfIconExistStr)
         BtnLockDescribe.BackColor = Color.Red
 
     End Sub
@@ -307,7 +307,7 @@ Partial Public Class frmEditPic
         p_LockDescribe = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDescribe, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockDescribe, findIfIconExistStr)
         BtnLockDescribe.BackColor = Color.Yellow
 
     End Sub
@@ -327,7 +327,7 @@ Partial Public Class frmEditPic
         p_LockDate = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDate, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockDate, findIfIconExistStr)
         BtnLockDate.BackColor = Color.Red
 
     End Sub
@@ -338,7 +338,7 @@ Partial Public Class frmEditPic
         p_LockDate = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockDate, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockDate, findIfIconExistStr)
         BtnLockDate.BackColor = Color.Yellow
 
     End Sub
@@ -357,7 +357,7 @@ Partial Public Class frmEditPic
         p_LockPeriod = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockPeriod, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockPeriod, findIfIconExistStr)
         BtnLockPeriod.BackColor = Color.Red
 
     End Sub
@@ -368,7 +368,7 @@ Partial Public Class frmEditPic
         p_LockPeriod = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockPeriod, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockPeriod, findIfIconExistStr)
         BtnLockPeriod.BackColor = Color.Yellow
 
     End Sub
@@ -388,7 +388,7 @@ Partial Public Class frmEditPic
         p_LockAge = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockAge, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockAge, findIfIconExistStr)
         BtnLockAge.BackColor = Color.Red
 
     End Sub
@@ -399,7 +399,7 @@ Partial Public Class frmEditPic
         p_LockAge = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockAge, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockAge, findIfIconExistStr)
         BtnLockAge.BackColor = Color.Yellow
 
     End Sub
@@ -418,7 +418,7 @@ Partial Public Class frmEditPic
         p_LockSubject1 = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject1, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockSubject1, findIfIconExistStr)
         BtnLockSubject1.BackColor = Color.Red
 
     End Sub
@@ -429,7 +429,7 @@ Partial Public Class frmEditPic
         p_LockSubject1 = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject1, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockSubject1, findIfIconExistStr)
         BtnLockSubject1.BackColor = Color.Yellow
 
     End Sub
@@ -448,7 +448,7 @@ Partial Public Class frmEditPic
         p_LockSubject2 = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject2, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockSubject2, findIfIconExistStr)
         BtnLockSubject2.BackColor = Color.Red
 
     End Sub
@@ -459,7 +459,7 @@ Partial Public Class frmEditPic
         p_LockSubject2 = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject2, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockSubject2, findIfIconExistStr)
         BtnLockSubject2.BackColor = Color.Yellow
 
     End Sub
@@ -479,7 +479,7 @@ Partial Public Class frmEditPic
         p_LockSubject3 = True
         findIfIconExistStr = FBIconPath + "\FB_Lock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject3, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockSubject3, findIfIconExistStr)
         BtnLockSubject3.BackColor = Color.Red
 
     End Sub
@@ -490,7 +490,7 @@ Partial Public Class frmEditPic
         p_LockSubject3 = False
         findIfIconExistStr = FBIconPath + "\FB_Unlock.png"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetLockIcon(BtnLockSubject3, findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnLockSubject3, findIfIconExistStr)
         BtnLockSubject3.BackColor = Color.Yellow
 
     End Sub
@@ -759,12 +759,6 @@ Partial Public Class frmEditPic
         subject2UnLocker()
         Subject3UnLocker()
 
-    End Sub
-
-    Private Sub SetLockIcon(ByVal btn As Control, ByVal iconPath As String)
-        Dim oldImage As Image = btn.BackgroundImage
-        btn.BackgroundImage = Bitmap.FromFile(iconPath)
-        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub AllPicHideSet()

@@ -208,9 +208,7 @@ Partial Public Class frmFamily
                 findIfIconExistStr = FBIconPath + "\FB_Cancel.png"
                 Call findIfIconExist()
                 If findIfIconExistBoolean = True Then
-                    Dim oldConflictPreviesImage As System.Drawing.Image = BtnConflictPrevies.BackgroundImage
-                    BtnConflictPrevies.BackgroundImage = System.Drawing.Image.FromFile(findIfIconExistStr)
-                    If oldConflictPreviesImage IsNot Nothing Then oldConflictPreviesImage.Dispose()
+                    SetBackgroundIcon(BtnConflictPrevies, findIfIconExistStr)
 
                 End If
                 BtnConflictPrevies.Visible = True

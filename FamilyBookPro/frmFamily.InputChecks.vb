@@ -89,9 +89,7 @@ Partial Public Class frmFamily
             If findIfIconExistBoolean Then
                 ' The file is loaded only when findIfIconExist reported it present, so a missing
                 ' icon leaves the old background.
-                Dim oldHomeImage As System.Drawing.Image = BtnHome.BackgroundImage
-                BtnHome.BackgroundImage = System.Drawing.Image.FromFile(findIfIconExistStr)
-                If oldHomeImage IsNot Nothing Then oldHomeImage.Dispose()
+                SetBackgroundIcon(BtnHome, findIfIconExistStr)
                 BtnHome.BackgroundImageLayout = ImageLayout.Stretch
             End If
             ' ColorSelectInt 0 falls back to DeepSkyBlue; any other value is read as a packed ARGB

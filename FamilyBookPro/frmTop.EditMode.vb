@@ -43,8 +43,7 @@ Partial Public Class frmTop
             If findIfIconExistBoolean = True Then
                 ' The background changes only when the icon file is found; otherwise the old image
                 ' stays. Image.FromFile keeps the file locked until the image is disposed.
-                If BtnShow.BackgroundImage IsNot Nothing Then BtnShow.BackgroundImage.Dispose()
-                BtnShow.BackgroundImage = Image.FromFile(findIfIconExistStr)
+                SetBackgroundIcon(BtnShow, findIfIconExistStr)
             End If
 
             iFamCount = 1
@@ -262,8 +261,7 @@ Partial Public Class frmTop
             findIfIconExistStr = FBIconPath & "\FB_Edit.png"
             findIfIconExist()
             If findIfIconExistBoolean = True Then
-                If BtnShow.BackgroundImage IsNot Nothing Then BtnShow.BackgroundImage.Dispose()
-                BtnShow.BackgroundImage = Image.FromFile(findIfIconExistStr)
+                SetBackgroundIcon(BtnShow, findIfIconExistStr)
             End If
 
             iFamCount = 1

@@ -679,7 +679,7 @@ Partial Public Class frmTop
     Private Sub TmrFamilyPicFalse()
         findIfIconExistStr = FBIconPath & "\FB_Play.ico"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetPicStartFamImage(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnPicStartFam, findIfIconExistStr)
 
         BtnPicStartFam.BackColor = Color.Green
         tmrFamilyPic.Enabled = False
@@ -688,19 +688,13 @@ Partial Public Class frmTop
     Private Sub TmrFamilyPicTrue()
         findIfIconExistStr = FBIconPath & "\FB_Stop.ico"
         findIfIconExist()
-        If findIfIconExistBoolean = True Then SetPicStartFamImage(findIfIconExistStr)
+        If findIfIconExistBoolean = True Then SetBackgroundIcon(BtnPicStartFam, findIfIconExistStr)
 
         BtnPicStartFam.BackColor = Color.Red
         tmrFamilyPic.Enabled = True
         ' PicTiming is in seconds, for example 5 gives 5000 ms. It must be at least 1, because the
         ' timer rejects an interval of 0.
         tmrFamilyPic.Interval = PicTiming * 1000
-    End Sub
-
-    Private Sub SetPicStartFamImage(ByVal iconPath As String)
-        Dim oldImage As System.Drawing.Image = BtnPicStartFam.BackgroundImage
-        BtnPicStartFam.BackgroundImage = System.Drawing.Image.FromFile(iconPath)
-        If oldImage IsNot Nothing Then oldImage.Dispose()
     End Sub
 
     Private Sub LstPicFam_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles LstPicFam.Click

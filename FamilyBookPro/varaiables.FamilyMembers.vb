@@ -461,6 +461,15 @@ line1:
             findIfIconExistBoolean = False
         End If
     End Sub
+    ''' <summary>
+    ''' Puts the icon file on the control's background and disposes the image it replaces, which
+    ''' would otherwise keep its file locked.
+    ''' </summary>
+    Public Sub SetBackgroundIcon(ByVal ctl As Control, ByVal iconPath As String)
+        Dim oldImage As Image = ctl.BackgroundImage
+        ctl.BackgroundImage = Image.FromFile(iconPath)
+        If oldImage IsNot Nothing Then oldImage.Dispose()
+    End Sub
     Public Sub findIfFileExist()
 
 
