@@ -13,6 +13,17 @@ Partial Public Class frmTop
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
+    ''' The width of one children's column: half of HChild, narrowed so that all cFamNumSetEndC
+    ''' columns fit WReso.
+    ''' </summary>
+    Private Function ChildColumnWidth() As Integer
+        ChildColumnWidth = HChild * 1 / 2
+        If (ChildColumnWidth * cFamNumSetEndC > WReso) Then
+            ChildColumnWidth = WReso / (cFamNumSetEndC)
+        End If
+    End Function
+
+    ''' <summary>
     ''' Builds one table for slots cFamNumSetStartC to cFamNumSetEndC, one column each, and on load
     ''' adds the Garas rows. Status, aLang and cFamNum decide visibility, text and font size.
     ''' </summary>
@@ -34,10 +45,7 @@ Partial Public Class frmTop
         ' HChild * 1 / 2 is floating division, and storing it in an Integer rounds half to even:
         ' 301 gives 150 and 303 gives 152. The row is then narrowed so all columns fit WReso: 10
         ' columns of 150 on a width of 1280 become 128 each.
-        TlpW = HChild * 1 / 2                                         'Set TlpW (TableLayoutPanel Width) to HChild X 1 / 2
-        If (TlpW * cFamNumSetEndC > WReso) Then                       'If TlpW Greater Then WReso
-            TlpW = WReso / (cFamNumSetEndC)                           'Make TlpW Smaller
-        End If                                                        'End of Placement Check
+        TlpW = ChildColumnWidth()                                     'Set TlpW (TableLayoutPanel Width) to HChild X 1 / 2, Smaller If the Row Is Wider Then WReso
         ' Cells are twice as tall as wide, so 128 wide gives 256 high.
         TlpH = TlpW * 2                                               'Calculate TlpH To Be TlpW X 2
 
@@ -431,11 +439,7 @@ Partial Public Class frmTop
         ' Gap on each side of the children row. It multiplies the children's column width, sized
         ' as in aoChildSetup, by the children count. Example: panel 1200, column 128 and 5 children give (1200 - 640) /
         ' 2 = 280.
-        Dim TlpWC As Integer = HChild * 1 / 2                        'Children Column Width, Sized As In aoChildSetup
-        If (TlpWC * cFamNumSetEndC > WReso) Then
-            TlpWC = WReso / (cFamNumSetEndC)
-        End If
-        PnlSetW = (Me.PnlSetW - (TlpWC * cFamNumSetEndC)) / 2       'Calculate PnlSetW Variable To Be (Panel Width - Children Width) / 2
+        PnlSetW = (Me.PnlSetW - (ChildColumnWidth() * cFamNumSetEndC)) / 2       'Calculate PnlSetW Variable To Be (Panel Width - Children Width) / 2
         If PnlSetW < 0 Then PnlSetW = 0                              'No Room Left Beside Children Wider Then the Panel
         qq = TlpW * rr                                               'Need to Find out if TlpW is getting bigger then PnlSetW, If So Make TlpW smaller.
 

@@ -57,9 +57,7 @@ Partial Public Class frmTop
 
         ''Width of all Garosa tables.
         ' The children's row is sized as in aoChildSetup, from the children count.
-        Dim PicShellWC As Integer = CInt(HChild * 1 / 2)
-        If (PicShellWC * cFamNumSetEndC) > WReso Then PicShellWC = CInt(WReso / cFamNumSetEndC)
-        PnlGrosaW = CInt((PnlSetW - (PicShellWC * cFamNumSetEndC)) / 2)
+        PnlGrosaW = CInt((PnlSetW - (ChildColumnWidth() * cFamNumSetEndC)) / 2)
         If PnlGrosaW < 0 Then PnlGrosaW = 0
 
         ' Centers the strip inside PnlGrosaW. For example, PnlSetW 1000, PicShellW 100 and
