@@ -302,6 +302,7 @@ L0:
             Dim aFileNameStr As String = aFileInfo.Name
             aFileNameStr = Path.GetFileNameWithoutExtension(aFileNameStr)
             lblMapName.Text = aFileNameStr
+            dialogFileStream.Close()
             If Not File.Exists(aFilePath) Then
                 File.Create(aFilePath).Dispose()
             End If

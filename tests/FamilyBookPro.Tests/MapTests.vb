@@ -191,6 +191,8 @@ Public Class MapTests
         top.OpenFileMap.FileName = MapFile("three")
         Assert.AreEqual("Seq", OpenMap(seq))
         Assert.AreEqual(before, shown())
+        ' Nothing holds the opened seq any more, so it can be written over.
+        Call New FileStream(seq, FileMode.Open, FileAccess.ReadWrite, FileShare.None).Dispose()
         ' And the seq's name left in the dialog does not start a map open in the Seq folder.
         top.cmbView.SelectedIndex = 3
         Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
