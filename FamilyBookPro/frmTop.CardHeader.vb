@@ -7,9 +7,9 @@ Partial Public Class frmTop
     Private Sub tlpFamMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Me.MouseMove
 
         Dim TblPnLMove As TableLayoutPanel
-        ' Sender must be a TableLayoutPanel; DirectCast throws InvalidCastException for any other
-        ' control.
-        TblPnLMove = DirectCast(sender, TableLayoutPanel)
+        ' The form's own mouse moves come here as well; only a card goes on.
+        TblPnLMove = TryCast(sender, TableLayoutPanel)
+        If TblPnLMove Is Nothing Then Exit Sub
 
         For i = tlpFamUp To tlpFamDown
             ' Boxes are matched by the name "tlpFam" plus their index, so names must stay in step
