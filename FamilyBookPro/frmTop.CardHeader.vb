@@ -79,7 +79,8 @@ Partial Public Class frmTop
         Dim o As Integer
         Dim FilterColorMouseUp As Integer
 
-        TblPnLMove = DirectCast(sender, TableLayoutPanel)
+        TblPnLMove = TryCast(sender, TableLayoutPanel)
+        If TblPnLMove Is Nothing Then Exit Sub
 
         If SizeMove = "sizeA" Or SizeMove = "sizeW" Or SizeMove = "sizeH" Or SizeMove = "move" Then
             For i = tlpFamUp To tlpFamDown

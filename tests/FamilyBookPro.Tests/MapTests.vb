@@ -134,6 +134,12 @@ Public Class MapTests
         Assert.AreEqual(before, {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds})
     End Sub
     <Test>
+    Public Sub ReleaseOverTheFormItselfOpensNoUndoStep()
+        MapOfThree()
+        Invoke(top, "tlpFamMouseUp", top, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+        Assert.IsFalse(top.BtnUndoMap.Enabled)
+    End Sub
+    <Test>
     Public Sub MalformedMapFileStopsTheOpen()
         MapOfThree()
         File.WriteAllText(MapFile("bad"), "x;1" & vbCrLf)
