@@ -613,7 +613,8 @@ Partial Public Class frmTop
 
         Dim tlpFamC As TableLayoutPanel
 
-        tlpFamC = DirectCast(sender, TableLayoutPanel)
+        tlpFamC = TryCast(sender, TableLayoutPanel)
+        If tlpFamC Is Nothing Then Exit Sub
 
         Dim cnt As Integer
 

@@ -134,6 +134,13 @@ Public Class MapTests
         Assert.AreEqual(before, {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds})
     End Sub
     <Test>
+    Public Sub PressOverTheFormItselfStartsNoCardMove()
+        MapOfThree()
+        Dim before As Object = Field(top, "SizeMove")
+        Invoke(top, "tlpFamMouseDown", top, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
+        Assert.AreEqual(before, Field(top, "SizeMove"))
+    End Sub
+    <Test>
     Public Sub ReleaseOverTheFormItselfOpensNoUndoStep()
         MapOfThree()
         Invoke(top, "tlpFamMouseUp", top, New MouseEventArgs(MouseButtons.Left, 1, 2, 2, 0))
