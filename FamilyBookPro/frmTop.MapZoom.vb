@@ -21,6 +21,7 @@ Partial Public Class frmTop
         Dim w0 As Integer
         Dim DrawBaseMade As Single
         Dim newTrackbarValue As Single
+        Dim lastTrackbarValue As Single = trckbarValue
 
         If Me.ManualDrag = False Then
             h0 = Me.PnlSet.Height
@@ -37,7 +38,7 @@ Partial Public Class frmTop
                 newTrackbarValue = 1.1
             End If
             If Me.SetDorDownOrUp = "non" Then
-                newTrackbarValue = trckbarValue / 100
+                newTrackbarValue = trckbarValue / 100 / lastTrackbarValue
             End If
 
 
@@ -356,7 +357,7 @@ Partial Public Class frmTop
                     Else
                         ' Current geometry is multiplied by the factor chosen above. With Minus1,
                         ' a panel at left 200 and width 400 moves to 180 and becomes 360 wide.
-                        ' With "non" the factor is the absolute trackbar fraction.
+                        ' With "non" the factor is the new trackbar fraction over the last one.
                         left = (Me.tlpFam(i).Left * newTrackbarValue)
                         top = (Me.tlpFam(i).Top * newTrackbarValue)
                         width = (Me.tlpFam(i).Width * newTrackbarValue)

@@ -187,6 +187,17 @@ Public Class MapTests
         Assert.AreEqual("Hide", File.ReadAllLines(MapFile("two"))(2).Split(";"c)(14))
     End Sub
     <Test>
+    Public Sub DraggingTheZoomInStepsSizesTheCardsToTheChosenZoom()
+        MapOfThree()
+        Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
+        Dim width As Integer = cards(1).Width
+        For Each value As Integer In {80, 70}
+            top.TrackBar2.Value = value
+            Invoke(top, "TrackBar2_Scroll_1", top.TrackBar2, EventArgs.Empty)
+        Next
+        Assert.AreEqual(width * 70 / 90, cards(1).Width, 2)
+    End Sub
+    <Test>
     Public Sub SeqOfThreeFamiliesSavedAndReopenedFromTheSeqFolderShowsThemInTheirPlacesAndAMapOpenStartsInTheMapFolder()
         top = MainWindowTests.OpenMain()
         MainWindowTests.AddPerson(5, "Avraham", "Cohen", #1/1/1920#, 1)
