@@ -476,7 +476,8 @@ Partial Public Class frmTop
         HandlerCheck()
         If HandlerUse = False Then Exit Sub
 
-        Dim btnu As Button = CType(sender, Button)
+        Dim btnu As Button = TryCast(sender, Button)
+        If btnu Is Nothing Then Exit Sub
 
         Dim bU As Integer = 1
         While bU < 25
@@ -547,7 +548,8 @@ Partial Public Class frmTop
         HandlerCheck()
         If HandlerUse = False Then Exit Sub
 
-        Dim btnu As Button = CType(sender, Button)
+        Dim btnu As Button = TryCast(sender, Button)
+        If btnu Is Nothing Then Exit Sub
 
         Dim bU As Integer = 1
         While bU < 25
@@ -611,7 +613,8 @@ Partial Public Class frmTop
         HandlerCheck()
         If HandlerUse = False Then Exit Sub
 
-        Dim btnu As Button = CType(sender, Button)
+        Dim btnu As Button = TryCast(sender, Button)
+        If btnu Is Nothing Then Exit Sub
 
         Dim bU As Integer = 1
         While bU < 23
@@ -628,7 +631,8 @@ Partial Public Class frmTop
         HandlerCheck()
         If HandlerUse = False Then Exit Sub
 
-        Dim btnu As Button = CType(sender, Button)
+        Dim btnu As Button = TryCast(sender, Button)
+        If btnu Is Nothing Then Exit Sub
 
         Dim bU As Integer = 1
         While bU < 25
@@ -645,7 +649,8 @@ Partial Public Class frmTop
         HandlerCheck()
         If HandlerUse = False Then Exit Sub
 
-        Dim btnu As Button = CType(sender, Button)
+        Dim btnu As Button = TryCast(sender, Button)
+        If btnu Is Nothing Then Exit Sub
 
         Dim bU As Integer = 1
         While bU < 23
@@ -662,7 +667,8 @@ Partial Public Class frmTop
         HandlerCheck()
         If HandlerUse = False Then Exit Sub
 
-        Dim btnu As Button = CType(sender, Button)
+        Dim btnu As Button = TryCast(sender, Button)
+        If btnu Is Nothing Then Exit Sub
 
         Dim bU As Integer = 1
         While bU < 23

@@ -126,11 +126,12 @@ Public Class MapTests
         Assert.AreEqual(added, cards(2).Location)
     End Sub
     <Test>
-    Public Sub PointerMovingOverTheFormItselfLeavesTheCardsAlone()
+    Public Sub PointerMovingOverAndOutOfTheFormItselfLeavesTheCardsAlone()
         MapOfThree()
         Dim cards() As TableLayoutPanel = CType(Field(top, "tlpFam"), TableLayoutPanel())
         Dim before() As Rectangle = {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds}
         Invoke(top, "tlpFamMouseMove", top, New MouseEventArgs(MouseButtons.None, 0, 2, 2, 0))
+        Invoke(top, "OnMouseLeave", EventArgs.Empty)
         Assert.AreEqual(before, {cards(1).Bounds, cards(2).Bounds, cards(3).Bounds})
     End Sub
     <Test>
