@@ -385,9 +385,9 @@ Public Class frmEditHistory
     End Sub
 
     Private Sub TxtHis_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtHis.TextChanged
-        ' ContTxtNum still holds the count from the previous change. Once it equals 254, the
-        ' TxtHis.MaxLength, this handler returns before recounting or showing Save.
-        If ContTxtNum = 254 Then Exit Sub
+        ' ContTxtNum still holds the count from the previous change. Only a count over 254, the
+        ' TxtHis.MaxLength, makes this handler return before recounting or showing Save.
+        If ContTxtNum > 254 Then Exit Sub
         ' In Edit mode, typing cancels a pending delete confirmation and relocation.
         If AddHisStatus = "Edit" Then
             resetDelBtn()

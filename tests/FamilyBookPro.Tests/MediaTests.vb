@@ -91,6 +91,22 @@ Public Class MediaTests
         Assert.AreEqual("3,1,2", Column("SELECT faminfoid AS x FROM tbl_fam_info ORDER BY [order]"))
     End Sub
 
+    ' A paragraph of the full 254 characters, opened for edit and shortened, is counted again
+    ' and offers Save.
+    <Test>
+    Public Sub HistoryEditOfAFullParagraphCountsAndOffersSave()
+        loadFamilyHistory()
+        Dim f As New frmEditHistory
+        f.Show()
+        AddParagraph(f, New String("a"c, 254), 0)
+        TestDb.Invoke(f, "BtnEditInf_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(2, 0))
+        f.TxtHis.Text = New String("a"c, 250)
+        Assert.AreEqual("250", f.lblTxtCount.Text)
+        Assert.IsTrue(f.BtnSave.Visible)
+        f.Close()
+    End Sub
+
     <Test>
     Public Sub VideoLinkKeepsItsPeriodAndPlaysFromStartToEnd()
         File.WriteAllText(Path.Combine(FBVidFolderLocation, "clip.mp4"), "")
