@@ -387,8 +387,8 @@ Partial Public Class frmEditPic
     End Sub
 
     Private Sub BtnAddPic_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnAddPic.Click
-        ' If the import dialog replaces this value with the cancel value, PicEdited stays False
-        ' below.
+        ' If the import dialog replaces this value with the cancel value, PicEdited keeps what
+        ' earlier adds and edits set below.
         FormFocusAddPics = "SavefrmEditAddPicsParameters"
         ' A "Choose" click opens the file dialog and, unless it is cancelled, falls through to
         ' "Load" in the same click.
@@ -462,9 +462,7 @@ Partial Public Class frmEditPic
         ' instead of being raised.
         On Error Resume Next
         Application.DoEvents()
-        If FormFocusAddPics = "CancelfrmAddPicsParameters" Then
-            PicEdited = False
-        Else
+        If FormFocusAddPics <> "CancelfrmAddPicsParameters" Then
             PicEdited = True
 
         End If

@@ -672,6 +672,29 @@ Public Class PictureTests
         Assert.IsTrue(inFront, "the editor is in front of the main window")
     End Sub
 
+    ' Job 3: an add cancelled in frmAddPics after one that saved still has Home reload the card,
+    ' which then shows the picture added.
+    <Test>
+    Public Sub EditorHomeShowsAddedPictureAfterACancelledAdd()
+        Dim top As frmTop = Card()
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Dim t As Timer = TestDb.WhenShown(Of frmEditPic)(Sub(f)
+                                                             For Each title As String In {"Kept", Nothing}
+                                                                 f.OpnFiles.FileName = Jpeg("kept.jpg", Path.GetDirectoryName(picFolder), 40, 30)
+                                                                 f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load")
+                                                                 Dim s As Timer = If(title Is Nothing, TestDb.WhenShown(Of frmAddPics)(Sub(a) TestDb.Invoke(a, "BtnCancel_Click", a, EventArgs.Empty)), SaveDetailsWhenAsked(title))
+                                                                 TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
+                                                                 s.Stop()
+                                                             Next
+                                                             TestDb.Invoke(f, "BtnHome_Click", f, EventArgs.Empty)
+                                                         End Sub)
+        TestDb.Invoke(top, "HandleDynamicButtonAddPicClick", top.Controls.Find("BtnAddPic21", True)(0), EventArgs.Empty)
+        t.Stop()
+        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
+        Dim name As String = CStr(TestDb.Scalar("SELECT picname FROM tbl_pic WHERE realpicname = 'kept.jpg'"))
+        Assert.AreEqual(name, Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(21)).Replace("\", "/")))
+    End Sub
+
     ' Job 8: the card's screenshot is saved in FBPrintScreen, and the viewer is given that file.
     <Test>
     Public Sub CardScreenshotIsSavedInPrintScreenFolder()
