@@ -311,14 +311,14 @@ AfterSavingChangeChildInTheNewFamily:
 							' The partial-date rules apply only when the text is not a valid date
 							' or the mask is not full.
 							If IsDate(txtFatherDate.Text) = False Or txtFatherDate.MaskFull = False Then
-								If s_StrDateDay = "00" And s_StrDateMonth = "00" Then 'User left types only the year in order to set the user
+								If s_StrDateDay = "00" And s_StrDateMonth = "00" AndAlso IsDate("11/11/" & Mid(txtFatherDate.Text, 7, 4)) = True Then 'User left types only the year in order to set the user
 									txtFatherDate.BackColor = Color.AliceBlue
 									' Year only: "00/00/1975" is stored as 11/11/1975 with size
 									' "4".
 									u_StrBurnD = CDate("11/11/" & Mid(txtFatherDate.Text, 7, 4))
 									u_StrDSize = "4"
 								Else
-									If s_StrDateDay = "00" Then
+									If s_StrDateDay = "00" AndAlso IsDate("11/" & Mid(txtFatherDate.Text, 4, 7)) = True Then
 										txtFatherDate.BackColor = Color.AliceBlue
 										' Day missing: "00/05/1975" becomes "11/" & "05/1975" =
 										' 11/05/1975, with size "6".

@@ -84,6 +84,15 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub AFathersDateWithTheYearLeftBlankSavesTheFamilyWithoutIt()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtFatherDate.Text = "00/00/"
+        Save(f)
+        Assert.AreEqual(1111, CDate(UserOf(1, 21, "userDate")).Year)
+    End Sub
+
+    <Test>
     Public Sub AddingTheFirstFamilyAgainIsCaughtAsDuplicate()
         AddFamily("Avi", "Dina", "Levi")
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
