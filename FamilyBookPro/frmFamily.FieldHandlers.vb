@@ -447,12 +447,14 @@ NextVIsOk:
 
     Private Sub txtFatherDate_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFatherDate.TextChanged
         CheckTreeTxtFileds()
+        txtFatherDate.BackColor = System.Drawing.Color.White
 
     End Sub
 
     Private Sub txtMotherDate_TextChanged1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMotherDate.TextChanged
 
         CheckTreeTxtFileds()
+        txtMotherDate.BackColor = System.Drawing.Color.White
 
 
     End Sub

@@ -19,6 +19,7 @@ Partial Public Class frmFamily
             TmrMessage.Enabled = True
 
             snia = 0
+            Exit Sub
         End If
         ' The 20-child cap keeps child slots 1 to 20 apart from slots 21 and 22, which hold the
         ' father and the mother in m_StrUsersId.

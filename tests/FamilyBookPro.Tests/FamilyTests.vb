@@ -93,6 +93,20 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub AWrongParentDateKeepsTheFormOpenUntilItIsCleared()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtFatherDate.Text = "31/02/2000"
+        TestDb.Invoke(f.txtFatherDate, "OnValidating", New System.ComponentModel.CancelEventArgs())
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_fam"))
+        f.txtFatherDate.Text = ""
+        TestDb.Invoke(f.txtFatherDate, "OnValidating", New System.ComponentModel.CancelEventArgs())
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_fam"))
+    End Sub
+
+    <Test>
     Public Sub AddingTheFirstFamilyAgainIsCaughtAsDuplicate()
         AddFamily("Avi", "Dina", "Levi")
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
