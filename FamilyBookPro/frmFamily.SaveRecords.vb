@@ -202,11 +202,12 @@ FirstSavingChangeChildInTheNewFamily:  '
 			If u_StrImaName = "" Then
 				u_StrImaName = txtMotherName.Text
 			End If
-			' A stored placeholder date is kept. Any other stored date is replaced by the typed
-			' text.
+			' A stored date is kept. The placeholder is replaced by the typed text, unless the
+			' mask is blank in either separator style, as for the mother below.
 			If u_StrBurnD = CDate("11/11/1111") Then
-			Else
-				u_StrBurnD = arrTxtDate(iCheck).Text
+				If arrTxtDate(iCheck).Text <> "  /  /" And arrTxtDate(iCheck).Text <> "  -  -" Then
+					u_StrBurnD = arrTxtDate(iCheck).Text
+				End If
 			End If
 			u_StrBfamName = u_StrBfamName
 			u_StrOfamName = ""

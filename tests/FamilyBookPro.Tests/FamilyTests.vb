@@ -571,6 +571,26 @@ Public Class FamilyTests
         f.Close()
     End Sub
 
+    <Test>
+    Public Sub AddParentsFamilyToAFatherKeepsHisBirthDate()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtFatherDate.Text = "05/05/1970"
+        Save(f)
+        Dim a As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        ' His Add Family button, as frmtopa.vb sets it from the family's card.
+        m_StrFamId = a : GetFamilyUsersId() : getFamilyUsersDetails()
+        loadedFamId = a : FamUserNumEdit = 21 : FamUserMinEdit = 1 : FamUserIdEdit = m_StrUsersId(21) : FamUserNameEdit = "Avi"
+        FamUserDateEdit = m_StrUsersDate(21) : FamUserDateEditLong = m_StrUsersDateLong(21) : m_StrFamName = "Levi"
+        f = OpenFamily("AddFamily")
+        f.txtFatherName.Text = "Moshe" : f.txtMotherName.Text = "Rut"
+        f.ListBox1.Text = "2"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        CType(TestDb.Field(f, "arrChk1"), CheckBox())(1).Checked = True
+        Save(f)
+        Assert.AreEqual(1970, CDate(UserOf(a, 21, "userDate")).Year)
+    End Sub
+
     ''' <summary>Opens frmFamily for a second family of family a's father, as his slot-23 add button does.</summary>
     Private Shared Function OpenSecondFamilyOfFather(ByVal a As Integer) As frmFamily
         m_StrFamId = a : GetFamilyUsersId()
