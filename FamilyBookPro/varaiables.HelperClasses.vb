@@ -30,12 +30,12 @@ Partial Module varaiables
         Else
             DateCultureStrDate = "11/11/1111"
             u_StrDSizeS = "1"
-            If monthPart = "00" And dayPart = "00" And Not Mid(CheckDatesWith00DateOnTxt, 7, 4) = CheckDatesWith00DateOnStr Then
+            If monthPart = "00" And dayPart = "00" And Not Mid(CheckDatesWith00DateOnTxt, 7, 4) = CheckDatesWith00DateOnStr AndAlso IsDate("11/11/" & yearPart) Then
                 DateCultureStrDate = "11/11/" & yearPart
                 u_StrDSizeS = "4"
                 CheckDatesWith00DateNeedUpdate = True
             End If
-            If dayPart = "00" And Not monthPart = "00" And Not Mid(CheckDatesWith00DateOnTxt, 4, 7) = CheckDatesWith00DateOnStr Then
+            If dayPart = "00" And Not monthPart = "00" And Not Mid(CheckDatesWith00DateOnTxt, 4, 7) = CheckDatesWith00DateOnStr AndAlso IsDate("11/11/" & yearPart) Then
                 DateCultureStrDate = New Date(yearPart, monthPart, 11)
                 u_StrDSizeS = "6"
                 CheckDatesWith00DateNeedUpdate = True

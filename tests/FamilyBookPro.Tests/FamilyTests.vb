@@ -146,6 +146,16 @@ Public Class FamilyTests
     End Function
 
     <Test>
+    Public Sub EditFamilyInfoWithTheFathersYearLeftBlankSavesTheFamily()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim f As frmFamily = EditFamily(id)
+        TestDb.Invoke(f, "BtnEditFam_Click", f, EventArgs.Empty)
+        f.txtFatherDate.Text = "00/00/" : f.txtFamilyName.Text = "Katz"
+        Save(f)
+        Assert.AreEqual("Katz", TestDb.Scalar("SELECT FamilyName FROM tbl_fam WHERE famid=" & id))
+    End Sub
+
+    <Test>
     Public Sub EditOptionsAndTheSexChoiceCanBeClicked()
         WReso = Screen.PrimaryScreen.Bounds.Right : HReso = Screen.PrimaryScreen.Bounds.Bottom * 95 / 100 : FrmSize()
         Dim id As Integer = AddFamily("Avi", "Dina", "Levi", "Noa")
