@@ -84,6 +84,29 @@ Public Class FamilyTests
     End Sub
 
     <Test>
+    Public Sub AFathersDateWithTheYearLeftBlankSavesTheFamilyWithoutIt()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtFatherDate.Text = "00/00/"
+        Save(f)
+        Assert.AreEqual(1111, CDate(UserOf(1, 21, "userDate")).Year)
+    End Sub
+
+    <Test>
+    Public Sub AWrongParentDateKeepsTheFormOpenUntilItIsCleared()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtFatherDate.Text = "31/02/2000"
+        TestDb.Invoke(f.txtFatherDate, "OnValidating", New System.ComponentModel.CancelEventArgs())
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        Assert.AreEqual(0L, TestDb.Scalar("SELECT count(*) FROM tbl_fam"))
+        f.txtFatherDate.Text = ""
+        TestDb.Invoke(f.txtFatherDate, "OnValidating", New System.ComponentModel.CancelEventArgs())
+        Save(f)
+        Assert.AreEqual(1L, TestDb.Scalar("SELECT count(*) FROM tbl_fam"))
+    End Sub
+
+    <Test>
     Public Sub AddingTheFirstFamilyAgainIsCaughtAsDuplicate()
         AddFamily("Avi", "Dina", "Levi")
         Dim f As frmFamily = OpenFamily("AddOnlyFamily")
@@ -121,6 +144,16 @@ Public Class FamilyTests
         Loop
         Return hit
     End Function
+
+    <Test>
+    Public Sub EditFamilyInfoWithTheFathersYearLeftBlankSavesTheFamily()
+        Dim id As Integer = AddFamily("Avi", "Dina", "Levi")
+        Dim f As frmFamily = EditFamily(id)
+        TestDb.Invoke(f, "BtnEditFam_Click", f, EventArgs.Empty)
+        f.txtFatherDate.Text = "00/00/" : f.txtFamilyName.Text = "Katz"
+        Save(f)
+        Assert.AreEqual("Katz", TestDb.Scalar("SELECT FamilyName FROM tbl_fam WHERE famid=" & id))
+    End Sub
 
     <Test>
     Public Sub EditOptionsAndTheSexChoiceCanBeClicked()
@@ -546,6 +579,26 @@ Public Class FamilyTests
         Assert.AreEqual("Gil", UserOf(p, 2, "UserBName"))
         Assert.AreEqual(CLng(p), TestDb.Scalar("SELECT loadcfamid FROM tbl_child_fam WHERE famid=" & a & " AND cnumber=21"))
         f.Close()
+    End Sub
+
+    <Test>
+    Public Sub AddParentsFamilyToAFatherKeepsHisBirthDate()
+        Dim f As frmFamily = OpenFamily("AddOnlyFamily")
+        f.txtFatherName.Text = "Avi" : f.txtMotherName.Text = "Dina" : f.txtFamilyName.Text = "Levi"
+        f.txtFatherDate.Text = "05/05/1970"
+        Save(f)
+        Dim a As Integer = CInt(TestDb.Scalar("SELECT max(famid) FROM tbl_fam"))
+        ' His Add Family button, as frmtopa.vb sets it from the family's card.
+        m_StrFamId = a : GetFamilyUsersId() : getFamilyUsersDetails()
+        loadedFamId = a : FamUserNumEdit = 21 : FamUserMinEdit = 1 : FamUserIdEdit = m_StrUsersId(21) : FamUserNameEdit = "Avi"
+        FamUserDateEdit = m_StrUsersDate(21) : FamUserDateEditLong = m_StrUsersDateLong(21) : m_StrFamName = "Levi"
+        f = OpenFamily("AddFamily")
+        f.txtFatherName.Text = "Moshe" : f.txtMotherName.Text = "Rut"
+        f.ListBox1.Text = "2"
+        TestDb.Invoke(f, "BtnSaveOrEdit_Click", f, EventArgs.Empty)
+        CType(TestDb.Field(f, "arrChk1"), CheckBox())(1).Checked = True
+        Save(f)
+        Assert.AreEqual(1970, CDate(UserOf(a, 21, "userDate")).Year)
     End Sub
 
     ''' <summary>Opens frmFamily for a second family of family a's father, as his slot-23 add button does.</summary>
