@@ -649,7 +649,8 @@ Public Class PictureTests
 
     ' Job 3: frmAddPics brings the main window to front as it closes; after Add Pictures the
     ' person's picture editor is in front of it again, so its Home can be clicked (no window
-    ' manager keeps a dialog above its owner here).
+    ' manager keeps a dialog above its owner here). An add cancelled after it still has Home
+    ' reload the card, which then shows the picture added.
     <Test>
     Public Sub EditorStaysInFrontOfTheMainWindowAfterAddPictures()
         Dim top As frmTop = Card()
@@ -663,6 +664,10 @@ Public Class PictureTests
                                                              s.Stop()
                                                              Application.DoEvents()
                                                              inFront = StackPlace(f) > StackPlace(top)
+                                                             f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load")
+                                                             s = TestDb.WhenShown(Of frmAddPics)(Sub(a) TestDb.Invoke(a, "BtnCancel_Click", a, EventArgs.Empty))
+                                                             TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
+                                                             s.Stop()
                                                              TestDb.Invoke(f, "BtnHome_Click", f, EventArgs.Empty)
                                                          End Sub)
         TestDb.Invoke(top, "HandleDynamicButtonAddPicClick", top.Controls.Find("BtnAddPic21", True)(0), EventArgs.Empty)
@@ -670,28 +675,7 @@ Public Class PictureTests
         TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
         Assert.AreEqual("Front", TestDb.Scalar("SELECT pictitle FROM tbl_pic WHERE realpicname = 'front.jpg'"))
         Assert.IsTrue(inFront, "the editor is in front of the main window")
-    End Sub
-
-    ' Job 3: an add cancelled in frmAddPics after one that saved still has Home reload the card,
-    ' which then shows the picture added.
-    <Test>
-    Public Sub EditorHomeShowsAddedPictureAfterACancelledAdd()
-        Dim top As frmTop = Card()
-        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
-        Dim t As Timer = TestDb.WhenShown(Of frmEditPic)(Sub(f)
-                                                             For Each title As String In {"Kept", Nothing}
-                                                                 f.OpnFiles.FileName = Jpeg("kept.jpg", Path.GetDirectoryName(picFolder), 40, 30)
-                                                                 f.GetType().GetField("AddPicStatus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(f, "Load")
-                                                                 Dim s As Timer = If(title Is Nothing, TestDb.WhenShown(Of frmAddPics)(Sub(a) TestDb.Invoke(a, "BtnCancel_Click", a, EventArgs.Empty)), SaveDetailsWhenAsked(title))
-                                                                 TestDb.Invoke(f, "BtnAddPic_Click", f, EventArgs.Empty)
-                                                                 s.Stop()
-                                                             Next
-                                                             TestDb.Invoke(f, "BtnHome_Click", f, EventArgs.Empty)
-                                                         End Sub)
-        TestDb.Invoke(top, "HandleDynamicButtonAddPicClick", top.Controls.Find("BtnAddPic21", True)(0), EventArgs.Empty)
-        t.Stop()
-        TestDb.Invoke(top, "BtnShow_Click_2", top, EventArgs.Empty)
-        Dim name As String = CStr(TestDb.Scalar("SELECT picname FROM tbl_pic WHERE realpicname = 'kept.jpg'"))
+        Dim name As String = CStr(TestDb.Scalar("SELECT picname FROM tbl_pic WHERE realpicname = 'front.jpg'"))
         Assert.AreEqual(name, Path.GetFileName(CStr(TestDb.Field(top, "arrPicName")(21)).Replace("\", "/")))
     End Sub
 
