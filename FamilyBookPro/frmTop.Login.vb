@@ -750,17 +750,17 @@ err1:
         DateMEvent = Format(tempDateME - 1, "00")
       End If
     End If
-    ' The first two characters are stepped by one and the last two are kept. With Plus, "0503"
-    ' becomes "0603".
+    ' The first two characters, the Hebrew month, are stepped by one and the last two are kept.
+    ' With Plus, "0503" becomes "0603" and "1203" becomes "0103"; with Minus, "0103" becomes "1203".
     Dim tempStartM As String = Mid(StartD, 3, 2)
     Dim tempStartD As Integer = Mid(StartD, 1, 2)
     ' With an EventMonthPlusStus other than Plus or Minus, the values are only reformatted to two
     ' digits.
     If EventMonthPlusStus = "Plus" Then
-      tempStartD = tempStartD + 1
+      tempStartD = tempStartD Mod 12 + 1
     End If
     If EventMonthPlusStus = "Minus" Then
-      tempStartD = tempStartD - 1
+      tempStartD = (tempStartD + 10) Mod 12 + 1
     End If
     StartD = Format(tempStartD, "00") & tempStartM
 
@@ -768,19 +768,19 @@ err1:
     Dim tempEndM As String = Mid(EndD, 3, 2)
     Dim tempEndD As Integer = Mid(EndD, 1, 2)
     If EventMonthPlusStus = "Plus" Then
-      tempEndD = tempEndD + 1
+      tempEndD = tempEndD Mod 12 + 1
     End If
     If EventMonthPlusStus = "Minus" Then
-      tempEndD = tempEndD - 1
+      tempEndD = (tempEndD + 10) Mod 12 + 1
     End If
     EndD = Format(tempEndD, "00") & tempEndM
     tempCurrentD = Mid(CurrentD, 3, 2)
     tempCurrent = Mid(CurrentD, 1, 2)
     If EventMonthPlusStus = "Plus" Then
-      tempCurrent = tempCurrent + 1
+      tempCurrent = tempCurrent Mod 12 + 1
     End If
     If EventMonthPlusStus = "Minus" Then
-      tempCurrent = tempCurrent - 1
+      tempCurrent = (tempCurrent + 10) Mod 12 + 1
     End If
     CurrentD = Format(tempCurrent, "00") & tempCurrentD
 

@@ -184,6 +184,24 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub StepsIntoAndOutOfTishreiWrapTheHebrewMonth()
+        TestDb.FreshDatabase()
+        ' Born on 5 Elul 5784, died on 15 Shevat 5785.
+        TestDb.Scalar("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, userDate, userEdate, benbat, userBurndateHeb, userEdateHeb, str4, var3, var4) " &
+                      "VALUES ('Dan', 'Levi', 'Sara', 'Avi', '1990-06-05 00:00:00', '2020-06-05 00:00:00', 1, 'x', 'y', '078401205078500515', '8888', '0')")
+        CheckEventsByMonth()
+        Dim top As New frmTop, listed As New List(Of String)
+        ' September 2024 (28 Av to 27 Elul 5784) on to October, and October (28 Elul 5784 to 29 Tishrei 5785) back to September.
+        For Each month As String() In {({"09", "1128", "1227", "Plus"}), ({"10", "1228", "0129", "Minus"})}
+            DateMEvent = month(0) : DateYEvent = "2024" : DateD = "01" : StartD = month(1) : EndD = month(2) : CurrentD = month(1) : EventMonthPlusStus = month(3)
+            TestDb.Invoke(top, "loadEventsDifferentMonth")
+            CheckEventsByMonth()
+            listed.Add(DateMEvent & ":" & String.Concat(Enumerable.Range(1, UserDateMonthEventMax(0)).Select(Function(k) " " & UserDateMonthEventType(0, k))))
+        Next
+        Assert.AreEqual({"10:", "09: HebBirth"}, listed.ToArray())
+    End Sub
+
+    <Test>
     Public Sub EventsOfTheMonthCountTheDaysFromToday()
         TestDb.FreshDatabase()
         ' Born on 10 April and 25 Adar II, died on 26 Adar II, married on 10 April and 27 Adar II.
