@@ -763,10 +763,12 @@ Partial Public Class frmTop
             Exit Sub
         End If
         Dim i As Integer
-        ' Only BackColor changes here. tlpFamColor is not updated, so SaveMap writes whatever
-        ' colour string it already holds.
+        ' The colour is kept as in a card's own colour change: in the current step, which SaveMap
+        ' writes, and in the scratch slot that the next release copies into a new step.
         For i = Me.tlpFamUp To Me.tlpFamDown
             Me.tlpFam(i).BackColor = ColorDialog1.Color
+            Me.tlpFamColor(i, Me.MapChangeNum) = CStr(ColorDialog1.Color.ToArgb())
+            Me.tlpFamColor(i, 1000) = Me.tlpFamColor(i, Me.MapChangeNum)
         Next
     End Sub
 End Class

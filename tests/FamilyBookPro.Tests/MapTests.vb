@@ -305,5 +305,8 @@ Public Class MapTests
         top.ColorDialog1.Color = Color.Green
         MainWindowTests.AcceptingDialog(top, "BtnChangeColorMap_Click_1")
         Assert.AreEqual(Color.Green.ToArgb(), cards(3).BackColor.ToArgb())
+        Invoke(top, "BtnSaveMap_Click_1", top, EventArgs.Empty)
+        OpenMap(MapFile("other"))
+        Assert.AreEqual(Color.Green.ToArgb(), CType(Field(top, "tlpFam"), TableLayoutPanel())(3).BackColor.ToArgb())
     End Sub
 End Class
