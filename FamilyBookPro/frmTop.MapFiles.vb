@@ -144,18 +144,7 @@ Partial Public Class frmTop
 
     Private Sub BtnOpenMap_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOpenMap.Click
         tmrMessageStop()
-        ' Panels are removed by the key "tlpFam" plus slot number, over the range from the
-        ' previous load. Panels with slots outside that range stay on PnlSet.
-        For k = tlpFamUp To tlpFamDown
-            If PnlSet.Controls.ContainsKey("tlpFam" & k) Then
-                PnlSet.Controls.RemoveByKey("tlpFam" & k)
-            End If
-        Next
         If varaiables.SetSize = "Map" Then
-            loadMap = True
-            SetDorDownOrUp = "LoadMap"
-            tlpFamNum = 0
-            BringToFrontNum = 0
             With OpenFileMap
                 .FileName = ""
                 .InitialDirectory = varaiables.FBDataMapFolderLocation
@@ -164,9 +153,19 @@ Partial Public Class frmTop
             End With
             Dim aDialoRes As DialogResult = OpenFileMap.ShowDialog
 
-            ' On Cancel the previous panels have already been removed and the flags set above stay
-            ' as they are.
+            ' On Cancel the shown panels and the flags stay as they are.
             If aDialoRes = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            ' Panels are removed by the key "tlpFam" plus slot number, over the range from the
+            ' previous load. Panels with slots outside that range stay on PnlSet.
+            For k = tlpFamUp To tlpFamDown
+                If PnlSet.Controls.ContainsKey("tlpFam" & k) Then
+                    PnlSet.Controls.RemoveByKey("tlpFam" & k)
+                End If
+            Next
+            loadMap = True
+            SetDorDownOrUp = "LoadMap"
+            tlpFamNum = 0
+            BringToFrontNum = 0
             Dim dialogFileStream As Stream
 
             dialogFileStream = OpenFileMap.OpenFile()
@@ -281,9 +280,6 @@ L0:
 
         End If
         If varaiables.SetSize = "Seq" Then
-            loadSeq = True
-            SetDorDownOrUp = "LoadSeq"
-            tlpFamNum = 0
             With OpenFileMap
                 ' A file name left by an earlier open would start the dialog in its folder.
                 .FileName = ""
@@ -293,6 +289,14 @@ L0:
             End With
             Dim aDialoRes As DialogResult = OpenFileMap.ShowDialog
             If aDialoRes = Windows.Forms.DialogResult.Cancel Then Exit Sub
+            For k = tlpFamUp To tlpFamDown
+                If PnlSet.Controls.ContainsKey("tlpFam" & k) Then
+                    PnlSet.Controls.RemoveByKey("tlpFam" & k)
+                End If
+            Next
+            loadSeq = True
+            SetDorDownOrUp = "LoadSeq"
+            tlpFamNum = 0
 
             Dim dialogFileStream As Stream
             dialogFileStream = OpenFileMap.OpenFile

@@ -44,7 +44,7 @@ Public Class MapTests
         Return String.Join(vbLf, cards)
     End Function
 
-    ''' <summary>Opens a map or seq as a user does, typing its path into the Open dialog; returns the folder the dialog started in.</summary>
+    ''' <summary>Opens a map or seq as a user does, typing its path into the Open dialog (or cancelling it for Nothing); returns the folder the dialog started in.</summary>
     Private Function OpenMap(ByVal file As String) As String
         Dim lookIn As String = ""
         Dim t As New Timer With {.Interval = 300}
@@ -53,6 +53,7 @@ Public Class MapTests
                                If d Is Nothing Then Exit Sub
                                t.Stop()
                                lookIn = d.Controls.Cast(Of Control).First(Function(c) c.GetType().Name = "DirComboBox").Text
+                               If file Is Nothing Then d.BeginInvoke(New MethodInvoker(AddressOf d.CancelButton.PerformClick)) : Exit Sub
                                d.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
                                d.BeginInvoke(New MethodInvoker(AddressOf d.AcceptButton.PerformClick))
                            End Sub
@@ -77,6 +78,8 @@ Public Class MapTests
         Dim saved() As String = File.ReadAllLines(MapFile("three"))
         Assert.AreEqual(3, saved.Length)
         Assert.AreEqual(20, saved(0).Split(";"c).Length)
+        OpenMap(Nothing)
+        Assert.IsTrue(top.PnlSet.Controls.ContainsKey("tlpFam1"))
         OpenMap(MapFile("three"))
         File.Delete(MapFile("three"))
         top.txtMapName.Text = "three"
