@@ -597,11 +597,10 @@ L1:
 
         If File.Exists(aInfo) Then
 
-            ' The executable path is quoted, but the six arguments are joined with single spaces
-            ' and left unquoted. A value containing a space arrives at the calendar as extra
-            ' arguments.
+            ' The executable path and the data folder are quoted, so a folder containing a space
+            ' still arrives at the calendar as one of its six arguments.
             Dim Cal As String = """" & varaiables.AppPath & "\FamilyBookCalendar.exe"" " & varaiables.aLang &
-                                           " " & varaiables.FBFileLocation &
+                                           " """ & varaiables.FBFileLocation & """" &
                                            " " & varaiables.licenseStatus &
                                            " " & varaiables.lblAppStr &
                                            " " & varaiables.DayTimeCache &

@@ -312,4 +312,14 @@ Public Class MapTests
         OpenMap(MapFile("other"))
         Assert.AreEqual(Color.Green.ToArgb(), CType(Field(top, "tlpFam"), TableLayoutPanel())(3).BackColor.ToArgb())
     End Sub
+
+    <Test>
+    Public Sub CalendarGetsADataFolderWithASpaceAsOneArgument()
+        top = MainWindowTests.OpenMain()
+        File.Delete(Path.Combine(AppPath, "started.txt"))
+        Environment.CurrentDirectory = AppPath
+        FBFileLocation = Path.Combine(Path.GetTempPath(), "Family Book", "FBFiles")
+        Invoke(top, "BtnCalendar_Click_1", top, EventArgs.Empty)
+        Assert.AreEqual("FamilyBookCalendar.exe Eng """ & FBFileLocation & """ yeEdit FamilyBookPro " & DayTimeCache & " " & DateStrFormatM, StartedProgramsTests.Started())
+    End Sub
 End Class
