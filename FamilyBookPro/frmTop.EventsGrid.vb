@@ -654,14 +654,17 @@ Partial Public Class frmTop
     End Sub
     Private Sub ShowNextDates()
         ' A Gregorian month spans parts of two Hebrew months, so both its first and last days are
-        ' converted and the label shows the range. Dates are built day/month/year; a February in a
+        ' converted and the label shows the range. Dates are built day/month/year, or month/day/year
+        ' where the system puts the month first, as DateGtoHFunction reads them; a February in a
         ' leap year gives a last day of 29.
         DateTextGandH = "01/" & DateMEvent & "/" & DateYEvent
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then DateTextGandH = DateMEvent & "/01/" & DateYEvent
         DateGtoHFunction()
         Dim HF As String = OnlyMonthHebDate
         Dim JY As Integer = System.DateTime.DaysInMonth(DateYEvent, DateMEvent)
         Dim JHF As String
         DateTextGandH = JY & "/" & DateMEvent & "/" & DateYEvent
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then DateTextGandH = DateMEvent & "/" & JY & "/" & DateYEvent
         DateGtoHFunction()
         JHF = OnlyMonthHebDate
         LblCurrentHebDate.Text = HF & " - " & JHF

@@ -202,6 +202,19 @@ Public Class HebrewDateTests
     End Sub
 
     <Test>
+    Public Sub SteppedMonthIsNamedInHebrewWhicheverDateOrderTheSystemUses()
+        Dim top As New frmTop, shown As New List(Of String)
+        For Each culture As String In {"he-IL", "en-US"}
+            Thread.CurrentThread.CurrentCulture = New CultureInfo(culture)
+            GetSystemDateFormat()
+            DateMEvent = "09" : DateYEvent = "2026"
+            TestDb.Invoke(top, "ShowNextDates")
+            shown.Add(top.LblCurrentHebDate.Text)
+        Next
+        Assert.AreEqual({"אלול - תשרי", "אלול - תשרי"}, shown.ToArray())
+    End Sub
+
+    <Test>
     Public Sub EventsOfTheMonthCountTheDaysFromToday()
         TestDb.FreshDatabase()
         ' Born on 10 April and 25 Adar II, died on 26 Adar II, married on 10 April and 27 Adar II.
