@@ -34,9 +34,9 @@ Partial Public Class frmTree
         PicHeight1 = picheight / 3 - 30
         PicWidth1 = PicHeight1 * 0.8
         ' With UnderCNum 11, RawNum is 10, SpaceWidth1 72 then 68.4, SpaceWidth2 3.04, SpaceWidth3
-        ' 88.92 and SpaceHeight1 about 30.36. An UnderCNum of 1 makes RawNum 0, and this division
-        ' gives Infinity rather than an exception.
-        SpaceWidth1 = picwidth / RawNum
+        ' 88.92 and SpaceHeight1 about 30.36. Fewer than 5 columns are sized as 5 (136.8 wide,
+        ' 177.84 high), so a photo stays inside the 180-point top row.
+        SpaceWidth1 = picwidth / Math.Max(RawNum, 5)
 
         SpaceWidth1 *= 0.95
         SpaceWidth2 = SpaceWidth1 * 0.05

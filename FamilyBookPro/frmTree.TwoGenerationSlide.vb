@@ -314,9 +314,9 @@ iiiic9:
         Dim intDownPicWidth As Double
 
         ' Example with 8 children: width 85.5, gap 4.275, height 111.15, top (180 - 111.15) / 3 =
-        ' 22.95. With 0 children this Double division gives Infinity, but the count checks below
-        ' then place no child photo.
-        intDownPicWidth = ddWidth / intDownPicCountNum
+        ' 22.95. Fewer than 5 children are sized as 5 (136.8 wide, 177.84 high), so a photo stays
+        ' inside the 180-point top row.
+        intDownPicWidth = ddWidth / Math.Max(intDownPicCountNum, 5)
         intDownPicWidth = intDownPicWidth * 0.95
         Dim intDownYX As Double
 

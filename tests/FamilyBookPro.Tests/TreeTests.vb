@@ -137,6 +137,19 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub TwoChildrenKeepTheirPhotosInsideTheTopRow()
+        ' Yitzhak's family has two children, Yaakov and Esav; the top row is 180 high.
+        Dim tree As frmTree = PersonTree(2, 3)
+        tree.ChkRtL.Checked = False
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        StringAssert.Contains("Picture Yaakov.jpg left 6.84 top 0.72 width 136.8 height 177.84", LastSlides())
+        ' The siblings slide shows one photo fewer than there are children.
+        tree = PersonTree(2, 3)
+        TestDb.Invoke(tree, "set16")
+        StringAssert.Contains("Picture Yaakov.jpg left 6.08 top 0.72 width 136.8 height 177.84", LastSlides())
+    End Sub
+
+    <Test>
     Public Sub AChildWithoutAFamilyIsOfferedTwoGenerations()
         Dim tree As frmTree = PersonTree(2, 6)
         Assert.IsTrue(tree.RbtDor1.Enabled)
