@@ -154,18 +154,19 @@ SuobbbShift:
         Next
         GoTo SuobbbOut
 SuobbbFind:
-        ' The first slot scanning from 1 with a negative left edge sets the shift. Subtracting it
-        ' puts that slot at 0; in the example every slot moves right by 20.
-        For intLoop1 = 1 To 24
+        ' The most negative left edge among the siblings (slots 1 to the family's child count) sets
+        ' the shift. Subtracting it puts that slot at 0; in the example every slot moves right by
+        ' 20.
+        For intLoop1 = 1 To varaiables.cahcePsFamid1TopCNum
 
-            If varaiables.TreeBrosLocation(intLoop1) < 0 Then
+            If varaiables.TreeBrosLocation(intLoop1) < Starx Then
                 Starx = varaiables.TreeBrosLocation(intLoop1)
-                GoTo SuobbbShift
             End If
         Next
+        If Starx < 0 Then GoTo SuobbbShift
 
-        ' Reached only when no slot is negative. Starx is then 0, so this pass just records the
-        ' selected slot's left edge.
+        ' Reached only when no sibling's slot is negative. Starx is then 0, so this pass just
+        ' records the selected slot's left edge.
         For intloop = 1 To 24
             varaiables.TreeBrosLocation(intloop) = varaiables.TreeBrosLocation(intloop) - Starx
             If intloop = varaiables.SearchUserIdCNumber Then

@@ -150,14 +150,31 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub EightSiblingsAreAllDrawnOnTheTwoGenerationSlide()
+        ' Six more children of Yitzhak and Rivka; the tree is of the fifth child.
+        For c As Integer = 3 To 8
+            Exec("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, benbat) VALUES (?, 'Cohen', '', '', 1)", "Child" & c)
+            Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES (?, 'H', ?, 1)", "Child" & c & ".jpg", c + 6)
+            Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid) VALUES (2, ?, ?, 0)", c + 6, c)
+        Next
+        Exec("UPDATE tbl_fam SET ChildNum = 8 WHERE famid = 2")
+        Dim tree As frmTree = PersonTree(2, 11)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Child5.jpg left 255 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Child8.jpg left 0 top 240 width 80 height 100", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 635 top 240", slides)
+    End Sub
+
+    <Test>
     Public Sub AChildWithoutAFamilyIsOfferedTwoGenerations()
         Dim tree As frmTree = PersonTree(2, 6)
         Assert.IsTrue(tree.RbtDor1.Enabled)
         Assert.IsFalse(tree.RbtDor3.Enabled)
         TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
         Dim slides As String = LastSlides()
-        StringAssert.Contains("Picture Esav.jpg left 170 top 160 width 140 height 180", slides)
-        StringAssert.Contains("Picture Yaakov.jpg left 295 top 240", slides)
+        StringAssert.Contains("Picture Esav.jpg left 150 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 275 top 240", slides)
         StringAssert.Contains("Picture Yitzhak.jpg left 370 top 360", slides)
         StringAssert.Contains("Picture Rivka.jpg left 230 top 360", slides)
     End Sub
