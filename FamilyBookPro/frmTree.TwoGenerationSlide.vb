@@ -72,7 +72,7 @@ Partial Public Class frmTree
         Dim intLeftTree2x As Integer
 
         ' Sibling photo size (width y, height x) shrinks as the sibling count grows: 80 x 100
-        ' below 9, down to 25 x 40 at 19. Counts of 20 or more match no tier and leave both at 0.
+        ' below 9, down to 25 x 40 from 19.
         If varaiables.cahcePsFamid1TopCNum < 9 Then
             IntLeftTreey = 80
             IntLeftTreex = 100
@@ -118,7 +118,7 @@ Partial Public Class frmTree
             IntLeftTreey = 30
             IntLeftTreex = 45
         End If
-        If varaiables.cahcePsFamid1TopCNum > 18 And varaiables.cahcePsFamid1TopCNum < 20 Then
+        If varaiables.cahcePsFamid1TopCNum > 18 Then
             IntLeftTreey = 25
             IntLeftTreex = 40
         End If

@@ -149,21 +149,37 @@ Public Class TreeTests
         StringAssert.Contains("Picture Yaakov.jpg left 6.08 top 0.72 width 136.8 height 177.84", LastSlides())
     End Sub
 
-    <Test>
-    Public Sub EightSiblingsAreAllDrawnOnTheTwoGenerationSlide()
-        ' Six more children of Yitzhak and Rivka; the tree is of the fifth child.
-        For c As Integer = 3 To 8
+    ''' <summary>More children of Yitzhak and Rivka, Child3 (user 9) to Child&lt;last&gt;, each with a picture.</summary>
+    Private Shared Sub AddSiblings(ByVal last As Integer)
+        For c As Integer = 3 To last
             Exec("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, benbat) VALUES (?, 'Cohen', '', '', 1)", "Child" & c)
             Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES (?, 'H', ?, 1)", "Child" & c & ".jpg", c + 6)
             Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid) VALUES (2, ?, ?, 0)", c + 6, c)
         Next
-        Exec("UPDATE tbl_fam SET ChildNum = 8 WHERE famid = 2")
+        Exec("UPDATE tbl_fam SET ChildNum = ? WHERE famid = 2", last)
+    End Sub
+
+    <Test>
+    Public Sub EightSiblingsAreAllDrawnOnTheTwoGenerationSlide()
+        ' The tree is of the fifth child.
+        AddSiblings(8)
         Dim tree As frmTree = PersonTree(2, 11)
         TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
         Dim slides As String = LastSlides()
         StringAssert.Contains("Picture Child5.jpg left 255 top 160 width 140 height 180", slides)
         StringAssert.Contains("Picture Child8.jpg left 0 top 240 width 80 height 100", slides)
         StringAssert.Contains("Picture Yaakov.jpg left 635 top 240", slides)
+    End Sub
+
+    <Test>
+    Public Sub TwentySiblingsAreDrawnAtAVisibleSizeOnTheTwoGenerationSlide()
+        AddSiblings(20)
+        Dim tree As frmTree = PersonTree(2)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yaakov.jpg left 570 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Esav.jpg left 540 top 240 width 25 height 40", slides)
+        StringAssert.Contains("Picture Child20.jpg left 0 top 240 width 25 height 40", slides)
     End Sub
 
     <Test>
