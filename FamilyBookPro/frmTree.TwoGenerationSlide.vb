@@ -72,7 +72,7 @@ Partial Public Class frmTree
         Dim intLeftTree2x As Integer
 
         ' Sibling photo size (width y, height x) shrinks as the sibling count grows: 80 x 100
-        ' below 9, down to 25 x 40 at 19. Counts of 20 or more match no tier and leave both at 0.
+        ' below 9, down to 25 x 40 from 19.
         If varaiables.cahcePsFamid1TopCNum < 9 Then
             IntLeftTreey = 80
             IntLeftTreex = 100
@@ -118,7 +118,7 @@ Partial Public Class frmTree
             IntLeftTreey = 30
             IntLeftTreex = 45
         End If
-        If varaiables.cahcePsFamid1TopCNum > 18 And varaiables.cahcePsFamid1TopCNum < 20 Then
+        If varaiables.cahcePsFamid1TopCNum > 18 Then
             IntLeftTreey = 25
             IntLeftTreex = 40
         End If
@@ -154,18 +154,19 @@ SuobbbShift:
         Next
         GoTo SuobbbOut
 SuobbbFind:
-        ' The first slot scanning from 1 with a negative left edge sets the shift. Subtracting it
-        ' puts that slot at 0; in the example every slot moves right by 20.
-        For intLoop1 = 1 To 24
+        ' The most negative left edge among the siblings (slots 1 to the family's child count) sets
+        ' the shift. Subtracting it puts that slot at 0; in the example every slot moves right by
+        ' 20.
+        For intLoop1 = 1 To varaiables.cahcePsFamid1TopCNum
 
-            If varaiables.TreeBrosLocation(intLoop1) < 0 Then
+            If varaiables.TreeBrosLocation(intLoop1) < Starx Then
                 Starx = varaiables.TreeBrosLocation(intLoop1)
-                GoTo SuobbbShift
             End If
         Next
+        If Starx < 0 Then GoTo SuobbbShift
 
-        ' Reached only when no slot is negative. Starx is then 0, so this pass just records the
-        ' selected slot's left edge.
+        ' Reached only when no sibling's slot is negative. Starx is then 0, so this pass just
+        ' records the selected slot's left edge.
         For intloop = 1 To 24
             varaiables.TreeBrosLocation(intloop) = varaiables.TreeBrosLocation(intloop) - Starx
             If intloop = varaiables.SearchUserIdCNumber Then
@@ -314,9 +315,9 @@ iiiic9:
         Dim intDownPicWidth As Double
 
         ' Example with 8 children: width 85.5, gap 4.275, height 111.15, top (180 - 111.15) / 3 =
-        ' 22.95. With 0 children this Double division gives Infinity, but the count checks below
-        ' then place no child photo.
-        intDownPicWidth = ddWidth / intDownPicCountNum
+        ' 22.95. Fewer than 5 children are sized as 5 (136.8 wide, 177.84 high), so a photo stays
+        ' inside the 180-point top row.
+        intDownPicWidth = ddWidth / Math.Max(intDownPicCountNum, 5)
         intDownPicWidth = intDownPicWidth * 0.95
         Dim intDownYX As Double
 

@@ -137,14 +137,60 @@ Public Class TreeTests
     End Sub
 
     <Test>
+    Public Sub TwoChildrenKeepTheirPhotosInsideTheTopRow()
+        ' Yitzhak's family has two children, Yaakov and Esav; the top row is 180 high.
+        Dim tree As frmTree = PersonTree(2, 3)
+        tree.ChkRtL.Checked = False
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        StringAssert.Contains("Picture Yaakov.jpg left 6.84 top 0.72 width 136.8 height 177.84", LastSlides())
+        ' The siblings slide shows one photo fewer than there are children.
+        tree = PersonTree(2, 3)
+        TestDb.Invoke(tree, "set16")
+        StringAssert.Contains("Picture Yaakov.jpg left 6.08 top 0.72 width 136.8 height 177.84", LastSlides())
+    End Sub
+
+    ''' <summary>More children of Yitzhak and Rivka, Child3 (user 9) to Child&lt;last&gt;, each with a picture.</summary>
+    Private Shared Sub AddSiblings(ByVal last As Integer)
+        For c As Integer = 3 To last
+            Exec("INSERT INTO tbl_user (UserBName, userBFam, userima, useraba, benbat) VALUES (?, 'Cohen', '', '', 1)", "Child" & c)
+            Exec("INSERT INTO tbl_pic (picname, picsize, userid, defPic) VALUES (?, 'H', ?, 1)", "Child" & c & ".jpg", c + 6)
+            Exec("INSERT INTO tbl_child_fam (famid, userid, cnumber, loadcfamid) VALUES (2, ?, ?, 0)", c + 6, c)
+        Next
+        Exec("UPDATE tbl_fam SET ChildNum = ? WHERE famid = 2", last)
+    End Sub
+
+    <Test>
+    Public Sub EightSiblingsAreAllDrawnOnTheTwoGenerationSlide()
+        ' The tree is of the fifth child.
+        AddSiblings(8)
+        Dim tree As frmTree = PersonTree(2, 11)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Child5.jpg left 255 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Child8.jpg left 0 top 240 width 80 height 100", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 635 top 240", slides)
+    End Sub
+
+    <Test>
+    Public Sub TwentySiblingsAreDrawnAtAVisibleSizeOnTheTwoGenerationSlide()
+        AddSiblings(20)
+        Dim tree As frmTree = PersonTree(2)
+        TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
+        Dim slides As String = LastSlides()
+        StringAssert.Contains("Picture Yaakov.jpg left 570 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Esav.jpg left 540 top 240 width 25 height 40", slides)
+        StringAssert.Contains("Picture Child20.jpg left 0 top 240 width 25 height 40", slides)
+    End Sub
+
+    <Test>
     Public Sub AChildWithoutAFamilyIsOfferedTwoGenerations()
         Dim tree As frmTree = PersonTree(2, 6)
         Assert.IsTrue(tree.RbtDor1.Enabled)
         Assert.IsFalse(tree.RbtDor3.Enabled)
         TestDb.Invoke(tree, "BtnCreateTree_Click", tree, EventArgs.Empty)
         Dim slides As String = LastSlides()
-        StringAssert.Contains("Picture Esav.jpg left 170 top 160 width 140 height 180", slides)
-        StringAssert.Contains("Picture Yaakov.jpg left 295 top 240", slides)
+        StringAssert.Contains("Picture Esav.jpg left 150 top 160 width 140 height 180", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 275 top 240", slides)
         StringAssert.Contains("Picture Yitzhak.jpg left 370 top 360", slides)
         StringAssert.Contains("Picture Rivka.jpg left 230 top 360", slides)
     End Sub
