@@ -405,9 +405,7 @@ Partial Public Class FrmUserInf
                 strDateCompareConflict = False
             Else
                 lblMessage.Text = ""
-                BtnConvertEndGtoH.Enabled = True
                 BtnConvertEndGtoH.BackColor = Color.AliceBlue
-                BtnConvertEndHtoG.Enabled = True
                 BtnConvertEndHtoG.BackColor = Color.AliceBlue
                 lblEndDateHeb.BackColor = Color.White
                 lblEndDate.BackColor = Color.White

@@ -134,8 +134,10 @@ Public Class FrmUserInfTests
                                    Invoke(f, "lblEndDate_Validating", f.lblEndDate, New ComponentModel.CancelEventArgs)
                                    f.BtnConvertEndGtoH.PerformClick()
                                    Assert.AreEqual("י""ט באדר תש""ע", f.lblEndDateHeb.Text)
+                                   Assert.IsFalse(f.BtnConvertEndHtoG.Enabled, "both end dates filled")
                                    f.lblEndDate.Text = ""
                                    Invoke(f, "lblEndDateHeb_KeyUp", f.lblEndDateHeb, New KeyEventArgs(Keys.A))
+                                   Assert.IsFalse(f.BtnConvertEndGtoH.Enabled, "no end date to convert")
                                    f.BtnConvertEndHtoG.PerformClick()
                                    Assert.AreEqual("05/03/2010", f.lblEndDate.Text)
                                    Assert.IsTrue(f.BtnConvertGtoH.Enabled, "G to H")
