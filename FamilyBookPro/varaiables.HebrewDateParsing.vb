@@ -64,6 +64,12 @@ Partial Module varaiables
                 DateHebMonth = StrSplictStr(2)
                 DateHebYear = StrSplictStr(3)
                 NumOfFunction = 3
+                ' A month and year whose month is two words, as DateGtoHFunction writes אדר א' תשפ"ד.
+                If StrSplictStr(1) = "אדר" Then
+                    NumOfFunction = 2
+                    DateHebDay = "א"
+                    DateHebMonth = "אדר " & StrSplictStr(2) & "'"
+                End If
 
             End If
             ' With only a month and a year, the day defaults to א (1). With a year alone, the date

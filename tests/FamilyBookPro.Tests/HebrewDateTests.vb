@@ -89,8 +89,9 @@ Public Class HebrewDateTests
         Assert.AreEqual("02/05/1960", HtoG("ה' באייר תש״ך"))
         Assert.AreEqual(Expected(#5/2/1960#), Number("ה' באייר תש״ך"))
         Assert.AreEqual("074100101", Number("א בתשרי תשמ״א"))
-        ' Month and year alone.
+        ' Month and year alone, also with the two-word Adar months that DateGtoHFunction writes.
         Assert.AreEqual("00/04/2024", HtoG("ניסן תשפ""ד"))
+        Assert.AreEqual({"00/02/2024", "00/03/2024"}, {HtoG("אדר א' תשפ""ד"), HtoG("אדר ב' תשפ""ד")})
     End Sub
 
     <Test>
