@@ -615,6 +615,8 @@ myExit:
 
     Private Sub BtnDelSure_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnDelSure.Click
         DelVid()
+        ' The grid is bound to the "video" table, so reloading it drops the deleted row from the list.
+        GetFamilyVideo()
         BtnDelSure.Visible = False
         If aLang = "Heb" Then
             msgStr = "קטע הוידאו נמחק"

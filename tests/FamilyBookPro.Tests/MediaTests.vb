@@ -162,6 +162,21 @@ Public Class MediaTests
         TestDb.Invoke(top, "BtnVideoClose_Click_1", top, EventArgs.Empty)
         Assert.AreEqual("", player.URL)
         Assert.IsFalse(top.PnlVid.Visible)
+
+        ' Edit again with a second link: once the first is deleted, the row on top is the second,
+        ' and it takes an update.
+        TestDb.Exec("INSERT INTO tbl_vid (VidTitle, VidDetails, VidFile, VidYear, famid, var1, var2) VALUES ('Party', '', 'clip.mp4', '2000', 1, '0', '0')")
+        f = New frmEditVideo
+        f.Show()
+        TestDb.Invoke(f, "BtnEditVid_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
+        TestDb.Invoke(f, "BtnDel_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "BtnDelSure_Click", f, EventArgs.Empty)
+        TestDb.Invoke(f, "dtg_CellClick", f, New DataGridViewCellEventArgs(0, 0))
+        f.TxtVidTitle.Text = "Party at home"
+        TestDb.Invoke(f, "BtnSave_Click", f, EventArgs.Empty)
+        f.Close()
+        Assert.AreEqual("Party at home|2000", TestDb.Scalar("SELECT group_concat(VidTitle || '|' || VidYear) FROM tbl_vid"))
     End Sub
 
     <Test>
