@@ -535,6 +535,7 @@ Public Class frmFirst
         timeS = Format(Second(Now), "00")
         timeM = Format(Minute(Now), "00")
         DateTextGandH = DateD & "/" & DateM & "/" & DateY
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then DateTextGandH = DateM & "/" & DateD & "/" & DateY
         CurrentEngDate = DateTextGandH
 
         ' The shared variables form a call chain. Set DateTextGandH, call DateGtoHFunction, copy
@@ -552,6 +553,7 @@ Public Class frmFirst
         ' Converts the first and last day of the current month. For example, a February in a leap
         ' year gives day 29 as the end day.
         DateTextGandH = "01" & "/" & DateM & "/" & DateY
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then DateTextGandH = DateM & "/01/" & DateY
         DateGtoHFunction()
         StrHebrewDateString = DateTextGandH
         HebrewDateToNumber()
@@ -568,6 +570,7 @@ Public Class frmFirst
         dateToValidateTpd = DateTime.DaysInMonth(dateToValidateTpy, dateToValidateTpm)
 
         DateTextGandH = dateToValidateTpd & "/" & DateM & "/" & DateY
+        If DateStrFormatM = "s" Or DateStrFormatM = "sy" Then DateTextGandH = DateM & "/" & dateToValidateTpd & "/" & DateY
         DateGtoHFunction()
         StrHebrewDateString = DateTextGandH
         HebrewDateToNumber()

@@ -15,6 +15,12 @@ Public Class StartupTests
         Assert.IsTrue(top.txtPassword.Visible, "login password box")
         Assert.Greater(top.txtPassword.Height, 0, "login password box")
         Assert.AreEqual("yeEdit", licenseStatus)
+        ' Today's Hebrew date, worked out at start in the system's date order, is the one a day-first system gets.
+        Dim todayNumber As String = CurrentFullHeberewDateNumber
+        GetSystemDateFormat()
+        DateTextGandH = Format(Date.Today, "dd/MM/yyyy") : DateGtoHFunction()
+        StrHebrewDateString = DateTextGandH : HebrewDateToNumber()
+        Assert.AreEqual(FullHeberewDateNumber, todayNumber)
     End Sub
 
     <Test>
