@@ -893,6 +893,12 @@ no_cahcePs:
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        ' An error in DoWork ends the job before its CloseLoader, so it is shown and the dialog
+        ' closed here.
+        If e.Error IsNot Nothing Then
+            MsgBox("Error: " + e.Error.Message)
+            CloseLoader()
+        End If
     End Sub
 
     ''' <summary>

@@ -485,6 +485,23 @@ Public Class PictureTests
         End Using
         Assert.IsTrue(File.Exists(Path.Combine(AppFolder("FBPicturesCopy"), name)))
         Assert.AreEqual("All the Pictures Saved", msgStr)
+        ' With no FBPicturesCopy beside the program the backup copy fails: the error is told and
+        ' the loader closes.
+        AppPath = Path.GetDirectoryName(FBFileLocation)
+        CopyPicBackuptmp = "True"
+        Dim told As String = Nothing
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If box Is Nothing Then Exit Sub
+                               t.Stop() : told = TestDb.Field(box, "msgbox_text") : box.Close()
+                           End Sub
+        t.Start()
+        Dim took As Stopwatch = Stopwatch.StartNew()
+        ShownLoader().Dispose()
+        t.Stop()
+        StringAssert.StartsWith("Error: ", told)
+        Assert.Less(took.ElapsedMilliseconds, 10000)
     End Sub
 
     ' Job 4: the loader checks dropped files on its worker thread and keeps the valid pictures.
