@@ -154,11 +154,12 @@ Partial Public Class frm20Pics
     End Sub
     ''' <summary>
     ''' Looks up the subject text for SubNumCheck in entries 0 to maxSubject - 1 and leaves it in
-    ''' SubTextCheck. When nothing matches, SubTextCheck keeps whatever the previous lookup left
-    ''' there. When several entries match, the last one wins.
+    ''' SubTextCheck, which is empty when nothing matches (subject 0 is no subject). When several
+    ''' entries match, the last one wins.
     ''' </summary>
     Private Sub findSubjectNumToText()
         Dim sCount As Integer
+        SubTextCheck = ""
         For sCount = 0 To maxSubject - 1
             If subjectNum(sCount) = SubNumCheck Then
                 SubTextCheck = subjectText(sCount)

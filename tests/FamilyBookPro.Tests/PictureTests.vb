@@ -167,7 +167,7 @@ Public Class PictureTests
         Assert.AreEqual({"a.jpg", "b.jpg", "d.jpg"}, {p_strfamilyPicName(1), p_strfamilyPicName(2), p_strfamilyPicName(3)})
     End Sub
 
-    ' A couple's default picture keeps its subject numbers.
+    ' A couple's default picture keeps its subject numbers; its empty second subject shows empty.
     <Test>
     Public Sub CoupleGalleryDefaultKeepsSubject()
         Jpeg("d.jpg")
@@ -177,7 +177,8 @@ Public Class PictureTests
         TestDb.Invoke(f, "getSubjects")
         TestDb.Invoke(f, "loadZogPic")
         Assert.AreEqual(CStr(subj), TestDb.Field(f, "userSubjectDef1"))
-        Assert.AreEqual("Trips", f.CmbCategory1.Text)
+        Assert.AreEqual({"Trips", ""}, {f.CmbCategory1.Text, f.CmbCategory2.Text})
+        Assert.AreEqual("", TestDb.Field(f, "userSubject2")(1))
     End Sub
 
     ' Job 2: editing a picture from the gallery saves its title; an unchecked default box does not
