@@ -149,6 +149,7 @@ Public Class PictureTests
     <Test>
     Public Sub FamilyGalleryCountsOnlyFoundPictures()
         SeedFamily()
+        AddPic("gone3.jpg", 0, 0, 3)
         Dim f As New frm20Pics
         TestDb.Invoke(f, "getSubjects")
         TestDb.Invoke(f, "loadFamilyPic")
