@@ -661,6 +661,9 @@ Public Class loader
 no_cahcePs:
 
         For i = 1 To lastFam
+            ' An empty slot (id 0, such as a single parent's missing partner) would match the family
+            ' and couple pictures, whose userid is 0, so it goes straight to the placeholder.
+            If varaiables.m_StrUsersId(i) = 0 Then GoTo no_pic
             If varaiables.con.State = ConnectionState.Closed Then varaiables.con.Open()
 
             varaiables.ds.Clear()
@@ -708,6 +711,7 @@ no_cahcePs:
             Next
 
             If varaiables.con.State = ConnectionState.Open Then varaiables.con.Close()
+no_pic:
             ' Members without any picture get the placeholder FBEmpty.jpg.
             varaiables.PsloadUserPics(i, 0) = varaiables.FBPicFolderLocation & "\" & "FBEmpty.jpg"
 

@@ -506,6 +506,20 @@ Public Class PictureTests
         Assert.Less(took.ElapsedMilliseconds, 10000)
     End Sub
 
+    ' The family on PowerPoint: a single father's family gets the empty picture for the missing
+    ' mother, not a family picture.
+    <Test>
+    Public Sub FamilyOnPowerPointGivesTheMissingParentTheEmptyPicture()
+        AddPic("f.jpg", 5, 0, 0, 1)
+        AddPic("fam.jpg", 0, 3, 0, 1)
+        m_StrUsersId(21) = 5
+        pp_StrCFamNum = 0
+        FormFocusLoader = "FamilyTree"
+        ShownLoader().Dispose()
+        StringAssert.EndsWith("\f.jpg", PsloadUserPics(21, 0))
+        StringAssert.EndsWith("\FBEmpty.jpg", PsloadUserPics(22, 0))
+    End Sub
+
     ' Job 4: the loader checks dropped files on its worker thread and keeps the valid pictures.
     <Test>
     Public Sub LoaderChecksDroppedFilesOnItsWorker()
