@@ -661,6 +661,9 @@ Public Class loader
 no_cahcePs:
 
         For i = 1 To lastFam
+            ' An empty slot (id 0, such as a single parent's missing partner) would match the family
+            ' and couple pictures, whose userid is 0, so it goes straight to the placeholder.
+            If varaiables.m_StrUsersId(i) = 0 Then GoTo no_pic
             If varaiables.con.State = ConnectionState.Closed Then varaiables.con.Open()
 
             varaiables.ds.Clear()
@@ -708,6 +711,7 @@ no_cahcePs:
             Next
 
             If varaiables.con.State = ConnectionState.Open Then varaiables.con.Close()
+no_pic:
             ' Members without any picture get the placeholder FBEmpty.jpg.
             varaiables.PsloadUserPics(i, 0) = varaiables.FBPicFolderLocation & "\" & "FBEmpty.jpg"
 
@@ -893,6 +897,12 @@ no_cahcePs:
     End Sub
 
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As System.Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
+        ' An error in DoWork ends the job before its CloseLoader, so it is shown and the dialog
+        ' closed here.
+        If e.Error IsNot Nothing Then
+            MsgBox("Error: " + e.Error.Message)
+            CloseLoader()
+        End If
     End Sub
 
     ''' <summary>

@@ -149,6 +149,7 @@ Public Class PictureTests
     <Test>
     Public Sub FamilyGalleryCountsOnlyFoundPictures()
         SeedFamily()
+        AddPic("gone3.jpg", 0, 0, 3)
         Dim f As New frm20Pics
         TestDb.Invoke(f, "getSubjects")
         TestDb.Invoke(f, "loadFamilyPic")
@@ -167,7 +168,7 @@ Public Class PictureTests
         Assert.AreEqual({"a.jpg", "b.jpg", "d.jpg"}, {p_strfamilyPicName(1), p_strfamilyPicName(2), p_strfamilyPicName(3)})
     End Sub
 
-    ' A couple's default picture keeps its subject numbers.
+    ' A couple's default picture keeps its subject numbers; its empty second subject shows empty.
     <Test>
     Public Sub CoupleGalleryDefaultKeepsSubject()
         Jpeg("d.jpg")
@@ -177,7 +178,8 @@ Public Class PictureTests
         TestDb.Invoke(f, "getSubjects")
         TestDb.Invoke(f, "loadZogPic")
         Assert.AreEqual(CStr(subj), TestDb.Field(f, "userSubjectDef1"))
-        Assert.AreEqual("Trips", f.CmbCategory1.Text)
+        Assert.AreEqual({"Trips", ""}, {f.CmbCategory1.Text, f.CmbCategory2.Text})
+        Assert.AreEqual("", TestDb.Field(f, "userSubject2")(1))
     End Sub
 
     ' Job 2: editing a picture from the gallery saves its title; an unchecked default box does not
@@ -485,6 +487,37 @@ Public Class PictureTests
         End Using
         Assert.IsTrue(File.Exists(Path.Combine(AppFolder("FBPicturesCopy"), name)))
         Assert.AreEqual("All the Pictures Saved", msgStr)
+        ' With no FBPicturesCopy beside the program the backup copy fails: the error is told and
+        ' the loader closes.
+        AppPath = Path.GetDirectoryName(FBFileLocation)
+        CopyPicBackuptmp = "True"
+        Dim told As String = Nothing
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm")
+                               If box Is Nothing Then Exit Sub
+                               t.Stop() : told = TestDb.Field(box, "msgbox_text") : box.Close()
+                           End Sub
+        t.Start()
+        Dim took As Stopwatch = Stopwatch.StartNew()
+        ShownLoader().Dispose()
+        t.Stop()
+        StringAssert.StartsWith("Error: ", told)
+        Assert.Less(took.ElapsedMilliseconds, 10000)
+    End Sub
+
+    ' The family on PowerPoint: a single father's family gets the empty picture for the missing
+    ' mother, not a family picture.
+    <Test>
+    Public Sub FamilyOnPowerPointGivesTheMissingParentTheEmptyPicture()
+        AddPic("f.jpg", 5, 0, 0, 1)
+        AddPic("fam.jpg", 0, 3, 0, 1)
+        m_StrUsersId(21) = 5
+        pp_StrCFamNum = 0
+        FormFocusLoader = "FamilyTree"
+        ShownLoader().Dispose()
+        StringAssert.EndsWith("\f.jpg", PsloadUserPics(21, 0))
+        StringAssert.EndsWith("\FBEmpty.jpg", PsloadUserPics(22, 0))
     End Sub
 
     ' Job 4: the loader checks dropped files on its worker thread and keeps the valid pictures.
