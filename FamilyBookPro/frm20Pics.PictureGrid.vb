@@ -400,7 +400,8 @@ Partial Public Class frm20Pics
         'load new pic
         findIfPicExistStr = FBPicFolderLocation & "\" & User20PicName(NewPicNum)
         findIfPicExist()
-        pic.ImageLocation = findIfPicExistStr
+        ' Mono's PictureBox cannot start a second load of the same file while the first runs.
+        If pic.ImageLocation <> findIfPicExistStr Then pic.ImageLocation = findIfPicExistStr
         If picsize(NewPicNum) = "L" Then
             pic.Size = New Size(Columns, Rows)
             pic.Location = New Point(0 * 1, 0 * 1)
