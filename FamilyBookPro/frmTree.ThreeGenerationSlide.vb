@@ -220,11 +220,11 @@ GotoUpStart222:
 
 Check0Down:
 
-        ' The first negative position is taken as MinBro, or the family's most negative one where
-        ' that is lower, and subtracting it shifts every entry right so that one lands at 0 and no
+        ' The most negative position among the family's siblings (slots 1 to its child count) is
+        ' taken as MinBro, and subtracting it shifts every entry right so that one lands at 0 and no
         ' sibling stays left of the slide.
         For DwonOrUpone = 1 To 24
-            If TreeBrosLocation(DwonOrUpone) < MinBro And (MinBro = 0 Or DwonOrUpone <= cahcePsFamid1TopCNum) Then
+            If TreeBrosLocation(DwonOrUpone) < MinBro And DwonOrUpone <= cahcePsFamid1TopCNum Then
 
                 MinBro = TreeBrosLocation(DwonOrUpone)
 
@@ -233,8 +233,8 @@ Check0Down:
         If MinBro < 0 Then GoTo GotoUpStart222
 
 
-        ' This is reached only when no position was negative, so MinBro is still 0 here and
-        ' positions stay as they are; the pass just records UserBroLoc.
+        ' This is reached only when no sibling's position was negative, so MinBro is still 0 here
+        ' and positions stay as they are; the pass just records UserBroLoc.
         For DwonOrUpone = 1 To 24
 
             TreeBrosLocation(DwonOrUpone) = TreeBrosLocation(DwonOrUpone) - MinBro

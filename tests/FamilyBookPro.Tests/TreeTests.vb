@@ -83,9 +83,9 @@ Public Class TreeTests
         StringAssert.Contains("Picture Rivka.jpg left 260 top 270", slides)
         StringAssert.Contains("Picture Avraham.jpg left 540 top 405", slides)
         StringAssert.Contains("Picture Sara.jpg left 420 top 405", slides)
-        StringAssert.Contains("Picture Yaakov.jpg left 275 top 100 width 120 height 160", slides)
-        StringAssert.Contains("Picture Esav.jpg left 220 top 190", slides)
-        StringAssert.Contains("Picture Rachel.jpg left 400 top 100", slides)
+        StringAssert.Contains("Picture Yaakov.jpg left 235 top 100 width 120 height 160", slides)
+        StringAssert.Contains("Picture Esav.jpg left 180 top 190", slides)
+        StringAssert.Contains("Picture Rachel.jpg left 360 top 100", slides)
         StringAssert.Contains("Picture Yosef.jpg left 305 top 20", slides)
     End Sub
 
