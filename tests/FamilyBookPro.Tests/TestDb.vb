@@ -63,9 +63,12 @@ Friend Module TestDb
     ''' returns the watch, to stop when that call is back.</summary>
     Friend Function WhenShown(Of T As Form)(ByVal act As Action(Of T)) As Timer
         Dim watch As New Timer With {.Interval = 300}
+        Dim seen As T = Nothing
         AddHandler watch.Tick, Sub()
                                    Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                   If f Is Nothing Then Exit Sub
+                                   ' A window first seen may still be in its Load (whose DoEvents runs this tick), before
+                                   ' its modal loop starts; it is acted on at the next tick.
+                                   If f Is Nothing OrElse f IsNot seen Then seen = f : Exit Sub
                                    watch.Stop()
                                    act(f)
                                End Sub
